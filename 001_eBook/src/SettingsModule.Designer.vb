@@ -1,0 +1,14 @@
+Option Strict On
+Option Explicit On
+
+
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+Friend Module SettingsModule
+    
+    Friend ReadOnly Property GetSettings() As My.MySettings
+        Get
+            Return My.MySettings.Default
+        End Get
+    End Property
+End Module

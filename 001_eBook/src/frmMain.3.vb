@@ -1,0 +1,565 @@
+Imports System.IO
+Imports System.Drawing.Imaging
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Paginates the loaded text onto screen-sized bitmaps. Preview renders and shows only the
+    ''' first page. DrawOnePage renders pages until _currentPage and shows only that one. Otherwise
+    ''' every page is shown and saved under a folder on the desktop.
+    ''' </summary>
+    Public Sub GenerateEbook(ByVal Preview As Boolean, Optional ByVal DrawOnePage As Boolean = False)
+        Dim lb As String
+        Dim charPos As Integer = 1
+        Dim lineNo As Integer = 1
+        Dim pg As Integer = 0
+        Dim rp As Integer = 0
+        Dim dl As String = String.Empty
+        Dim fl As Boolean
+        Dim textFont As Font
+        Dim jp As Boolean
+        Dim spacePos As Integer, markerEnd As Integer
+        Dim ls As Integer = 8
+        Dim rs As Integer = 8
+        Dim ts As Integer = 8
+        Dim bs As Integer = 8
+        Dim ScreenX As Integer, ScreenY As Integer
+        Dim ft As String
+        Dim bh As Brush
+        Dim bgColor As Color
+        Dim imgFormat As ImageFormat
+        Dim idx As Integer, maxLines As Integer
+        Dim fp As Integer
+        Dim FolderName As String = String.Empty
+        Dim sp As String = String.Empty
+        Dim flag As Boolean = False
+        Dim pendingImage As Boolean
+        Dim atPageStart As Boolean
+        Dim imagePath As String
+        If File.Exists(_currentPath) Then
+            _autoRegenerate = False
+            _hasPendingChanges = False
+            If DrawOnePage = False Then Me.Cursor = Cursors.WaitCursor
+            ' Disabled for the batch and re-enabled at Finish.
+            If Preview = False Then
+                Me.Button2.Enabled = False
+                Me.GroupBox4.Enabled = False
+                Me.GroupBox9.Enabled = False
+                Me.GroupBox7.Enabled = False
+                Me.GroupBox8.Enabled = False
+                Me.GroupBox3.Enabled = False
+                Me.GetEmergencyGroupBox.Enabled = False
+                Me.GroupBox5.Enabled = False
+                Me.GroupBox6.Enabled = False
+                Me.GroupBox13.Enabled = False
+                Me.CheckBox1.Enabled = False
+                Me.Label11.Visible = False
+            End If
+            ' Starting the count at -1 makes the first increment store at index 0.
+            If Preview = False Then
+                _copyFileCount = -1
+                _copyFileNames = New String(0) {}
+                _pageIndex = 0
+            End If
+            If Preview = False Then
+                Me.Button1.Text = StringDecoder.DecodeString(411403948)
+                Me.ProgressBar1.Visible = True
+            End If
+            If _needsFileReload = True Then Me.ComboBox3.SelectedIndex = Me.ComboBox3.Items.Count - 1
+            ' ft becomes the part after the last separator string. sp takes what follows the last
+            ' second delimiter and picks the reader below, and ft keeps only what precedes it.
+            idx = InStrRev(_currentPath, StringDecoder.DecodeString(411403960))
+            If idx > 0 Then
+                ft = Mid(_currentPath, idx + 1)
+            Else
+                ft = _currentPath
+            End If
+            idx = InStrRev(ft, StringDecoder.DecodeString(411402572))
+            If idx > 0 Then
+                sp = Mid(ft, idx + 1)
+                ft = Mid(ft, 1, idx - 1)
+            End If
+            ' No parent folder is made when the ComboBox1 choice puts batch folders beside it
+            ' rather than inside it.
+            If Preview = False AndAlso (Not Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Or (Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) And Me.ComboBox3.SelectedItem = AppStrings.TextValueOne)) Then
+                If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft) = False Then
+                    Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft)
+                End If
+            End If
+            ' The bitmap is always saved at the same pixel size; only the layout turns. With
+            ' TextBox1 = 600 and TextBox2 = 800, an unrotated page is 800 wide by 600 high. A
+            ' rotated page is laid out 600 by 800, and RotateFlip then turns it back to 800 by
+            ' 600.
+            If Me.CheckBox3.Checked = True Or Me.CheckBox2.Checked = True Then
+                ScreenX = CInt(Me.TextBox1.Text)
+                ScreenY = CInt(Me.TextBox2.Text)
+            Else
+                ScreenX = CInt(Me.TextBox2.Text)
+                ScreenY = CInt(Me.TextBox1.Text)
+            End If
+            If Me.CheckBox5.Checked = False Then
+                bgColor = Me.Label10.BackColor
+                bh = GetColorBrush(Me.Label9.BackColor)
+            Else
+                bgColor = Me.Label9.BackColor
+                bh = GetColorBrush(Me.Label10.BackColor)
+            End If
+            Dim b1 As Bitmap
+            Dim gr As Graphics
+            Dim vh As Integer
+            Select Case Me.ComboBox2.SelectedItem
+                Case StringDecoder.DecodeString(411404292)
+                    imgFormat = ImageFormat.Jpeg
+                Case StringDecoder.DecodeString(411402892)
+                    imgFormat = ImageFormat.Bmp
+                Case StringDecoder.DecodeString(411402902)
+                    imgFormat = ImageFormat.Png
+            End Select
+            ' ls is the top offset, rs the left x, ts the space kept on the right and bs the
+            ' bottom. Val turns non-numeric text into 0, while CInt on the screen size throws on
+            ' it.
+            ls = CInt(Val(Me.GetMarginTopTextBox.Text))
+            rs = CInt(Val(Me.GetMarginLeftTextBox.Text))
+            ts = CInt(Val(Me.TextBox4.Text))
+            bs = CInt(Val(Me.GetMarginBottomTextBox.Text))
+            ' 16-bit RGB565, so colours are reduced to 5-6-5 bits.
+            b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
+            gr = Graphics.FromImage(b1)
+            If Me.CheckBox1.Checked = True Then
+                gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
+            Else
+                gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
+            End If
+            Dim Style As FontStyle
+            If Me.ComboBox5.SelectedIndex = -1 Or Me.ComboBox5.Items.Count = 0 Then
+                Style = PickFontStyle(StringDecoder.DecodeString(411404302))
+                textFont = New System.Drawing.Font(StringDecoder.DecodeString(411404302), CSng(Me.ComboBox4.SelectedItem), Style)
+            Else
+                Style = PickFontStyle(Me.ComboBox5.SelectedItem.ToString)
+                textFont = New System.Drawing.Font(Me.ComboBox5.SelectedItem.ToString, CSng(Me.ComboBox4.SelectedItem), Style)
+            End If
+            vh = CInt(gr.MeasureString(StringDecoder.DecodeString(411403992), textFont).Height)
+            ' Example: ScreenY 800, margins 8 and 8, line height 20 gives (800 - 16) / 20 = 39.2,
+            ' truncated to 39 lines.
+            maxLines = CInt(Fix((ScreenY - ls - bs) / vh))
+            gr.Clear(bgColor)
+            ' The extracted text is cached and read only while the cache is empty, so changing
+            ' layout settings reruns pagination without reading the file again.
+            If AppStrings.TextValueZero = String.Empty Then
+                If _needsFileReload = False Then
+                    Select Case sp.ToUpper
+                        Case StringDecoder.DecodeString(411402580)
+                            AppStrings.TextValueZero = ReadTextFile(_currentPath)
+                        Case StringDecoder.DecodeString(411402590), StringDecoder.DecodeString(411402600)
+                            AppStrings.TextValueZero = ReadTextFile(_currentPath)
+                            AppStrings.TextValueZero = System.Web.HttpUtility.HtmlDecode(AppStrings.TextValueZero)
+                            AppStrings.TextValueZero = StripHTML(AppStrings.TextValueZero)
+                        Case StringDecoder.DecodeString(411402621)
+                            AppStrings.TextValueZero = ExtractBookText(_currentPath)
+                            AppStrings.TextValueZero = System.Web.HttpUtility.HtmlDecode(AppStrings.TextValueZero)
+                            AppStrings.TextValueZero = StripHTML(AppStrings.TextValueZero)
+                        Case StringDecoder.DecodeString(411403911)
+                            AppStrings.TextValueZero = ExtractTextViaEnvironmentTool(_currentPath)
+                            AppStrings.TextValueZero = System.Web.HttpUtility.HtmlDecode(AppStrings.TextValueZero)
+                            AppStrings.TextValueZero = StripHTML(AppStrings.TextValueZero)
+                        Case StringDecoder.DecodeString(411402611)
+                            AppStrings.TextValueZero = ConvertToText(_currentPath)
+                        ' When _imagesEnabled is off, the cache stays empty and no page is
+                        ' produced.
+                        Case StringDecoder.DecodeString(411403921)
+                            If _imagesEnabled = True Then
+                                AppStrings.TextValueZero = ExtractDOC(_currentPath)
+                            End If
+                        Case StringDecoder.DecodeString(411404000)
+                            If _imagesEnabled = True Then
+                                AppStrings.TextValueZero = ExtractDOC(_currentPath)
+                            End If
+                        Case Else
+                            AppStrings.TextValueZero = ReadTextFile(_currentPath)
+                    End Select
+                Else
+                    AppStrings.TextValueZero = My.Computer.FileSystem.ReadAllText(_currentPath, System.Text.Encoding.Default)
+                End If
+            End If
+            Dim ot As String
+            ' An empty text produces no pages and goes straight to restoring the form.
+            If AppStrings.TextValueZero <> String.Empty Then
+                ot = AppStrings.TextValueZero.ToUpper
+                ' The value is set from charPos - 1, so it never passes this maximum.
+                Me.ProgressBar1.Maximum = AppStrings.TextValueZero.Length
+                ' This path shape must match the ones built at rollover and in the final rename,
+                ' or those steps look for a folder that does not exist.
+                If Preview = False AndAlso Not Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
+                    FolderName = StringDecoder.DecodeString(411404011) & Format(CInt(Me.ComboBox3.SelectedItem), StringDecoder.DecodeString(411404023))
+                    If Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName) = False Then
+                            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
+                        End If
+                        If Preview = False Then
+                            _copyFileCount += 1
+                            ReDim Preserve _copyFileNames(_copyFileCount)
+                            _copyFileNames(_copyFileCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
+                        End If
+                    Else
+                        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName) = False Then
+                            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName)
+                        End If
+                    End If
+                End If
+                Do
+                    jp = False
+                    fl = False
+                    If pendingImage = True Then
+                        flag = True
+                        jp = True
+                    End If
+                    ' A start marker that is not at the top of a page only ends the current page
+                    ' and is left unconsumed. The next pass then meets it again with atPageStart
+                    ' set, reads the text up to the end marker into lb, and skips the end marker
+                    ' plus at most one of each of the two following characters.
+                    If String.Equals(Mid(AppStrings.TextValueZero, charPos, 2), StringDecoder.DecodeString(411403778)) And _needsFileReload = True Then
+                        If flag = False And charPos > 2 And atPageStart = False Then
+                            flag = True
+                            jp = True
+                        Else
+                            atPageStart = False
+                            markerEnd = InStr(charPos, AppStrings.TextValueZero, StringDecoder.DecodeString(411403787))
+                            If markerEnd > 0 Then
+                                lb = Mid(AppStrings.TextValueZero, charPos + 2, markerEnd - charPos - 2)
+                                charPos = markerEnd + 2
+                                If String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411405448)) Then charPos += 1
+                                If String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411403796)) Then charPos += 1
+                            End If
+                            ' Keeps charPos at most one past the end, so the loop condition ends
+                            ' the run.
+                            If charPos > Len(AppStrings.TextValueZero) Then charPos = Len(AppStrings.TextValueZero) + 1
+                        End If
+                    End If
+                    ' The marker is matched in the upper-cased copy, so case is ignored. This
+                    ' relies on ot keeping the same positions as the original text.
+                    If String.Equals(Mid(ot, charPos, 13), StringDecoder.DecodeString(411403804)) And _needsFileReload = False Then
+                        jp = True
+                        charPos += 13
+                        flag = True
+                    End If
+                    ' Once a page break is pending, no character is read, so this pass only
+                    ' flushes dl and closes the page.
+                    If flag = False Then
+                        ' charPos > 1 keeps charPos - 1 a valid start for Mid, which throws on a
+                        ' start below 1. With CheckBox6 checked, a doubled character, or one after
+                        ' the character excluded below, ends the paragraph with a blank line (fl).
+                        ' With CheckBox6 unchecked, every occurrence ends the line. With it
+                        ' checked and the character alone, it becomes a single joiner, so lines
+                        ' flow together.
+                        If String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411405448)) AndAlso charPos > 1 Then
+                            If (String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411405448)) Or String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411403796))) And Me.CheckBox6.Checked = True Then
+                                jp = True
+                                fl = True
+                                charPos += 1
+                            ElseIf Not Me.CheckBox6.Checked Then
+                                jp = True
+                                charPos += 1
+                            ElseIf Len(dl) > 0 AndAlso Not String.Equals(Strings.Right(dl, 1), StringDecoder.DecodeString(411404588)) Then
+                                dl = dl & StringDecoder.DecodeString(411404588)
+                            End If
+                        End If
+                        If gr.MeasureString(dl & Mid(AppStrings.TextValueZero, charPos, 1), textFont).Width > CInt(ScreenX - rs - ts) Then
+                            ' When the line would overflow, it breaks at the last joiner in dl.
+                            ' With dl 13 characters long and its last joiner at position 10,
+                            ' charPos moves back 3 so those characters are read again on the next
+                            ' line, and dl keeps its first 9. With no joiner in dl the line breaks
+                            ' mid-word, and the character just measured, not yet consumed, starts
+                            ' the next line.
+                            spacePos = InStrRev(dl, StringDecoder.DecodeString(411404588))
+                            If spacePos > 0 Then
+                                charPos = charPos - (Len(dl) - spacePos)
+                                dl = Mid(dl, 1, spacePos - 1)
+                            End If
+                            jp = True
+                        End If
+                        If Not jp Then
+                            If Mid(AppStrings.TextValueZero, charPos, 1) <> StringDecoder.DecodeString(411403796) And Mid(AppStrings.TextValueZero, charPos, 1) <> StringDecoder.DecodeString(411405448) AndAlso Not (dl = String.Empty And String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411404588))) Then
+                                dl = dl & Mid(AppStrings.TextValueZero, charPos, 1)
+                            End If
+                            charPos += 1
+                        End If
+                    End If
+                    If jp = True Or charPos > Len(AppStrings.TextValueZero) Then
+                        If Not lineNo > maxLines Then
+                            If Me.CheckBox7.Checked = False Then
+                                ' Line y is textFont.Height times (lineNo - 1) plus ls: height 19,
+                                ' ls 8, lineNo 3 gives 46.
+                                gr.DrawString(dl, textFont, bh, rs, (textFont.Height * (lineNo - 1) + ls))
+                            Else
+                                ' Right-aligned lines end ts / 2 from the right edge: ScreenX 600,
+                                ' ts 8 and a width of 200 gives x = 396.
+                                gr.DrawString(dl, textFont, bh, CSng(ScreenX - ts / 2R - gr.MeasureString(dl, textFont).Width), (textFont.Height * (lineNo - 1) + ls))
+                            End If
+                        End If
+                        If fl Then
+                            lineNo = lineNo + 2
+                        Else
+                            lineNo = lineNo + 1
+                        End If
+                        ' With _needsFileReload set, filling maxLines does not end the page. Pages
+                        ' then end only at a start marker or at the end of the text, and lines
+                        ' past maxLines are counted but never drawn because of the lineNo check
+                        ' above.
+                        If (lineNo > maxLines And _needsFileReload = False) Or charPos > Len(AppStrings.TextValueZero) Or flag Then
+                            ' pg and rp advance together here and nowhere else, so both hold the
+                            ' 1-based number of the page just finished.
+                            pg = pg + 1
+                            rp = rp + 1
+                            If pendingImage Then
+                                pendingImage = False
+                                gr.Clear(bgColor)
+                                If File.Exists(imagePath) Then
+                                    Dim bmp As New Bitmap(imagePath)
+                                    Dim picHeight As Integer = bmp.Height
+                                    Dim picWidth As Integer = bmp.Width
+                                    If picHeight > ScreenY Then
+                                        picWidth = ScreenY / picHeight * picWidth
+                                        picHeight = ScreenY
+                                    End If
+                                    If picWidth > ScreenX Then
+                                        picHeight = ScreenX / picWidth * picHeight
+                                        picWidth = ScreenX
+                                    End If
+                                    gr.DrawImage(bmp, CInt((ScreenX - picWidth) / 2R), CInt((ScreenY - picHeight) / 2R), picWidth, picHeight)
+                                End If
+                            End If
+                            ' The number is drawn before rotation, so it ends up in the rotated
+                            ' corner.
+                            If Me.CheckBox4.Checked = True Then
+                                gr.DrawString(rp.ToString, New System.Drawing.Font(StringDecoder.DecodeString(411404302), 7, Style), bh, ScreenX - System.Windows.Forms.TextRenderer.MeasureText(rp.ToString, New System.Drawing.Font(StringDecoder.DecodeString(411404302), 7, Style)).Width + 5, -1)
+                            End If
+                            If Me.CheckBox3.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                            If Me.CheckBox2.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                            ProgressBar1.Value = CInt(charPos - 1)
+                            If DrawOnePage = False Or (DrawOnePage = True And _currentPage = rp) Then
+                                ' DoEvents lets the picture repaint mid-loop; other queued UI
+                                ' handlers also run before the next page.
+                                PictureBox1.Visible = False
+                                PictureBox1.Image = b1
+                                PictureBox1.Visible = True
+                                Application.DoEvents()
+                                ' The temp file exists only to show the encoded result. JPEG and
+                                ' PNG are loaded back into the picture box, so compression shows,
+                                ' and its size fills Label13. Example: 51,000 bytes shows as 50.
+                                If File.Exists(Path.GetTempPath() & StringDecoder.DecodeString(411403824)) = True Then
+                                    File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
+                                End If
+                                Select Case Me.ComboBox2.SelectedItem
+                                    Case StringDecoder.DecodeString(411404292)
+                                        SaveJpeg(Path.GetTempPath() & StringDecoder.DecodeString(411403824), b1, CType(Me.TrackBar1, System.Windows.Forms.TrackBar).Value)
+                                    Case StringDecoder.DecodeString(411402902)
+                                        If Me.CheckBox8.Checked Then
+                                            If File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)) = False Then
+                                                MsgBox(StringDecoder.DecodeString(411403858))
+                                                Exit Sub
+                                            Else
+                                                If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411403885)) Then File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403885))
+                                                b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403885), imgFormat)
+                                                Dim proc As New Process()
+                                                proc.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)
+                                                proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                                                ' WaitForExit keeps the next page from overwriting
+                                                ' the shared temp files while the tool still works
+                                                ' on them.
+                                                proc.StartInfo.Arguments = StringDecoder.DecodeString(411404160) & Path.GetTempPath & StringDecoder.DecodeString(411404208) & Path.GetTempPath & StringDecoder.DecodeString(411404230)
+                                                proc.Start()
+                                                proc.WaitForExit()
+                                                File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411403885))
+                                            End If
+                                        Else
+                                            b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403824), imgFormat)
+                                        End If
+                                    Case Else
+                                        b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403824), imgFormat)
+                                End Select
+                                ' A failed load leaves b1 displayed.
+                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411404292) Or Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411402902) Then
+                                    Try
+                                        PictureBox1.Load(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
+                                    Catch ex As Exception
+                                    End Try
+                                End If
+                                ' On failure Label13 keeps its previous value.
+                                Try
+                                    Dim Size As Integer = FileLen(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
+                                    File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
+                                    Me.Label13.Text = Math.Round(Size / 1024R) & StringDecoder.DecodeString(411404246)
+                                Catch
+                                End Try
+                            End If
+                            ' Preview stops after the first page. DrawOnePage stops at the
+                            ' requested page. Either way the batch folder rename and the Beep are
+                            ' skipped.
+                            If (DrawOnePage = True And _currentPage = rp) OrElse (DrawOnePage = False And Preview) Then GoTo Finish
+                            If Preview = False Then
+                                ' The flag is cleared, so it stops only this run; the folder
+                                ' rename and the Beep still follow.
+                                If _isRegenerationPending = True Then
+                                    _isRegenerationPending = False
+                                    Exit Do
+                                End If
+                                If Not Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
+                                    fp += 1
+                                    ' fp counts the pages in the current batch folder. With 50 per
+                                    ' folder, page 51 resets fp to 1 and opens a folder named for
+                                    ' pages 51 to 100, the planned end. The true end is written in
+                                    ' by the rename after the loop.
+                                    If fp > Me.ComboBox3.SelectedItem Then
+                                        fp = 1
+                                        FolderName = Format(pg, StringDecoder.DecodeString(411404023)) & StringDecoder.DecodeString(411404256) & Format(Me.ComboBox3.SelectedItem + pg - 1, StringDecoder.DecodeString(411404023))
+                                        If Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                                            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName) = False Then
+                                                Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
+                                            End If
+                                            If Preview = False Then
+                                                _copyFileCount += 1
+                                                ReDim Preserve _copyFileNames(_copyFileCount)
+                                                _copyFileNames(_copyFileCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
+                                            End If
+                                        Else
+                                            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName) = False Then
+                                                Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName)
+                                            End If
+                                        End If
+                                    End If
+                                End If
+                                Dim HtmlFileName As String
+                                ' GetFileName keeps only the last segment of the marker text, so
+                                ' directory parts in it are dropped.
+                                If _needsFileReload = True Then
+                                    HtmlFileName = Path.GetFileName(lb)
+                                Else
+                                    HtmlFileName = ft & StringDecoder.DecodeString(411404588) & Format(pg, StringDecoder.DecodeString(411404023))
+                                End If
+                                Dim Extension As String = String.Empty
+                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411404292) Then
+                                    Extension = StringDecoder.DecodeString(411404264)
+                                End If
+                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411402892) Then
+                                    Extension = StringDecoder.DecodeString(411404274)
+                                End If
+                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411402902) Then
+                                    Extension = StringDecoder.DecodeString(411404284)
+                                End If
+                                Dim SavePath As String
+                                If Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
+                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
+                                ElseIf Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
+                                Else
+                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
+                                End If
+                                Select Case Me.ComboBox2.SelectedItem
+                                    Case StringDecoder.DecodeString(411404292)
+                                        SaveJpeg(SavePath, b1, CType(Me.TrackBar1, System.Windows.Forms.TrackBar).Value)
+                                    Case StringDecoder.DecodeString(411402902)
+                                        If Me.CheckBox8.Checked Then
+                                            If File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)) = False Then
+                                                MsgBox(StringDecoder.DecodeString(411403858))
+                                                Exit Sub
+                                            Else
+                                                If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411403885)) Then File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403885))
+                                                b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403885), imgFormat)
+                                                Dim proc As New Process()
+                                                proc.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)
+                                                proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                                                proc.StartInfo.Arguments = StringDecoder.DecodeString(411404160) & Path.GetTempPath & StringDecoder.DecodeString(411404208) & SavePath & StringDecoder.DecodeString(411402466)
+                                                proc.Start()
+                                                proc.WaitForExit()
+                                                File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411403885))
+                                            End If
+                                        Else
+                                            b1.Save(SavePath, imgFormat)
+                                        End If
+                                    Case Else
+                                        b1.Save(SavePath, imgFormat)
+                                End Select
+                                _pageIndex += 1
+                            End If
+                            ' RotateFlip has swapped b1's width and height, so the next page needs
+                            ' a fresh bitmap in layout size, with its own Graphics and text hint.
+                            If Me.CheckBox3.Checked Or Me.CheckBox2.Checked Then
+                                b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
+                                gr = Graphics.FromImage(b1)
+                                If Me.CheckBox1.Checked = True Then
+                                    gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
+                                Else
+                                    gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
+                                End If
+                            End If
+                            ' atPageStart stops a start marker at the top of the new page from
+                            ' forcing yet another break.
+                            lineNo = 1
+                            gr.Clear(bgColor)
+                            atPageStart = True
+                            flag = False
+                        End If
+                        dl = String.Empty
+                    End If
+                Loop While charPos <= Len(AppStrings.TextValueZero)
+                ' When the requested page is past the end, no page was shown this run, and
+                ' _currentPage is clamped to the last page.
+                If DrawOnePage = True Then
+                    If _currentPage > rp Then
+                        _currentPage = rp
+                    End If
+                Else
+                    ' The last batch folder carries a planned upper bound, so it is renamed. The
+                    ' name is kept up to and including the range joiner, and the real last page is
+                    ' appended: a range ending in 100 with pg = 73 ends in 73. A folder already
+                    ' holding the target name is deleted with its contents first. Names without
+                    ' the joiner are left as they are.
+                    If Not Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
+                        Dim bn As String = FolderName
+                        idx = InStr(1, bn, StringDecoder.DecodeString(411404256))
+                        If idx > 0 Then
+                            bn = Mid(bn, 1, idx) & Format(pg, StringDecoder.DecodeString(411404023))
+                            If Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
+                                If Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                                    If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn) Then
+                                        Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn, True)
+                                    End If
+                                    Directory.Move(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName, Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn)
+                                    If Preview = False Then _copyFileNames(_copyFileCount) = ft & StringDecoder.DecodeString(411404588) & bn
+                                Else
+                                    If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
+                                        Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn, True)
+                                    End If
+                                    Directory.Move(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName, Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn)
+                                End If
+                            End If
+                        End If
+                    End If
+                    ' Reached only after a full batch.
+                    Beep()
+                End If
+            End If
+Finish:
+            ' The cursor is reset even when DrawOnePage never set it.
+            Me.Cursor = Cursors.Default
+            If Preview = False Then
+                Me.Button2.Enabled = True
+                Me.GroupBox4.Enabled = True
+                Me.GroupBox9.Enabled = True
+                Me.GroupBox7.Enabled = True
+                Me.GroupBox8.Enabled = True
+                Me.GroupBox3.Enabled = True
+                Me.GetEmergencyGroupBox.Enabled = True
+                Me.GroupBox5.Enabled = True
+                Me.GroupBox6.Enabled = True
+                Me.GroupBox13.Enabled = True
+                Me.ProgressBar1.Visible = False
+                Me.CheckBox1.Enabled = True
+                Me.Button1.Text = AppStrings.TextValueTwo
+                Me.Label11.Visible = True
+            End If
+            If Preview = False Then Me.Button3.Enabled = True
+        End If
+    End Sub
+End Class

@@ -1,0 +1,477 @@
+Imports System.IO
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+
+    'Fonctions
+    Public Function GetColorBrush(ByVal cColor As Color) As Brush
+        ' The caller gets a new brush to dispose. On failure, the shared Brushes.Black comes back
+        ' instead.
+        Try
+            Return (New SolidBrush(cColor))
+        Catch
+            Return Brushes.Black
+        End Try
+    End Function
+
+    Private Declare Auto Function SystemParametersInfo Lib "user32" ( _
+ByVal uAction As UInt32, _
+ByVal uParam As UInt32, _
+ByRef lpvParam As UInt32, _
+ByVal fuWinIni As UInt32 _
+) As Boolean
+
+
+    Private Sub HandleBlankEvent(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    'Selection d'une couleurd'arrière plan
+    Private Sub ChooseBackColor(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The picker is seeded with the current colour, so Cancel leaves the background unchanged,
+        ' though the book is still regenerated.
+        Dim objColorPicker As New ColorDialog()
+        objColorPicker.Color = Label10.BackColor
+        objColorPicker.ShowDialog()
+        Label10.BackColor = objColorPicker.Color
+        GenerateEbook(True, True)
+    End Sub
+
+    Private Sub RegenerateOnToggle(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' No regeneration while _isBusy is set. The view restarts at page 1.
+        If _isBusy Then Exit Sub
+        _currentPage = 1
+        GenerateEbook(True, False)
+    End Sub
+
+    Private Sub RegenerateOnCheck(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Same guard and page reset as RegenerateOnToggle.
+        If _isBusy Then Exit Sub
+        _currentPage = 1
+        GenerateEbook(True, False)
+    End Sub
+
+    Private Sub SaveCurrentEntry()
+        If _outputFilePath <> String.Empty Then
+            ' An empty key or a missing row (-1) means nothing is written.
+            Dim iCurrentIndex As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
+            If iCurrentIndex <> -1 Then
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404835)) = theTitle.Text
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404853)) = TextBox1.Text
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404872)) = ComboBox2.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404888)) = CheckBox5.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404908)) = CheckBox4.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404926)) = CheckBox3.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405197)) = CheckBox2.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405213)) = CheckBox1.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405232)) = TextBox3.Text
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405254)) = CType(TrackBar1, TrackBar).Value
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405272)) = CheckBox8.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405290)) = cboEBookFileHandler.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405305)) = ComboBox4.SelectedItem
+                ' Colours are stored as ARGB integers so that Color.FromArgb in LoadSelectedEntry
+                ' restores them exactly, alpha included.
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405064)) = Label9.BackColor.ToArgb
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405080)) = Label10.BackColor.ToArgb
+                ' These three values go to row 0 of the second table, which is shared by every
+                ' entry, so saving any entry overwrites them for all.
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998)) = CheckBox6.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026)) = CheckBox7.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)) = ComboBox7.SelectedItem
+                ' Val reads only the leading number, so "12px" is stored as 12 and text with no
+                ' leading digits is stored as 0.
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405096)) = Val(GetMarginTopTextBox.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405112)) = Val(GetMarginBottomTextBox.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405131)) = Val(GetMarginLeftTextBox.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405148)) = Val(TextBox4.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405166)) = ComboBox3.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404419)) = GetEmergencyModeComboBox.SelectedItem
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' First match wins. With no match, the first item is selected. An empty combo is left
+    ''' unchanged.
+    ''' </summary>
+    Private Sub SelectComboItem(ByVal cboCombo As ComboBox, ByVal strCol As String)
+        Dim i As Integer
+
+        If cboCombo.Items.Count = 0 Then
+            Exit Sub
+        End If
+
+        For i = 0 To cboCombo.Items.Count - 1
+            If cboCombo.Items(i) = strCol Then
+                cboCombo.SelectedIndex = i
+                Exit Sub
+            End If
+        Next
+        cboCombo.SelectedIndex = 0
+    End Sub
+
+    Private Sub LoadSelectedEntry()
+        If Not ComboBox1.SelectedItem Is Nothing Then
+
+            ' Saves made later through SaveCurrentEntry look up their row with this key.
+            _outputFilePath = ComboBox1.SelectedItem
+            Dim iCurrentLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
+            If iCurrentLine <> -1 Then
+                theTitle.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404835))
+                TextBox1.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404853))
+                SelectComboItem(ComboBox2, StringDecoder.DecodeString(411404292))
+                CheckBox5.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404888))
+                CheckBox4.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404908))
+                CheckBox3.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404926))
+                CheckBox2.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405197))
+                CheckBox1.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405213))
+                TextBox3.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405232))
+                CType(TrackBar1, TrackBar).Value = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405254))
+                ' Kept in the same format as UpdateTrackLabel so the label matches the restored
+                ' value.
+                Label12.Text = CType(TrackBar1, TrackBar).Value & StringDecoder.DecodeString(411404038)
+                CheckBox8.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405272))
+                SelectComboItem(cboEBookFileHandler, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405290)))
+                SelectComboItem(ComboBox4, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405305)))
+                Label9.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405064)))
+                Label10.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405080)))
+                ' Derived rather than stored: the trackbar is set to 255 minus the red channel of
+                ' the restored colour, so a red of 55 gives 200 and the result always falls in 0
+                ' to 255.
+                CType(GetForeColorTrackBar, TrackBar).Value = 255 - Label9.BackColor.R
+                CheckBox6.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998))
+                CheckBox7.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026))
+                SelectComboItem(ComboBox7, DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)))
+                GetMarginTopTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405096)))
+                GetMarginBottomTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405112)))
+                GetMarginLeftTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405131)))
+                TextBox4.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405148)))
+                SelectComboItem(ComboBox3, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405166)))
+                SelectComboItem(GetEmergencyModeComboBox, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404419)))
+            End If
+        End If
+    End Sub
+
+    Private Sub BrowseEbookFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim objFileDialog As New OpenFileDialog()
+        objFileDialog.CheckFileExists = True
+        objFileDialog.Filter = StringDecoder.DecodeString(411404046)
+        If TextBox3.Text = String.Empty Then
+            objFileDialog.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Else
+            objFileDialog.InitialDirectory = TextBox3.Text
+        End If
+        objFileDialog.ShowDialog()
+        ' A cancelled dialog leaves FileName empty, so the path and the book stay as they were.
+        If objFileDialog.FileName <> String.Empty Then
+            TextBox3.Text = objFileDialog.FileName
+            GenerateEbook(True, True)
+        End If
+    End Sub
+
+    Private Sub RegenerateIfPending(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Regenerates only once a change has been flagged by MarkPendingChanges.
+        If _hasPendingChanges Then
+            GenerateEbook(True, True)
+        End If
+    End Sub
+
+    Private Sub LaunchAppFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        RunProgram(StringDecoder.DecodeString(411403396) & AppStrings.TextValueFour)
+    End Sub
+
+    Private Sub OnHelpKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' F1 opens help only when the help file exists in the application folder.
+        If e.KeyCode = Keys.F1 AndAlso File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403410)) Then
+            RunProgram(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403410))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Files at this level are copied first, then each subdirectory is recreated and copied
+    ''' recursively with the same overwrite flag.
+    ''' </summary>
+    Private Sub CopyDirectoryTree(ByVal strSource As String, ByVal strDestination As String, ByVal bOverwrite As Boolean)
+        Dim arrFiles() As String = Directory.GetFiles(strSource)
+        If Not Directory.Exists(strDestination) Then
+            Directory.CreateDirectory(strDestination)
+        End If
+        Dim strItem, strName As String
+        For Each strItem In arrFiles
+            ' The file name is the text after the last separator in the full path.
+            strName = strItem.Substring(strItem.LastIndexOf(StringDecoder.DecodeString(411403960)) + 1)
+            File.Copy(strItem, strDestination & StringDecoder.DecodeString(411403960) & strName, bOverwrite)
+            ' The bar advances once per file copied, at every level of recursion.
+            ProgressBar1.Value = ProgressBar1.Value + 1
+            ' DoEvents lets the progress bar repaint and also lets other UI events run, which is
+            ' why the export buttons are disabled while copying.
+            Application.DoEvents()
+        Next
+        For Each strItem In Directory.GetDirectories(strSource)
+            strName = strItem.Substring(strItem.LastIndexOf(StringDecoder.DecodeString(411403960)) + 1)
+            If Not Directory.Exists(strDestination & StringDecoder.DecodeString(411403960) & strName) Then
+                Directory.CreateDirectory(strDestination & StringDecoder.DecodeString(411403960) & strName)
+            End If
+            CopyDirectoryTree(strItem, strDestination & StringDecoder.DecodeString(411403960) & strName, bOverwrite)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Returns the first removable drive that ResolveDrivePath accepts, or an empty string when
+    ''' none does.
+    ''' </summary>
+    Private Function FindRemovableDrive() As String
+        For Each objDrive As DriveInfo In My.Computer.FileSystem.Drives
+            If objDrive.DriveType = DriveType.Removable Then
+                Dim strPath As String = ResolveDrivePath(objDrive.Name)
+                If strPath <> String.Empty Then
+                    Return strPath
+                End If
+            End If
+        Next
+        Return String.Empty
+    End Function
+
+    ''' <summary>
+    ''' Two drive names are always rejected. Any other drive is accepted only when both the file and
+    ''' the folder named in the selected entry's row exist on it.
+    ''' </summary>
+    Private Function ResolveDrivePath(ByVal strDrive As String) As String
+        If strDrive.ToLower = StringDecoder.DecodeString(411403427) Or strDrive.ToLower = StringDecoder.DecodeString(411403437) Then
+            Return String.Empty
+        Else
+            Dim iLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), ComboBox1.SelectedItem)
+            ' With no matching entry, no drive can qualify.
+            If iLine = -1 Then
+                Return String.Empty
+            ElseIf Not File.Exists(strDrive & DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iLine).Item(StringDecoder.DecodeString(411404456))) Then
+                Return String.Empty
+            ElseIf Not Directory.Exists(strDrive & DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iLine).Item(StringDecoder.DecodeString(411404439))) Then
+                Return String.Empty
+            Else
+                Return strDrive & StringDecoder.DecodeString(411403447)
+            End If
+        End If
+    End Function
+
+    Private Sub ExportEbookWithProgress(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim iLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), ComboBox1.SelectedItem)
+        ' Without a matching entry there is nothing to copy, so a beep is the only result.
+        If iLine = -1 Then
+            Beep()
+            Exit Sub
+        End If
+        Me.Cursor = Cursors.WaitCursor
+        Button2.Enabled = False
+        Button1.Enabled = False
+        Button3.Enabled = False
+        Button5.Enabled = False
+        Label11.Visible = False
+        ProgressBar1.Minimum = 0
+        ' The bar's range comes from _pageIndex, not from a count of the files to be copied.
+        ProgressBar1.Maximum = _pageIndex
+        ProgressBar1.Value = 0
+        ProgressBar1.Visible = True
+        Application.DoEvents()
+        ' If either path column is empty, the user picks a folder. Otherwise a removable drive is
+        ' tried first. Or evaluates both sides.
+        If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iLine).Item(StringDecoder.DecodeString(411404439)) = String.Empty Or DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iLine).Item(StringDecoder.DecodeString(411404456)) = String.Empty Then
+            CopyToSelectedFolder()
+        Else
+            CopyToDriveOrDesktop()
+        End If
+        Button2.Enabled = True
+        Button1.Enabled = True
+        Button3.Enabled = True
+        Button5.Enabled = True
+        Label11.Visible = True
+        ProgressBar1.Visible = False
+        Me.Cursor = Cursors.Default
+        Beep()
+    End Sub
+
+    Private Sub CopyToSelectedFolder()
+        Dim objFolderBrowser As New FolderBrowserDialog() With {.RootFolder = Environment.SpecialFolder.MyComputer, .ShowNewFolderButton = False}
+        objFolderBrowser.ShowDialog()
+        Dim strTarget As String = objFolderBrowser.SelectedPath
+        If strTarget <> String.Empty Then
+            ' The folder name is the part of _currentPath after the last separator, cut again
+            ' before the last occurrence of the second marker when that marker is present.
+            Dim iPos As Integer = InStrRev(_currentPath, StringDecoder.DecodeString(411403960))
+            Dim strFolder As String
+            If iPos > 0 Then
+                strFolder = Mid(_currentPath, iPos + 1)
+            Else
+                strFolder = _currentPath
+            End If
+            iPos = InStrRev(strFolder, StringDecoder.DecodeString(411402572))
+            If iPos > 0 Then
+                strFolder = Mid(strFolder, 1, iPos - 1)
+            End If
+            ' A trailing separator is added here so that strTarget & name forms a child path; the
+            ' drive branch inserts the separator itself instead.
+            If Strings.Right(strTarget, 1) <> StringDecoder.DecodeString(411403960) Then
+                strTarget &= StringDecoder.DecodeString(411403960)
+            End If
+            If ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) And Not (ComboBox3.SelectedItem = AppStrings.TextValueOne) Then
+                ' The loop runs from 0 through _copyFileCount inclusive, so _copyFileNames must
+                ' hold _copyFileCount + 1 names.
+                For iPos = 0 To _copyFileCount
+                    ' The source is always a folder on the user's desktop, whatever the target is.
+                    CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), strTarget & _copyFileNames(iPos), True)
+                Next
+                Exit Sub
+            End If
+            CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & strFolder, strTarget & strFolder, True)
+        End If
+    End Sub
+
+    Private Sub CopyToDriveOrDesktop()
+        Dim strTarget As String = FindRemovableDrive()
+        ' With no drive found, Yes switches to the folder chooser. No falls through to the next
+        ' line and ends without copying.
+        If strTarget = String.Empty AndAlso MsgBox(StringDecoder.DecodeString(411403459), MsgBoxStyle.YesNo, StringDecoder.DecodeString(411403292)) = MsgBoxResult.Yes Then
+            CopyToSelectedFolder()
+            Exit Sub
+        End If
+        If strTarget = String.Empty Then Exit Sub
+        Dim iPos As Integer
+        If ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) And Not (ComboBox3.SelectedItem = AppStrings.TextValueOne) Then
+            For iPos = 0 To _copyFileCount
+                CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), strTarget & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), True)
+            Next
+            Exit Sub
+        End If
+        iPos = InStrRev(_currentPath, StringDecoder.DecodeString(411403960))
+        Dim strFolder As String
+        If iPos > 0 Then
+            strFolder = Mid(_currentPath, iPos + 1)
+        Else
+            strFolder = _currentPath
+        End If
+        iPos = InStrRev(strFolder, StringDecoder.DecodeString(411402572))
+        If iPos > 0 Then
+            strFolder = Mid(strFolder, 1, iPos - 1)
+        End If
+        CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & strFolder, strTarget & StringDecoder.DecodeString(411403960) & strFolder, True)
+    End Sub
+
+    Private Sub PopulateEntryList(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ComboBox1.Items.Clear()
+        Dim i As Integer
+        ' Only entries whose column matches the ComboBox6 selection are listed.
+        For i = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
+            If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i).Item(StringDecoder.DecodeString(411404983)) = ComboBox6.SelectedItem Then
+                ComboBox1.Items.Add(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i).Item(StringDecoder.DecodeString(411404967)))
+            End If
+        Next
+        ' Reselects the entry recorded in row 0 of the second table. If the name appears more than
+        ' once, the last match stays selected.
+        For i = 0 To ComboBox1.Items.Count - 1
+            If ComboBox1.Items(i) = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404967)) Then
+                ComboBox1.SelectedIndex = i
+            End If
+        Next
+        ' Falls back to the first entry. With no entries, the list stays empty with nothing
+        ' selected.
+        If ComboBox1.SelectedIndex = -1 AndAlso ComboBox1.Items.Count > 0 Then
+            ComboBox1.SelectedIndex = 0
+        End If
+    End Sub
+
+    Private Sub OnEntryKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        GenerateEbook(True, True)
+    End Sub
+
+    Private Sub OnEntryMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        GenerateEbook(True, True)
+    End Sub
+
+    Private Sub UpdateTrackLabel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Label12.Text = CType(TrackBar1, TrackBar).Value & StringDecoder.DecodeString(411404038)
+    End Sub
+
+    Private Sub DeleteSelectedEntry(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim cLine As Integer
+        For cLine = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
+            ' Matching uses the combo texts, not SelectedItem. UpdateLocalDB runs after each row
+            ' that matches.
+            If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Item(StringDecoder.DecodeString(411404983)) = ComboBox6.Text Then
+                If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Item(StringDecoder.DecodeString(411404967)) = ComboBox1.Text Then
+                    DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Delete()
+                    DataStore.UpdateLocalDB()
+                End If
+            End If
+        Next
+
+        ' Reloads the form from the current selection after deleting.
+        LoadSelectedEntry()
+    End Sub
+
+    Private Sub ClearAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Removes every entry row. Row 0 of the second table is left as it is.
+        DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Clear()
+        DataStore.UpdateLocalDB()
+        LoadSelectedEntry()
+    End Sub
+
+    Public Function ExtractDOC(ByVal strPath As String) As String
+        Dim strText As String
+        Try
+            Dim objWord As Object = CreateObject(StringDecoder.DecodeString(411406020))
+            objWord.Visible = False
+            ' Opened read-only with the twelfth argument False, then saved as a temporary text
+            ' copy with code page 65001 (UTF-8) as its encoding.
+            Dim objDoc As Object = objWord.Documents.Open(strPath, , True, , , , , , , , , False)
+            objDoc.SaveAs(Path.GetTempPath & StringDecoder.DecodeString(411403367), 7, , , , , , , , , , 65001)
+            If _exportFormat = StringDecoder.DecodeString(411403381) Then
+                objWord.Visible = True
+                objDoc.Save()
+            End If
+            objDoc.Close(False)
+            objWord.Quit()
+        Catch ex As Exception
+            Return String.Empty
+        End Try
+        System.GC.Collect()
+
+
+        ' Every call uses the same temporary file name. It is deleted after reading, so a later
+        ' call cannot pick up stale text.
+        If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411403367)) Then
+            strText = ReadTextFile(Path.GetTempPath & StringDecoder.DecodeString(411403367))
+            File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411403367))
+            Return strText
+        Else
+            Return String.Empty
+        End If
+    End Function
+
+    Private Sub OnVisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If btnSendCurrentEbook.Visible Then
+            ' Regenerates only while the send button is visible and nothing is busy, clearing
+            ' TextValueZero and restarting at page 1.
+            If Not _isBusy Then
+                AppStrings.TextValueZero = String.Empty
+                _currentPage = 1
+                GenerateEbook(True, False)
+            End If
+        End If
+    End Sub
+
+
+    Private Sub MarkSettingsEdited(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Sets the flag only; no generation happens here.
+        _autoRegenerate = True
+    End Sub
+
+    Private Sub MarkSettingsClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+        _autoRegenerate = True
+    End Sub
+
+
+    Private Sub MarkPendingChanges(ByVal sender As Object, ByVal e As System.EventArgs)
+        _hasPendingChanges = True
+    End Sub
+
+End Class

@@ -1,0 +1,67 @@
+Public Class frmMain
+    Dim arg As String
+    Private Sub frmMain_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        If My.Application.CommandLineArgs.Count > 0 Then
+            arg = My.Application.CommandLineArgs(0)
+            Try
+                picImage.Image = Image.FromFile(arg)
+                Me.Visible = True
+            Catch ex As Exception
+                ' End stops the program at once.
+                MsgBox("Error opening file " & arg, vbCritical)
+                End
+            End Try
+        End If
+    End Sub
+
+    Private Sub cmdPrev_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrev.Click
+        Try
+            ' InStrRev gives the 1-based position of the last backslash, and Left keeps that
+            ' backslash, so "C:\a\b.jpg" gives 5 and folder "C:\a\". A name with no backslash, or
+            ' no argument at all, makes the button do nothing.
+            Dim spos As Integer = InStrRev(arg, "\")
+            If spos > 0 Then
+                Dim sfolder As String = Microsoft.VisualBasic.Left(arg, spos)
+                Dim files As String() = System.IO.Directory.GetFiles(sfolder)
+                For spos = 0 To files.Length - 1
+                    ' The shown file is found only by an exact match against the paths GetFiles
+                    ' builds from that folder.
+                    If files(spos) = arg Then
+                        If spos = 0 Then
+                            ' Wraps from the first file to the last.
+                            spos = files.Length - 1
+                        Else
+                            spos -= 1
+                        End If
+                        arg = files(spos)
+                        picImage.Image = Image.FromFile(arg)
+                    End If
+                Next
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub cmdNext_Click(sender As System.Object, e As System.EventArgs) Handles cmdNext.Click
+        Try
+            Dim spos As Integer = InStrRev(arg, "\")
+            If spos > 0 Then
+                Dim sfolder As String = Microsoft.VisualBasic.Left(arg, spos)
+                Dim files As String() = System.IO.Directory.GetFiles(sfolder)
+                For spos = 0 To files.Length - 1
+                    If files(spos) = arg Then
+                        If spos = files.Length - 1 Then
+                            ' Wraps from the last file to the first.
+                            spos = 0
+                        Else
+                            spos += 1
+                        End If
+                        arg = files(spos)
+                        picImage.Image = Image.FromFile(arg)
+                    End If
+                Next
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+End Class
