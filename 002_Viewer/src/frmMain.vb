@@ -16,10 +16,10 @@ Public Class frmMain
 
     Private Sub cmdPrev_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrev.Click
         Try
-            ' InStrRev gives the 1-based position of the last backslash, and Left keeps that
-            ' backslash, so "C:\a\b.jpg" gives 5 and folder "C:\a\". A name with no backslash, or
-            ' no argument at all, makes the button do nothing.
-            Dim spos As Integer = InStrRev(arg, "\")
+            ' InStrRev gives the 1-based position of the last directory separator ("\" on Windows,
+            ' "/" here), and Left keeps that separator, so "C:\a\b.jpg" gives 5 and folder "C:\a\".
+            ' A name with no separator, or no argument at all, makes the button do nothing.
+            Dim spos As Integer = InStrRev(arg, IO.Path.DirectorySeparatorChar)
             If spos > 0 Then
                 Dim sfolder As String = Microsoft.VisualBasic.Left(arg, spos)
                 Dim files As String() = System.IO.Directory.GetFiles(sfolder)
@@ -44,7 +44,7 @@ Public Class frmMain
 
     Private Sub cmdNext_Click(sender As System.Object, e As System.EventArgs) Handles cmdNext.Click
         Try
-            Dim spos As Integer = InStrRev(arg, "\")
+            Dim spos As Integer = InStrRev(arg, IO.Path.DirectorySeparatorChar)
             If spos > 0 Then
                 Dim sfolder As String = Microsoft.VisualBasic.Left(arg, spos)
                 Dim files As String() = System.IO.Directory.GetFiles(sfolder)
