@@ -7,12 +7,12 @@ Public Class frmEdit
     End Sub
 
     Private Sub frmEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = Form1.Icon
+        Me.Icon = frmMain.Icon
         ' Length zero places the caret after the first character without selecting anything.
         DocumentTextBox.Select(1, 0)
     End Sub
 
     Private Sub OpenTemplateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenTemplateButton.Click
-        frmHTMLTemplate.ShowDialog()
+        frmFindAndReplace.ShowDialog()
     End Sub
 End Class

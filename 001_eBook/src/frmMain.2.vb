@@ -8,10 +8,6 @@ Partial Public Class frmMain
 
 #Region "EVENTS"
 
-    <DllImport("user32", EntryPoint:="SystemParametersInfo", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Private Shared Function SystemParametersInfo(ByVal uiAction As UInteger, ByVal uiParam As UInteger, ByRef pvParam As UInteger, ByVal fWinIni As UInteger) As Boolean
-    End Function
-
     Private Sub RefreshControlStates()
         Button1.Enabled = True
         GroupBox4.Enabled = True
@@ -19,31 +15,31 @@ Partial Public Class frmMain
         GroupBox7.Enabled = True
         GroupBox8.Enabled = True
         GroupBox3.Enabled = True
-        GetEmergencyGroupBox.Enabled = True
+        EmergencyGroupBox.Enabled = True
         GroupBox5.Enabled = True
         GroupBox6.Enabled = True
         GroupBox13.Enabled = True
         Label5.Visible = False
         Button5.Enabled = True
-        btnGenerateEbook.Cursor = Cursors.Default
+        Button1.Cursor = Cursors.Default
         ' The two format checks are independent. A format matching neither hides the blank-page
         ' control but leaves GroupBox10's visibility as it was.
         If ComboBox2.SelectedItem = StringDecoder.DecodeString(411404292) Then
             GroupBox10.Enabled = True
             GroupBox10.Visible = True
-            nudBlanckPageInsertR.Enabled = False
-            nudBlanckPageInsertR.Visible = False
+            GroupBox12.Enabled = False
+            GroupBox12.Visible = False
         Else
             GroupBox10.Enabled = False
         End If
         If ComboBox2.SelectedItem = StringDecoder.DecodeString(411402902) Then
             GroupBox10.Enabled = False
             GroupBox10.Visible = False
-            nudBlanckPageInsertR.Enabled = True
-            nudBlanckPageInsertR.Visible = True
+            GroupBox12.Enabled = True
+            GroupBox12.Visible = True
         Else
-            nudBlanckPageInsertR.Enabled = False
-            nudBlanckPageInsertR.Visible = False
+            GroupBox12.Enabled = False
+            GroupBox12.Visible = False
         End If
         ' The page is reset before regenerating, because the new layout may have fewer pages.
         _currentPage = 1
@@ -53,8 +49,8 @@ Partial Public Class frmMain
     Private Sub OnValueFieldLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Val returns 0 for blank or non-numeric text, so such input is reset to the default.
         ' Leading digits are kept, as in Val("12abc") = 12.
-        If Val(txtHigthCorrecture.Text) = 0 Then
-            txtHigthCorrecture.Text = StringDecoder.DecodeString(411403114)
+        If Val(TextBox2.Text) = 0 Then
+            TextBox2.Text = StringDecoder.DecodeString(411403114)
         End If
         If _autoRegenerate Then
             GenerateEbook(True, True)
@@ -84,11 +80,11 @@ Partial Public Class frmMain
             End If
             If ComboBox2.SelectedItem = StringDecoder.DecodeString(411402376) Then
                 GroupBox10.Visible = False
-                nudBlanckPageInsertR.Enabled = GroupBox9.Enabled
-                nudBlanckPageInsertR.Visible = True
+                GroupBox12.Enabled = GroupBox9.Enabled
+                GroupBox12.Visible = True
             Else
-                nudBlanckPageInsertR.Enabled = False
-                nudBlanckPageInsertR.Visible = False
+                GroupBox12.Enabled = False
+                GroupBox12.Visible = False
             End If
             GenerateEbook(True, True)
 
@@ -460,7 +456,7 @@ Partial Public Class frmMain
     Private Sub RegenerateOnShow(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Generation runs only when the generate button is shown and nothing is in progress. The
         ' cached text and page are reset so the output starts fresh.
-        If btnGenerateEbook.Visible = True Then
+        If Button1.Visible = True Then
             If Not _isBusy Then
                 AppStrings.TextValueZero = String.Empty
                 _currentPage = 1
@@ -508,7 +504,7 @@ Partial Public Class frmMain
     End Function
 
     Private Sub RegenerateIfVisible(ByVal sender As Object, ByVal e As System.EventArgs)
-        If btnGenerateEbook.Visible AndAlso Not _isBusy Then
+        If Button1.Visible AndAlso Not _isBusy Then
             GenerateEbook(True, True)
         End If
     End Sub

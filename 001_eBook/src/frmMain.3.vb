@@ -49,7 +49,7 @@ Partial Public Class frmMain
                 Me.GroupBox7.Enabled = False
                 Me.GroupBox8.Enabled = False
                 Me.GroupBox3.Enabled = False
-                Me.GetEmergencyGroupBox.Enabled = False
+                Me.EmergencyGroupBox.Enabled = False
                 Me.GroupBox5.Enabled = False
                 Me.GroupBox6.Enabled = False
                 Me.GroupBox13.Enabled = False
@@ -119,10 +119,10 @@ Partial Public Class frmMain
             ' ls is the top offset, rs the left x, ts the space kept on the right and bs the
             ' bottom. Val turns non-numeric text into 0, while CInt on the screen size throws on
             ' it.
-            ls = CInt(Val(Me.GetMarginTopTextBox.Text))
-            rs = CInt(Val(Me.GetMarginLeftTextBox.Text))
+            ls = CInt(Val(Me.MarginTopTextBox.Text))
+            rs = CInt(Val(Me.MarginLeftTextBox.Text))
             ts = CInt(Val(Me.TextBox4.Text))
-            bs = CInt(Val(Me.GetMarginBottomTextBox.Text))
+            bs = CInt(Val(Me.MarginBottomTextBox.Text))
             ' 16-bit RGB565, so colours are reduced to 5-6-5 bits.
             b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
             gr = Graphics.FromImage(b1)
@@ -340,9 +340,9 @@ Partial Public Class frmMain
                             If DrawOnePage = False Or (DrawOnePage = True And _currentPage = rp) Then
                                 ' DoEvents lets the picture repaint mid-loop; other queued UI
                                 ' handlers also run before the next page.
-                                PictureBox1.Visible = False
-                                PictureBox1.Image = b1
-                                PictureBox1.Visible = True
+                                PreviewPictureBox.Visible = False
+                                PreviewPictureBox.Image = b1
+                                PreviewPictureBox.Visible = True
                                 Application.DoEvents()
                                 ' The temp file exists only to show the encoded result. JPEG and
                                 ' PNG are loaded back into the picture box, so compression shows,
@@ -381,7 +381,7 @@ Partial Public Class frmMain
                                 ' A failed load leaves b1 displayed.
                                 If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411404292) Or Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411402902) Then
                                     Try
-                                        PictureBox1.Load(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
+                                        PreviewPictureBox.Load(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
                                     Catch ex As Exception
                                     End Try
                                 End If
@@ -550,7 +550,7 @@ Finish:
                 Me.GroupBox7.Enabled = True
                 Me.GroupBox8.Enabled = True
                 Me.GroupBox3.Enabled = True
-                Me.GetEmergencyGroupBox.Enabled = True
+                Me.EmergencyGroupBox.Enabled = True
                 Me.GroupBox5.Enabled = True
                 Me.GroupBox6.Enabled = True
                 Me.GroupBox13.Enabled = True

@@ -15,14 +15,6 @@ Partial Public Class frmMain
         End Try
     End Function
 
-    Private Declare Auto Function SystemParametersInfo Lib "user32" ( _
-ByVal uAction As UInt32, _
-ByVal uParam As UInt32, _
-ByRef lpvParam As UInt32, _
-ByVal fuWinIni As UInt32 _
-) As Boolean
-
-
     Private Sub HandleBlankEvent(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
@@ -56,7 +48,7 @@ ByVal fuWinIni As UInt32 _
             ' An empty key or a missing row (-1) means nothing is written.
             Dim iCurrentIndex As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
             If iCurrentIndex <> -1 Then
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404835)) = theTitle.Text
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404835)) = TextBox2.Text
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404853)) = TextBox1.Text
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404872)) = ComboBox2.SelectedItem
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404888)) = CheckBox5.Checked
@@ -67,7 +59,7 @@ ByVal fuWinIni As UInt32 _
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405232)) = TextBox3.Text
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405254)) = CType(TrackBar1, TrackBar).Value
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405272)) = CheckBox8.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405290)) = cboEBookFileHandler.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405290)) = ComboBox5.SelectedItem
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405305)) = ComboBox4.SelectedItem
                 ' Colours are stored as ARGB integers so that Color.FromArgb in LoadSelectedEntry
                 ' restores them exactly, alpha included.
@@ -80,12 +72,12 @@ ByVal fuWinIni As UInt32 _
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)) = ComboBox7.SelectedItem
                 ' Val reads only the leading number, so "12px" is stored as 12 and text with no
                 ' leading digits is stored as 0.
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405096)) = Val(GetMarginTopTextBox.Text)
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405112)) = Val(GetMarginBottomTextBox.Text)
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405131)) = Val(GetMarginLeftTextBox.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405096)) = Val(MarginTopTextBox.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405112)) = Val(MarginBottomTextBox.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405131)) = Val(MarginLeftTextBox.Text)
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405148)) = Val(TextBox4.Text)
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405166)) = ComboBox3.SelectedItem
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404419)) = GetEmergencyModeComboBox.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404419)) = EmergencyModeComboBox.SelectedItem
             End If
         End If
     End Sub
@@ -117,7 +109,7 @@ ByVal fuWinIni As UInt32 _
             _outputFilePath = ComboBox1.SelectedItem
             Dim iCurrentLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
             If iCurrentLine <> -1 Then
-                theTitle.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404835))
+                TextBox2.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404835))
                 TextBox1.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404853))
                 SelectComboItem(ComboBox2, StringDecoder.DecodeString(411404292))
                 CheckBox5.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404888))
@@ -131,23 +123,23 @@ ByVal fuWinIni As UInt32 _
                 ' value.
                 Label12.Text = CType(TrackBar1, TrackBar).Value & StringDecoder.DecodeString(411404038)
                 CheckBox8.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405272))
-                SelectComboItem(cboEBookFileHandler, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405290)))
+                SelectComboItem(ComboBox5, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405290)))
                 SelectComboItem(ComboBox4, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405305)))
                 Label9.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405064)))
                 Label10.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405080)))
                 ' Derived rather than stored: the trackbar is set to 255 minus the red channel of
                 ' the restored colour, so a red of 55 gives 200 and the result always falls in 0
                 ' to 255.
-                CType(GetForeColorTrackBar, TrackBar).Value = 255 - Label9.BackColor.R
+                CType(ForeColorTrackBar, TrackBar).Value = 255 - Label9.BackColor.R
                 CheckBox6.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998))
                 CheckBox7.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026))
                 SelectComboItem(ComboBox7, DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)))
-                GetMarginTopTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405096)))
-                GetMarginBottomTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405112)))
-                GetMarginLeftTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405131)))
+                MarginTopTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405096)))
+                MarginBottomTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405112)))
+                MarginLeftTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405131)))
                 TextBox4.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405148)))
                 SelectComboItem(ComboBox3, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405166)))
-                SelectComboItem(GetEmergencyModeComboBox, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404419)))
+                SelectComboItem(EmergencyModeComboBox, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404419)))
             End If
         End If
     End Sub
@@ -448,7 +440,7 @@ ByVal fuWinIni As UInt32 _
     End Function
 
     Private Sub OnVisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If btnSendCurrentEbook.Visible Then
+        If Button3.Visible Then
             ' Regenerates only while the send button is visible and nothing is busy, clearing
             ' TextValueZero and restarting at page 1.
             If Not _isBusy Then

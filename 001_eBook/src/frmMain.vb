@@ -383,31 +383,31 @@ Partial Public Class frmMain
 
         ComboBox7.SelectedIndex = 0
 
-        GetEmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411404524))
-        GetEmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402912))
-        GetEmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402924))
+        EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411404524))
+        EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402912))
+        EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402924))
 
         Dim A As Integer
         ' Should_Add becomes True when the row's value is already in ComboBox6, so each value is
         ' added only once, in the order it first appears.
-        For i = 0 To DataStore.Data.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
+        For i = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
             Dim Should_Add As Boolean = False
             For A = 0 To ComboBox6.Items.Count - 1
-                If DataStore.Data.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)) = ComboBox6.Items(A) Then
+                If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)) = ComboBox6.Items(A) Then
                     Should_Add = True
                     Exit For
                 End If
             Next
             If Not Should_Add Then
                 ' We add the item
-                ComboBox6.Items.Add(DataStore.Data.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)))
+                ComboBox6.Items.Add(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)))
             End If
         Next
 
         For i = 0 To ComboBox6.Items.Count - 1
             ' This reads Rows(0) of the second table, so that table must hold at least one row.
             ' Without Exit For the last match wins, but the loop above leaves at most one.
-            If ComboBox6.Items(i) = DataStore.Data.Tables(StringDecoder.DecodeString(411404952)).Rows(0)(StringDecoder.DecodeString(411404983)) Then
+            If ComboBox6.Items(i) = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0)(StringDecoder.DecodeString(411404983)) Then
                 ComboBox6.SelectedIndex = i
             End If
         Next
