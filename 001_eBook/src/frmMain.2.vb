@@ -46,7 +46,7 @@ Partial Public Class frmMain
         GenerateEbook(True, False)
     End Sub
 
-    Private Sub OnValueFieldLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnValueFieldLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.Leave
         ' Val returns 0 for blank or non-numeric text, so such input is reset to the default.
         ' Leading digits are kept, as in Val("12abc") = 12.
         If Val(TextBox2.Text) = 0 Then
@@ -57,7 +57,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnSecondValueLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSecondValueLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
         If Val(TextBox1.Text) = 0 Then
             TextBox1.Text = StringDecoder.DecodeString(411403124)
         End If
@@ -66,7 +66,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnFormatChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFormatChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
         ' The guard stops a format change made during generation from starting a second
         ' GenerateEbook call.
         If Not _isBusy Then
@@ -503,7 +503,7 @@ Partial Public Class frmMain
         Return Nothing
     End Function
 
-    Private Sub RegenerateIfVisible(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateIfVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged, EmergencyModeComboBox.SelectedIndexChanged
         If Button1.Visible AndAlso Not _isBusy Then
             GenerateEbook(True, True)
         End If

@@ -19,7 +19,7 @@ Partial Public Class frmMain
     End Sub
 
     'Selection d'une couleurd'arrière plan
-    Private Sub ChooseBackColor(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ChooseBackColor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
         ' The picker is seeded with the current colour, so Cancel leaves the background unchanged,
         ' though the book is still regenerated.
         Dim objColorPicker As New ColorDialog()
@@ -29,14 +29,14 @@ Partial Public Class frmMain
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub RegenerateOnToggle(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateOnToggle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged, CheckBox4.CheckedChanged, CheckBox5.CheckedChanged
         ' No regeneration while _isBusy is set. The view restarts at page 1.
         If _isBusy Then Exit Sub
         _currentPage = 1
         GenerateEbook(True, False)
     End Sub
 
-    Private Sub RegenerateOnCheck(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateOnCheck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged, CheckBox7.CheckedChanged, CheckBox8.CheckedChanged
         ' Same guard and page reset as RegenerateOnToggle.
         If _isBusy Then Exit Sub
         _currentPage = 1
@@ -111,7 +111,7 @@ Partial Public Class frmMain
             If iCurrentLine <> -1 Then
                 TextBox2.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404835))
                 TextBox1.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404853))
-                SelectComboItem(ComboBox2, StringDecoder.DecodeString(411404292))
+                SelectComboItem(ComboBox2, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404872)))
                 CheckBox5.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404888))
                 CheckBox4.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404908))
                 CheckBox3.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404926))
@@ -144,7 +144,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub BrowseEbookFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BrowseEbookFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim objFileDialog As New OpenFileDialog()
         objFileDialog.CheckFileExists = True
         objFileDialog.Filter = StringDecoder.DecodeString(411404046)
@@ -161,14 +161,14 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RegenerateIfPending(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateIfPending(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarginTopTextBox.Leave, MarginBottomTextBox.Leave, MarginLeftTextBox.Leave, TextBox4.Leave
         ' Regenerates only once a change has been flagged by MarkPendingChanges.
         If _hasPendingChanges Then
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub LaunchAppFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LaunchAppFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.Click
         RunProgram(StringDecoder.DecodeString(411403396) & AppStrings.TextValueFour)
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub ExportEbookWithProgress(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExportEbookWithProgress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim iLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), ComboBox1.SelectedItem)
         ' Without a matching entry there is nothing to copy, so a beep is the only result.
         If iLine = -1 Then
@@ -348,7 +348,7 @@ Partial Public Class frmMain
         CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & strFolder, strTarget & StringDecoder.DecodeString(411403960) & strFolder, True)
     End Sub
 
-    Private Sub PopulateEntryList(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PopulateEntryList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
         ComboBox1.Items.Clear()
         Dim i As Integer
         ' Only entries whose column matches the ComboBox6 selection are listed.
@@ -371,19 +371,19 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnEntryKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnEntryKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TrackBar1.KeyDown
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub OnEntryMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnEntryMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrackBar1.MouseUp
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub UpdateTrackLabel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateTrackLabel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
         Label12.Text = CType(TrackBar1, TrackBar).Value & StringDecoder.DecodeString(411404038)
     End Sub
 
-    Private Sub DeleteSelectedEntry(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteSelectedEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         Dim cLine As Integer
         For cLine = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
             ' Matching uses the combo texts, not SelectedItem. UpdateLocalDB runs after each row
@@ -400,7 +400,7 @@ Partial Public Class frmMain
         LoadSelectedEntry()
     End Sub
 
-    Private Sub ClearAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         ' Removes every entry row. Row 0 of the second table is left as it is.
         DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Clear()
         DataStore.UpdateLocalDB()
@@ -439,7 +439,7 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub OnVisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnVisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox7.SelectedIndexChanged
         If Button3.Visible Then
             ' Regenerates only while the send button is visible and nothing is busy, clearing
             ' TextValueZero and restarting at page 1.
@@ -452,7 +452,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub MarkSettingsEdited(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MarkSettingsEdited(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox2.TextChanged
         ' Sets the flag only; no generation happens here.
         _autoRegenerate = True
     End Sub
@@ -462,7 +462,30 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub MarkPendingChanges(ByVal sender As Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Opens the document's text in frmEdit, which copies it back on closing, then draws the
+    ''' current page again.
+    ''' </summary>
+    Private Sub EditDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        frmEdit.DocumentTextBox.Text = AppStrings.TextValueZero
+        frmEdit.ShowDialog()
+        GenerateEbook(True, True)
+    End Sub
+
+    ''' <summary>
+    ''' The hand cursors on the preview turn its page: back one, not below the first, or on one,
+    ''' where GenerateEbook clamps a page past the end.
+    ''' </summary>
+    Private Sub TurnPreviewPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpPictureBox.Click, DownPictureBox.Click
+        If sender Is UpPictureBox Then
+            _currentPage = Math.Max(1, _currentPage - 1)
+        Else
+            _currentPage += 1
+        End If
+        GenerateEbook(True, True)
+    End Sub
+
+    Private Sub MarkPendingChanges(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarginTopTextBox.TextChanged, MarginBottomTextBox.TextChanged, MarginLeftTextBox.TextChanged, TextBox4.TextChanged
         _hasPendingChanges = True
     End Sub
 

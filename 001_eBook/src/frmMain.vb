@@ -419,7 +419,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Private Sub RegenerateOnDragDrop(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateOnDragDrop(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' The current entry is saved before another is loaded so its edits are not lost. _isBusy
         ' keeps the change handlers fired during loading from each regenerating, leaving one
         ' GenerateEbook call at the end.
@@ -429,7 +429,7 @@ Partial Public Class frmMain
         GenerateEbook(True, False)
         _isBusy = False
     End Sub
-    Private Sub HandleResize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleResize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize, Button1.Click
         ' While the wait cursor shows, a resize only records that regeneration is owed instead of
         ' running GenerateEbook again.
         If Me.Cursor = Cursors.WaitCursor Then
@@ -441,24 +441,28 @@ Partial Public Class frmMain
         ' Page numbering restarts because the layout has been regenerated.
         _currentPage = 1
     End Sub
-    Private Sub RegenerateOnTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateOnTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
         ' Skipped while _isBusy, so bulk control updates do not regenerate once per control.
         If Not _isBusy Then
             GenerateEbook(True, True)
         End If
     End Sub
-    Private Sub RegenerateOnValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateOnValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ForeColorTrackBar.ValueChanged
+        ' The text colour is the grey whose red, green and blue are 255 minus the value, the
+        ' inverse of what LoadSelectedEntry sets the bar to.
+        Dim grey As Integer = 255 - CType(ForeColorTrackBar, TrackBar).Value
+        Label9.BackColor = Color.FromArgb(grey, grey, grey)
         If Not _isBusy Then
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub RegenerateOnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RegenerateOnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged, ComboBox5.SelectedIndexChanged
         If Not _isBusy Then
             GenerateEbook(True, True)
         End If
     End Sub
-    Private Sub OnFirstOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFirstOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         ' CheckBox3 and CheckBox2 are mutually exclusive. _isSyncingOptions stops the handler of
         ' the box being unchecked here from regenerating a second time. It is cleared only after
         ' GenerateEbook returns.
@@ -473,7 +477,7 @@ Partial Public Class frmMain
             _isSyncingOptions = False
         End If
     End Sub
-    Private Sub OnSecondOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSecondOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         If Not _isSyncingOptions AndAlso Not _isBusy Then
             If CheckBox2.Checked Then
                 _isSyncingOptions = True
@@ -487,7 +491,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region " Open File "
-    Private Sub BrowseForInputFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BrowseForInputFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim dlgOpen As New OpenFileDialog
         dlgOpen.CheckFileExists = True
 
