@@ -34,11 +34,15 @@ Public Class frmMain
                             spos -= 1
                         End If
                         arg = files(spos)
+                        ' The replaced image is disposed, so its file is not kept open.
+                        Dim shown As Image = picImage.Image
                         picImage.Image = Image.FromFile(arg)
+                        If shown IsNot Nothing Then shown.Dispose()
                     End If
                 Next
             End If
         Catch ex As Exception
+            MsgBox("Error opening file " & arg, vbCritical)
         End Try
     End Sub
 
@@ -57,11 +61,14 @@ Public Class frmMain
                             spos += 1
                         End If
                         arg = files(spos)
+                        Dim shown As Image = picImage.Image
                         picImage.Image = Image.FromFile(arg)
+                        If shown IsNot Nothing Then shown.Dispose()
                     End If
                 Next
             End If
         Catch ex As Exception
+            MsgBox("Error opening file " & arg, vbCritical)
         End Try
     End Sub
 End Class
