@@ -37,8 +37,9 @@ Public Class frmFindAndReplace
         Dim i As Integer
         ' This local hides the class-level intCount, so every click starts counting from zero.
         Dim intCount As Integer
-        ' InStr is 1-based and returns 0 when nothing more is found, which ends the loop. For
-        ' example, "ab" in "abab" gives 1, 3, then 0, a count of 2.
+        ' InStr is 1-based and returns 0 when nothing more is found, which ends the loop. The next
+        ' search starts after the text found, as Replace does, so overlapping hits count once. For
+        ' example, "ab" in "abab" gives 1, 3, then 0, a count of 2, and "aa" in "aaa" a count of 1.
         Do
             If MatchCaseCheckBox.Checked = True Then
                 i = InStr(i + 1, frmEdit.DocumentTextBox.Text, FindWhatTextBox.Text, CompareMethod.Binary)
@@ -46,7 +47,10 @@ Public Class frmFindAndReplace
                 ' Both strings are lowercased so the binary comparison ignores case.
                 i = InStr(i + 1, frmEdit.DocumentTextBox.Text.ToLower, FindWhatTextBox.Text.ToLower, CompareMethod.Binary)
             End If
-            If i > 0 Then intCount = intCount + 1
+            If i > 0 Then
+                intCount = intCount + 1
+                i = i + Len(FindWhatTextBox.Text) - 1
+            End If
         Loop Until i = 0
 
         If MatchCaseCheckBox.Checked = True Then

@@ -124,6 +124,7 @@ Partial Public Class frmMain
         ' This blocks the UI thread until the tool exits. The exit code is never read, so success
         ' is judged only by which output files exist.
         MyProcess.WaitForExit()
+        MyProcess.Dispose()
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Path.GetTempPath & StringDecoder.DecodeString(411402436), FileIO.SearchOption.SearchTopLevelOnly, StringDecoder.DecodeString(411402245))
             Dim flLines() As String = File.ReadAllLines(foundFile)
@@ -132,8 +133,8 @@ Partial Public Class frmMain
                 If nPos > 0 Then
                     Dim nPos2 As Integer = InStr(nPos + 7, flLines(nCounter), StringDecoder.DecodeString(411402466))
                     ' The value starts 7 characters after the first marker and ends at the next
-                    ' delimiter. If no delimiter follows, nPos2 is 0, the length is negative and
-                    ' Mid throws an ArgumentException.
+                    ' delimiter. A line with no delimiter after the marker is skipped.
+                    If nPos2 = 0 Then Continue For
                     Dim A_sOEBPS As String = Mid(flLines(nCounter), nPos + 7, nPos2 - nPos - 7)
                     For nCounter2 As Integer = 0 To UBound(flLines)
                         nPos2 = InStr(flLines(nCounter2).ToLower, StringDecoder.DecodeString(411402271) & A_sOEBPS.ToLower & StringDecoder.DecodeString(411402466))
@@ -236,11 +237,12 @@ Partial Public Class frmMain
                     ' The second search starts at nPos, so the second marker only counts when it
                     ' appears at or after the first one.
                     nPos = InStr(nPos, flLines(nCounter).ToLower, StringDecoder.DecodeString(411402709))
+                    ' A_sOEBPSFOlder2 is declared outside the loop, so it is cleared here: a line
+                    ' without the second marker or the end delimiter after it names no path.
+                    A_sOEBPSFOlder2 = Nothing
                     If nPos > 0 Then
                         Dim nPos4 As Integer = InStr(nPos, flLines(nCounter), StringDecoder.DecodeString(411402723))
-                        ' A_sOEBPSFOlder2 is declared outside the loop. When the second marker is
-                        ' missing on a line, the path found on an earlier line is used again.
-                        A_sOEBPSFOlder2 = Mid(flLines(nCounter), nPos + 7, nPos4 - nPos - 7)
+                        If nPos4 > 0 Then A_sOEBPSFOlder2 = Mid(flLines(nCounter), nPos + 7, nPos4 - nPos - 7)
                     End If
                     ' Before any path has been found, A_sOEBPSFOlder2 is Nothing. The
                     ' concatenation then names the folder itself, which File.Exists rejects.
@@ -359,13 +361,14 @@ Partial Public Class frmMain
     Private Sub HandleFileDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Try
             Dim itmFiles() As String
-            ' Only the first of several dropped files is opened. Any exception during opening is
-            ' swallowed, so a failed drop shows nothing.
+            ' Only the first of several dropped files is opened. An exception during opening is
+            ' shown in a message box.
             itmFiles = CType(e.Data.GetData(DataFormats.FileDrop, True), String())
             OpenDocument(itmFiles(0))
             Me.Focus()
             Application.DoEvents()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -450,6 +453,7 @@ Partial Public Class frmMain
                 End If
             End If
         End If
+        myFamily.Dispose()
         Return A_FontStyle
     End Function
 

@@ -264,13 +264,14 @@ Partial Public Class frmMain
                                 dl = dl & StringDecoder.DecodeString(411404588)
                             End If
                         End If
-                        If gr.MeasureString(dl & Mid(AppStrings.TextValueZero, charPos, 1), textFont).Width > CInt(ScreenX - rs - ts) Then
+                        If Len(dl) > 0 AndAlso gr.MeasureString(dl & Mid(AppStrings.TextValueZero, charPos, 1), textFont).Width > CInt(ScreenX - rs - ts) Then
                             ' When the line would overflow, it breaks at the last joiner in dl.
                             ' With dl 13 characters long and its last joiner at position 10,
                             ' charPos moves back 3 so those characters are read again on the next
                             ' line, and dl keeps its first 9. With no joiner in dl the line breaks
                             ' mid-word, and the character just measured, not yet consumed, starts
-                            ' the next line.
+                            ' the next line. A character too wide for an empty line stands on it
+                            ' alone, so every line takes at least one character.
                             spacePos = InStrRev(dl, StringDecoder.DecodeString(411404588))
                             If spacePos > 0 Then
                                 charPos = charPos - (Len(dl) - spacePos)
@@ -332,7 +333,9 @@ Partial Public Class frmMain
                             ' The number is drawn before rotation, so it ends up in the rotated
                             ' corner.
                             If Me.CheckBox4.Checked = True Then
-                                gr.DrawString(rp.ToString, New System.Drawing.Font(StringDecoder.DecodeString(411404302), 7, Style), bh, ScreenX - System.Windows.Forms.TextRenderer.MeasureText(rp.ToString, New System.Drawing.Font(StringDecoder.DecodeString(411404302), 7, Style)).Width + 5, -1)
+                                Using numberFont As New System.Drawing.Font(StringDecoder.DecodeString(411404302), 7, Style)
+                                    gr.DrawString(rp.ToString, numberFont, bh, ScreenX - System.Windows.Forms.TextRenderer.MeasureText(rp.ToString, numberFont).Width + 5, -1)
+                                End Using
                             End If
                             If Me.CheckBox3.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate90FlipNone)
                             If Me.CheckBox2.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate270FlipNone)
@@ -357,7 +360,7 @@ Partial Public Class frmMain
                                         If Me.CheckBox8.Checked Then
                                             If File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)) = False Then
                                                 MsgBox(StringDecoder.DecodeString(411403858))
-                                                Exit Sub
+                                                GoTo Finish
                                             Else
                                                 If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411403885)) Then File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403885))
                                                 b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403885), imgFormat)
@@ -485,6 +488,7 @@ Partial Public Class frmMain
                             ' RotateFlip has swapped b1's width and height, so the next page needs
                             ' a fresh bitmap in layout size, with its own Graphics and text hint.
                             If Me.CheckBox3.Checked Or Me.CheckBox2.Checked Then
+                                gr.Dispose()
                                 b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
                                 gr = Graphics.FromImage(b1)
                                 If Me.CheckBox1.Checked = True Then
@@ -514,13 +518,13 @@ Partial Public Class frmMain
                     ' name is kept up to and including the range joiner, and the real last page is
                     ' appended: a range ending in 100 with pg = 73 ends in 73. A folder already
                     ' holding the target name is deleted with its contents first. Names without
-                    ' the joiner are left as they are.
+                    ' the joiner, or already ending in the real last page, are left as they are.
                     If Not Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
                         Dim bn As String = FolderName
                         idx = InStr(1, bn, StringDecoder.DecodeString(411404256))
                         If idx > 0 Then
                             bn = Mid(bn, 1, idx) & Format(pg, StringDecoder.DecodeString(411404023))
-                            If Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
+                            If bn <> FolderName AndAlso Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
                                 If Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
                                     If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn) Then
                                         Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn, True)
@@ -541,6 +545,7 @@ Partial Public Class frmMain
                 End If
             End If
 Finish:
+            textFont.Dispose()
             ' The cursor is reset even when DrawOnePage never set it.
             Me.Cursor = Cursors.Default
             If Preview = False Then

@@ -193,8 +193,9 @@ Partial Public Class frmMain
             ' The file name is the text after the last separator in the full path.
             strName = strItem.Substring(strItem.LastIndexOf(StringDecoder.DecodeString(411403960)) + 1)
             File.Copy(strItem, strDestination & StringDecoder.DecodeString(411403960) & strName, bOverwrite)
-            ' The bar advances once per file copied, at every level of recursion.
-            ProgressBar1.Value = ProgressBar1.Value + 1
+            ' The bar advances once per file copied, at every level of recursion, and stays full
+            ' when there are more files than its maximum.
+            ProgressBar1.Value = Math.Min(ProgressBar1.Value + 1, ProgressBar1.Maximum)
             ' DoEvents lets the progress bar repaint and also lets other UI events run, which is
             ' why the export buttons are disabled while copying.
             Application.DoEvents()
@@ -409,8 +410,9 @@ Partial Public Class frmMain
 
     Public Function ExtractDOC(ByVal strPath As String) As String
         Dim strText As String
+        Dim objWord As Object = Nothing
         Try
-            Dim objWord As Object = CreateObject(StringDecoder.DecodeString(411406020))
+            objWord = CreateObject(StringDecoder.DecodeString(411406020))
             objWord.Visible = False
             ' Opened read-only with the twelfth argument False, then saved as a temporary text
             ' copy with code page 65001 (UTF-8) as its encoding.
@@ -423,6 +425,8 @@ Partial Public Class frmMain
             objDoc.Close(False)
             objWord.Quit()
         Catch ex As Exception
+            ' A word processor that started is closed again, with no changes saved.
+            If objWord IsNot Nothing Then objWord.Quit(False)
             Return String.Empty
         End Try
         System.GC.Collect()

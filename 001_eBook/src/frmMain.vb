@@ -163,9 +163,10 @@ Partial Public Class frmMain
         Else
             regKEY.Close()
             regSubKey = reg.OpenSubKey(StringDecoder.DecodeString(411406043))
-            If Not regSubKey.GetValue(String.Empty) Is Nothing Then
+            If regSubKey IsNot Nothing AndAlso Not regSubKey.GetValue(String.Empty) Is Nothing Then
                 _exportFormat = CStr(regSubKey.GetValue(String.Empty))
             End If
+            If regSubKey IsNot Nothing Then regSubKey.Close()
             Return True
         End If
     End Function
