@@ -37,7 +37,7 @@ Public Class frmMain
                         ' The replaced image is disposed, so its file is not kept open.
                         Dim shown As Image = picImage.Image
                         picImage.Image = Image.FromFile(arg)
-                        If shown IsNot Nothing Then shown.Dispose()
+                        shown.Dispose()
                     End If
                 Next
             End If
@@ -63,7 +63,7 @@ Public Class frmMain
                         arg = files(spos)
                         Dim shown As Image = picImage.Image
                         picImage.Image = Image.FromFile(arg)
-                        If shown IsNot Nothing Then shown.Dispose()
+                        shown.Dispose()
                     End If
                 Next
             End If
