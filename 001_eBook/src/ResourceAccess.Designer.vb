@@ -17,7 +17,7 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Returns the cached ResourceManager instance used by this class.
     '''</summary>
-    Friend ReadOnly Property GetResourceManager() As Global.System.Resources.ResourceManager
+    Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
         Get
             If Object.ReferenceEquals(resourceMan, Nothing) Then
                 Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("eBook.Resources", GetType(ResourceAccess).Assembly)
@@ -42,9 +42,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap01() As System.Drawing.Bitmap
+    Friend ReadOnly Property Biblia_with_Author() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("Biblia_with_Author", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("Biblia_with_Author", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -52,9 +52,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap02() As System.Drawing.Bitmap
+    Friend ReadOnly Property ebUnknown() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("ebUnknown", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("ebUnknown", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -62,9 +62,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap03() As System.Drawing.Bitmap
+    Friend ReadOnly Property frmButtons() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("frmButtons", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("frmButtons", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -72,9 +72,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap04() As System.Drawing.Bitmap
+    Friend ReadOnly Property frmButtonsAdv() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("frmButtonsAdv", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("frmButtonsAdv", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -82,9 +82,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap05() As System.Drawing.Bitmap
+    Friend ReadOnly Property frmButtonsFoot() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("frmButtonsFoot", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("frmButtonsFoot", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -92,9 +92,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap06() As System.Drawing.Bitmap
+    Friend ReadOnly Property frmButtonsSave() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("frmButtonsSave", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("frmButtonsSave", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -102,9 +102,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap07() As System.Drawing.Bitmap
+    Friend ReadOnly Property smlBook() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("smlBook", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("smlBook", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -112,9 +112,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap08() As System.Drawing.Bitmap
+    Friend ReadOnly Property smlComm() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("smlComm", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("smlComm", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -122,9 +122,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap09() As System.Drawing.Bitmap
+    Friend ReadOnly Property smlJata() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("smlJata", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("smlJata", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -132,9 +132,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap10() As System.Drawing.Bitmap
+    Friend ReadOnly Property smlLib() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("smlLib", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("smlLib", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -142,9 +142,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap11() As System.Drawing.Bitmap
+    Friend ReadOnly Property smlPali() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("smlPali", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("smlPali", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -152,9 +152,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap12() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtAbbrevAll() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtAbbrevAll", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtAbbrevAll", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -162,9 +162,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap13() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtAuthor() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtAuthor", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtAuthor", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -172,9 +172,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap14() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtC() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtC", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtC", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -182,9 +182,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap15() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtCP() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtCP", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtCP", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -192,9 +192,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap16() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtF() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtF", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtF", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -202,9 +202,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap17() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtG() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtG", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtG", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -212,9 +212,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap18() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtHead() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtHead", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtHead", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -222,9 +222,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap19() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtLib() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtLib", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtLib", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -232,9 +232,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap20() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtMatchCase() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtMatchCase", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtMatchCase", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -242,9 +242,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap21() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtNextPage() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtNextPage", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtNextPage", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -252,9 +252,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap22() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtPage() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtPage", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtPage", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -262,9 +262,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap23() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtPageSettings() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtPageSettings", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtPageSettings", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -272,9 +272,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap24() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtPaliAbbrevs() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtPaliAbbrevs", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtPaliAbbrevs", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -282,9 +282,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap25() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtPaliWord() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtPaliWord", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtPaliWord", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property
@@ -292,9 +292,9 @@ Friend Module ResourceAccess
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property GetBitmap26() As System.Drawing.Bitmap
+    Friend ReadOnly Property txtPrevPage() As System.Drawing.Bitmap
         Get
-            Dim obj As Object = GetResourceManager.GetObject("txtPrevPage", resourceCulture)
+            Dim obj As Object = ResourceManager.GetObject("txtPrevPage", resourceCulture)
             Return CType(obj,System.Drawing.Bitmap)
         End Get
     End Property

@@ -6,7 +6,7 @@ Option Explicit On
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
 Friend Module SettingsModule
     
-    Friend ReadOnly Property GetSettings() As My.MySettings
+    Friend ReadOnly Property Settings() As My.MySettings
         Get
             Return My.MySettings.Default
         End Get

@@ -183,7 +183,7 @@ Partial Class frmMain
         'DownPictureBox
         '
         Me.DownPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.DownPictureBox.Image = ResourceAccess.GetBitmap04()
+        Me.DownPictureBox.Image = ResourceAccess.frmButtonsAdv
         resources.ApplyResources(Me.DownPictureBox, StringDecoder.DecodeString(411403552))
         Me.DownPictureBox.Name = StringDecoder.DecodeString(411403552)
         Me.DownPictureBox.TabStop = False
@@ -192,7 +192,7 @@ Partial Class frmMain
         '
         Me.UpPictureBox.BackColor = System.Drawing.Color.Transparent
         Me.UpPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.UpPictureBox.Image = ResourceAccess.GetBitmap26()
+        Me.UpPictureBox.Image = ResourceAccess.txtPrevPage
         resources.ApplyResources(Me.UpPictureBox, StringDecoder.DecodeString(411403566))
         Me.UpPictureBox.Name = StringDecoder.DecodeString(411403566)
         Me.UpPictureBox.TabStop = False
@@ -213,7 +213,7 @@ Partial Class frmMain
         '
         'BigWatchPictureBox
         '
-        Me.BigWatchPictureBox.Image = ResourceAccess.GetBitmap23()
+        Me.BigWatchPictureBox.Image = ResourceAccess.txtPageSettings
         resources.ApplyResources(Me.BigWatchPictureBox, StringDecoder.DecodeString(411403612))
         Me.BigWatchPictureBox.Name = StringDecoder.DecodeString(411403612)
         Me.BigWatchPictureBox.TabStop = False
@@ -273,14 +273,14 @@ Partial Class frmMain
         '
         'BlackPictureBox
         '
-        Me.BlackPictureBox.Image = ResourceAccess.GetBitmap01()
+        Me.BlackPictureBox.Image = ResourceAccess.Biblia_with_Author
         resources.ApplyResources(Me.BlackPictureBox, StringDecoder.DecodeString(411408910))
         Me.BlackPictureBox.Name = StringDecoder.DecodeString(411408910)
         Me.BlackPictureBox.TabStop = False
         '
         'HeaderPictureBox
         '
-        Me.HeaderPictureBox.Image = ResourceAccess.GetBitmap25()
+        Me.HeaderPictureBox.Image = ResourceAccess.txtPaliWord
         resources.ApplyResources(Me.HeaderPictureBox, StringDecoder.DecodeString(411408925))
         Me.HeaderPictureBox.Name = StringDecoder.DecodeString(411408925)
         Me.HeaderPictureBox.TabStop = False
@@ -421,7 +421,7 @@ Partial Class frmMain
         'FooterPictureBox
         '
         Me.FooterPictureBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.FooterPictureBox.Image = ResourceAccess.GetBitmap03()
+        Me.FooterPictureBox.Image = ResourceAccess.frmButtons
         resources.ApplyResources(Me.FooterPictureBox, StringDecoder.DecodeString(411408520))
         Me.FooterPictureBox.Name = StringDecoder.DecodeString(411408520)
         Me.FooterPictureBox.TabStop = False
@@ -745,7 +745,7 @@ Partial Class frmMain
         'ButtonDownPressedPictureBox
         '
         Me.ButtonDownPressedPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ButtonDownPressedPictureBox.Image = ResourceAccess.GetBitmap06()
+        Me.ButtonDownPressedPictureBox.Image = ResourceAccess.frmButtonsSave
         resources.ApplyResources(Me.ButtonDownPressedPictureBox, StringDecoder.DecodeString(411410389))
         Me.ButtonDownPressedPictureBox.Name = StringDecoder.DecodeString(411410389)
         Me.ButtonDownPressedPictureBox.TabStop = False
@@ -753,7 +753,7 @@ Partial Class frmMain
         'ButtonDownPictureBox
         '
         Me.ButtonDownPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ButtonDownPictureBox.Image = ResourceAccess.GetBitmap12()
+        Me.ButtonDownPictureBox.Image = ResourceAccess.txtAbbrevAll
         resources.ApplyResources(Me.ButtonDownPictureBox, StringDecoder.DecodeString(411410416))
         Me.ButtonDownPictureBox.Name = StringDecoder.DecodeString(411410416)
         Me.ButtonDownPictureBox.TabStop = False
@@ -761,7 +761,7 @@ Partial Class frmMain
         'ButtonUpPressedPictureBox
         '
         Me.ButtonUpPressedPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ButtonUpPressedPictureBox.Image = ResourceAccess.GetBitmap11()
+        Me.ButtonUpPressedPictureBox.Image = ResourceAccess.smlPali
         resources.ApplyResources(Me.ButtonUpPressedPictureBox, StringDecoder.DecodeString(411410180))
         Me.ButtonUpPressedPictureBox.Name = StringDecoder.DecodeString(411410180)
         Me.ButtonUpPressedPictureBox.TabStop = False
@@ -769,14 +769,14 @@ Partial Class frmMain
         'ButtonUpPictureBox
         '
         Me.ButtonUpPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ButtonUpPictureBox.Image = ResourceAccess.GetBitmap09()
+        Me.ButtonUpPictureBox.Image = ResourceAccess.smlJata
         resources.ApplyResources(Me.ButtonUpPictureBox, StringDecoder.DecodeString(411410205))
         Me.ButtonUpPictureBox.Name = StringDecoder.DecodeString(411410205)
         Me.ButtonUpPictureBox.TabStop = False
         '
         'PictureBox3
         '
-        Me.PictureBox3.Image = ResourceAccess.GetBitmap02()
+        Me.PictureBox3.Image = ResourceAccess.ebUnknown
         resources.ApplyResources(Me.PictureBox3, StringDecoder.DecodeString(411410223))
         Me.PictureBox3.Name = StringDecoder.DecodeString(411410223)
         Me.PictureBox3.TabStop = False
