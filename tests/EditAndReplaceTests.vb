@@ -61,7 +61,7 @@ Public Class EditAndReplaceTests
                                End Sub
         timer.Start()
         Dim main As New frmMain
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.Button5, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.cmdEditDocument, {EventArgs.Empty})
         timer.Dispose()
         Assert.Equal("first text", seen)
         Assert.Equal("edited text", AppStrings.TextValueZero)
@@ -71,6 +71,6 @@ Public Class EditAndReplaceTests
     Public Sub MovingTheForeColorBarSetsTheGreyOfTheText()
         Dim main As New frmMain
         main.ForeColorTrackBar.Value = 55
-        Assert.Equal(Color.FromArgb(200, 200, 200).ToArgb(), main.Label9.BackColor.ToArgb())
+        Assert.Equal(Color.FromArgb(200, 200, 200).ToArgb(), main.lblForeColor.BackColor.ToArgb())
     End Sub
 End Class

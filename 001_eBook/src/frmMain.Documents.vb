@@ -9,82 +9,82 @@ Partial Public Class frmMain
 #Region "EVENTS"
 
     Private Sub RefreshControlStates()
-        Button1.Enabled = True
-        GroupBox4.Enabled = True
-        GroupBox9.Enabled = True
-        GroupBox7.Enabled = True
-        GroupBox8.Enabled = True
-        GroupBox3.Enabled = True
+        cmdConvert.Enabled = True
+        GroupImage.Enabled = True
+        groupBackground.Enabled = True
+        GroupFont.Enabled = True
+        groupColors.Enabled = True
+        GroupPage.Enabled = True
         EmergencyGroupBox.Enabled = True
-        GroupBox5.Enabled = True
-        GroupBox6.Enabled = True
-        GroupBox13.Enabled = True
-        Label5.Visible = False
-        Button5.Enabled = True
-        Button1.Cursor = Cursors.Default
+        GroupReturns.Enabled = True
+        GroupOrientation.Enabled = True
+        groupMargins.Enabled = True
+        lblLoading.Visible = False
+        cmdEditDocument.Enabled = True
+        cmdConvert.Cursor = Cursors.Default
         ' The two format checks are independent. A format matching neither hides the blank-page
-        ' control but leaves GroupBox10's visibility as it was.
-        If ComboBox2.SelectedItem = StringDecoder.DecodeString(411404292) Then
-            GroupBox10.Enabled = True
-            GroupBox10.Visible = True
-            GroupBox12.Enabled = False
-            GroupBox12.Visible = False
+        ' control but leaves groupJPEG's visibility as it was.
+        If cboImageType.SelectedItem = StringDecoder.DecodeString(411404292) Then
+            groupJPEG.Enabled = True
+            groupJPEG.Visible = True
+            groupPNG.Enabled = False
+            groupPNG.Visible = False
         Else
-            GroupBox10.Enabled = False
+            groupJPEG.Enabled = False
         End If
-        If ComboBox2.SelectedItem = StringDecoder.DecodeString(411402902) Then
-            GroupBox10.Enabled = False
-            GroupBox10.Visible = False
-            GroupBox12.Enabled = True
-            GroupBox12.Visible = True
+        If cboImageType.SelectedItem = StringDecoder.DecodeString(411402902) Then
+            groupJPEG.Enabled = False
+            groupJPEG.Visible = False
+            groupPNG.Enabled = True
+            groupPNG.Visible = True
         Else
-            GroupBox12.Enabled = False
-            GroupBox12.Visible = False
+            groupPNG.Enabled = False
+            groupPNG.Visible = False
         End If
         ' The page is reset before regenerating, because the new layout may have fewer pages.
         _currentPage = 1
         GenerateEbook(True, False)
     End Sub
 
-    Private Sub OnValueFieldLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.Leave
+    Private Sub OnValueFieldLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenWidth.Leave
         ' Val returns 0 for blank or non-numeric text, so such input is reset to the default.
         ' Leading digits are kept, as in Val("12abc") = 12.
-        If Val(TextBox2.Text) = 0 Then
-            TextBox2.Text = StringDecoder.DecodeString(411403114)
+        If Val(txtScreenWidth.Text) = 0 Then
+            txtScreenWidth.Text = StringDecoder.DecodeString(411403114)
         End If
         If _autoRegenerate Then
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub OnSecondValueLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
-        If Val(TextBox1.Text) = 0 Then
-            TextBox1.Text = StringDecoder.DecodeString(411403124)
+    Private Sub OnSecondValueLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenHeight.Leave
+        If Val(txtScreenHeight.Text) = 0 Then
+            txtScreenHeight.Text = StringDecoder.DecodeString(411403124)
         End If
         If _autoRegenerate Then
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub OnFormatChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
+    Private Sub OnFormatChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboImageType.SelectedIndexChanged
         ' The guard stops a format change made during generation from starting a second
         ' GenerateEbook call.
         If Not _isBusy Then
-            If ComboBox2.SelectedItem = StringDecoder.DecodeString(411403134) Then
-                ' GroupBox10 follows GroupBox9's enabled state, so its options stay locked while
+            If cboImageType.SelectedItem = StringDecoder.DecodeString(411403134) Then
+                ' groupJPEG follows groupBackground's enabled state, so its options stay locked while
                 ' the main panel is locked.
-                GroupBox10.Enabled = GroupBox9.Enabled
-                GroupBox10.Visible = True
+                groupJPEG.Enabled = groupBackground.Enabled
+                groupJPEG.Visible = True
             Else
-                GroupBox10.Enabled = False
+                groupJPEG.Enabled = False
             End If
-            If ComboBox2.SelectedItem = StringDecoder.DecodeString(411402376) Then
-                GroupBox10.Visible = False
-                GroupBox12.Enabled = GroupBox9.Enabled
-                GroupBox12.Visible = True
+            If cboImageType.SelectedItem = StringDecoder.DecodeString(411402376) Then
+                groupJPEG.Visible = False
+                groupPNG.Enabled = groupBackground.Enabled
+                groupPNG.Visible = True
             Else
-                GroupBox12.Enabled = False
-                GroupBox12.Visible = False
+                groupPNG.Enabled = False
+                groupPNG.Visible = False
             End If
             GenerateEbook(True, True)
 
@@ -460,7 +460,7 @@ Partial Public Class frmMain
     Private Sub RegenerateOnShow(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Generation runs only when the generate button is shown and nothing is in progress. The
         ' cached text and page are reset so the output starts fresh.
-        If Button1.Visible = True Then
+        If cmdConvert.Visible = True Then
             If Not _isBusy Then
                 AppStrings.TextValueZero = String.Empty
                 _currentPage = 1
@@ -507,8 +507,8 @@ Partial Public Class frmMain
         Return Nothing
     End Function
 
-    Private Sub RegenerateIfVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged, EmergencyModeComboBox.SelectedIndexChanged
-        If Button1.Visible AndAlso Not _isBusy Then
+    Private Sub RegenerateIfVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPagesPerFolder.SelectedIndexChanged, EmergencyModeComboBox.SelectedIndexChanged
+        If cmdConvert.Visible AndAlso Not _isBusy Then
             GenerateEbook(True, True)
         End If
     End Sub

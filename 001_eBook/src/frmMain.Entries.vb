@@ -19,24 +19,24 @@ Partial Public Class frmMain
     End Sub
 
     'Selection d'une couleurd'arrière plan
-    Private Sub ChooseBackColor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
+    Private Sub ChooseBackColor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBackColor.Click
         ' The picker is seeded with the current colour, so Cancel leaves the background unchanged,
         ' though the book is still regenerated.
         Dim objColorPicker As New ColorDialog()
-        objColorPicker.Color = Label10.BackColor
+        objColorPicker.Color = lblBackColor.BackColor
         objColorPicker.ShowDialog()
-        Label10.BackColor = objColorPicker.Color
+        lblBackColor.BackColor = objColorPicker.Color
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub RegenerateOnToggle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged, CheckBox4.CheckedChanged, CheckBox5.CheckedChanged
+    Private Sub RegenerateOnToggle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAntialias.CheckedChanged, chkPageNumbers.CheckedChanged, chkInverse.CheckedChanged
         ' No regeneration while _isBusy is set. The view restarts at page 1.
         If _isBusy Then Exit Sub
         _currentPage = 1
         GenerateEbook(True, False)
     End Sub
 
-    Private Sub RegenerateOnCheck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged, CheckBox7.CheckedChanged, CheckBox8.CheckedChanged
+    Private Sub RegenerateOnCheck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIgnoreEnters.CheckedChanged, chkRightToLeft.CheckedChanged, chkCompressPNG.CheckedChanged
         ' Same guard and page reset as RegenerateOnToggle.
         If _isBusy Then Exit Sub
         _currentPage = 1
@@ -48,35 +48,35 @@ Partial Public Class frmMain
             ' An empty key or a missing row (-1) means nothing is written.
             Dim iCurrentIndex As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
             If iCurrentIndex <> -1 Then
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404835)) = TextBox2.Text
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404853)) = TextBox1.Text
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404872)) = ComboBox2.SelectedItem
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404888)) = CheckBox5.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404908)) = CheckBox4.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404926)) = CheckBox3.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405197)) = CheckBox2.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405213)) = CheckBox1.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405232)) = TextBox3.Text
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405254)) = CType(TrackBar1, TrackBar).Value
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405272)) = CheckBox8.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405290)) = ComboBox5.SelectedItem
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405305)) = ComboBox4.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404835)) = txtScreenWidth.Text
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404853)) = txtScreenHeight.Text
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404872)) = cboImageType.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404888)) = chkInverse.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404908)) = chkPageNumbers.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404926)) = chkRotate90.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405197)) = chkRotate270.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405213)) = chkAntialias.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405232)) = txtBackgroundImage.Text
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405254)) = CType(trackJPEGQuality, TrackBar).Value
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405272)) = chkCompressPNG.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405290)) = cboFont.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405305)) = cboFontSize.SelectedItem
                 ' Colours are stored as ARGB integers so that Color.FromArgb in LoadSelectedEntry
                 ' restores them exactly, alpha included.
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405064)) = Label9.BackColor.ToArgb
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405080)) = Label10.BackColor.ToArgb
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405064)) = lblForeColor.BackColor.ToArgb
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405080)) = lblBackColor.BackColor.ToArgb
                 ' These three values go to row 0 of the second table, which is shared by every
                 ' entry, so saving any entry overwrites them for all.
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998)) = CheckBox6.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026)) = CheckBox7.Checked
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)) = ComboBox7.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998)) = chkIgnoreEnters.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026)) = chkRightToLeft.Checked
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)) = cboEncoding.SelectedItem
                 ' Val reads only the leading number, so "12px" is stored as 12 and text with no
                 ' leading digits is stored as 0.
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405096)) = Val(MarginTopTextBox.Text)
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405112)) = Val(MarginBottomTextBox.Text)
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405131)) = Val(MarginLeftTextBox.Text)
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405148)) = Val(TextBox4.Text)
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405166)) = ComboBox3.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405148)) = Val(MarginRightTextBox.Text)
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405166)) = cboPagesPerFolder.SelectedItem
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404419)) = EmergencyModeComboBox.SelectedItem
             End If
         End If
@@ -103,72 +103,72 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LoadSelectedEntry()
-        If Not ComboBox1.SelectedItem Is Nothing Then
+        If Not cboMP3Player.SelectedItem Is Nothing Then
 
             ' Saves made later through SaveCurrentEntry look up their row with this key.
-            _outputFilePath = ComboBox1.SelectedItem
+            _outputFilePath = cboMP3Player.SelectedItem
             Dim iCurrentLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
             If iCurrentLine <> -1 Then
-                TextBox2.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404835))
-                TextBox1.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404853))
-                SelectComboItem(ComboBox2, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404872)))
-                CheckBox5.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404888))
-                CheckBox4.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404908))
-                CheckBox3.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404926))
-                CheckBox2.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405197))
-                CheckBox1.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405213))
-                TextBox3.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405232))
-                CType(TrackBar1, TrackBar).Value = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405254))
+                txtScreenWidth.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404835))
+                txtScreenHeight.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404853))
+                SelectComboItem(cboImageType, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404872)))
+                chkInverse.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404888))
+                chkPageNumbers.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404908))
+                chkRotate90.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404926))
+                chkRotate270.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405197))
+                chkAntialias.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405213))
+                txtBackgroundImage.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405232))
+                CType(trackJPEGQuality, TrackBar).Value = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405254))
                 ' Kept in the same format as UpdateTrackLabel so the label matches the restored
                 ' value.
-                Label12.Text = CType(TrackBar1, TrackBar).Value & StringDecoder.DecodeString(411404038)
-                CheckBox8.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405272))
-                SelectComboItem(ComboBox5, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405290)))
-                SelectComboItem(ComboBox4, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405305)))
-                Label9.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405064)))
-                Label10.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405080)))
+                lblJPEGQuality.Text = CType(trackJPEGQuality, TrackBar).Value & StringDecoder.DecodeString(411404038)
+                chkCompressPNG.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405272))
+                SelectComboItem(cboFont, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405290)))
+                SelectComboItem(cboFontSize, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405305)))
+                lblForeColor.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405064)))
+                lblBackColor.BackColor = System.Drawing.Color.FromArgb(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405080)))
                 ' Derived rather than stored: the trackbar is set to 255 minus the red channel of
                 ' the restored colour, so a red of 55 gives 200 and the result always falls in 0
                 ' to 255.
-                CType(ForeColorTrackBar, TrackBar).Value = 255 - Label9.BackColor.R
-                CheckBox6.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998))
-                CheckBox7.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026))
-                SelectComboItem(ComboBox7, DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)))
+                CType(ForeColorTrackBar, TrackBar).Value = 255 - lblForeColor.BackColor.R
+                chkIgnoreEnters.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998))
+                chkRightToLeft.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026))
+                SelectComboItem(cboEncoding, DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)))
                 MarginTopTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405096)))
                 MarginBottomTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405112)))
                 MarginLeftTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405131)))
-                TextBox4.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405148)))
-                SelectComboItem(ComboBox3, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405166)))
+                MarginRightTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405148)))
+                SelectComboItem(cboPagesPerFolder, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405166)))
                 SelectComboItem(EmergencyModeComboBox, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404419)))
             End If
         End If
     End Sub
 
-    Private Sub BrowseEbookFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub BrowseEbookFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowseBackground.Click
         Dim objFileDialog As New OpenFileDialog()
         objFileDialog.CheckFileExists = True
         objFileDialog.Filter = StringDecoder.DecodeString(411404046)
-        If TextBox3.Text = String.Empty Then
+        If txtBackgroundImage.Text = String.Empty Then
             objFileDialog.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory
         Else
-            objFileDialog.InitialDirectory = TextBox3.Text
+            objFileDialog.InitialDirectory = txtBackgroundImage.Text
         End If
         objFileDialog.ShowDialog()
         ' A cancelled dialog leaves FileName empty, so the path and the book stay as they were.
         If objFileDialog.FileName <> String.Empty Then
-            TextBox3.Text = objFileDialog.FileName
+            txtBackgroundImage.Text = objFileDialog.FileName
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub RegenerateIfPending(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarginTopTextBox.Leave, MarginBottomTextBox.Leave, MarginLeftTextBox.Leave, TextBox4.Leave
+    Private Sub RegenerateIfPending(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarginTopTextBox.Leave, MarginBottomTextBox.Leave, MarginLeftTextBox.Leave, MarginRightTextBox.Leave
         ' Regenerates only once a change has been flagged by MarkPendingChanges.
         If _hasPendingChanges Then
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub LaunchAppFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.Click
+    Private Sub LaunchAppFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblURL.Click
         RunProgram(StringDecoder.DecodeString(411403396) & AppStrings.TextValueFour)
     End Sub
 
@@ -195,7 +195,7 @@ Partial Public Class frmMain
             File.Copy(strItem, strDestination & StringDecoder.DecodeString(411403960) & strName, bOverwrite)
             ' The bar advances once per file copied, at every level of recursion, and stays full
             ' when there are more files than its maximum.
-            ProgressBar1.Value = Math.Min(ProgressBar1.Value + 1, ProgressBar1.Maximum)
+            ProgressBar.Value = Math.Min(ProgressBar.Value + 1, ProgressBar.Maximum)
             ' DoEvents lets the progress bar repaint and also lets other UI events run, which is
             ' why the export buttons are disabled while copying.
             Application.DoEvents()
@@ -233,7 +233,7 @@ Partial Public Class frmMain
         If strDrive.ToLower = StringDecoder.DecodeString(411403427) Or strDrive.ToLower = StringDecoder.DecodeString(411403437) Then
             Return String.Empty
         Else
-            Dim iLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), ComboBox1.SelectedItem)
+            Dim iLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), cboMP3Player.SelectedItem)
             ' With no matching entry, no drive can qualify.
             If iLine = -1 Then
                 Return String.Empty
@@ -247,24 +247,24 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub ExportEbookWithProgress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim iLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), ComboBox1.SelectedItem)
+    Private Sub ExportEbookWithProgress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyToPlayer.Click
+        Dim iLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), cboMP3Player.SelectedItem)
         ' Without a matching entry there is nothing to copy, so a beep is the only result.
         If iLine = -1 Then
             Beep()
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        Button2.Enabled = False
-        Button1.Enabled = False
-        Button3.Enabled = False
-        Button5.Enabled = False
-        Label11.Visible = False
-        ProgressBar1.Minimum = 0
+        cmdOpen.Enabled = False
+        cmdConvert.Enabled = False
+        cmdCopyToPlayer.Enabled = False
+        cmdEditDocument.Enabled = False
+        lblURL.Visible = False
+        ProgressBar.Minimum = 0
         ' The bar's range comes from _pageIndex, not from a count of the files to be copied.
-        ProgressBar1.Maximum = _pageIndex
-        ProgressBar1.Value = 0
-        ProgressBar1.Visible = True
+        ProgressBar.Maximum = _pageIndex
+        ProgressBar.Value = 0
+        ProgressBar.Visible = True
         Application.DoEvents()
         ' If either path column is empty, the user picks a folder. Otherwise a removable drive is
         ' tried first. Or evaluates both sides.
@@ -273,12 +273,12 @@ Partial Public Class frmMain
         Else
             CopyToDriveOrDesktop()
         End If
-        Button2.Enabled = True
-        Button1.Enabled = True
-        Button3.Enabled = True
-        Button5.Enabled = True
-        Label11.Visible = True
-        ProgressBar1.Visible = False
+        cmdOpen.Enabled = True
+        cmdConvert.Enabled = True
+        cmdCopyToPlayer.Enabled = True
+        cmdEditDocument.Enabled = True
+        lblURL.Visible = True
+        ProgressBar.Visible = False
         Me.Cursor = Cursors.Default
         Beep()
     End Sub
@@ -306,7 +306,7 @@ Partial Public Class frmMain
             If Strings.Right(strTarget, 1) <> StringDecoder.DecodeString(411403960) Then
                 strTarget &= StringDecoder.DecodeString(411403960)
             End If
-            If ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) And Not (ComboBox3.SelectedItem = AppStrings.TextValueOne) Then
+            If cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Not (cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne) Then
                 ' The loop runs from 0 through _copyFileCount inclusive, so _copyFileNames must
                 ' hold _copyFileCount + 1 names.
                 For iPos = 0 To _copyFileCount
@@ -329,7 +329,7 @@ Partial Public Class frmMain
         End If
         If strTarget = String.Empty Then Exit Sub
         Dim iPos As Integer
-        If ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) And Not (ComboBox3.SelectedItem = AppStrings.TextValueOne) Then
+        If cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Not (cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne) Then
             For iPos = 0 To _copyFileCount
                 CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), strTarget & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), True)
             Next
@@ -349,48 +349,48 @@ Partial Public Class frmMain
         CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & strFolder, strTarget & StringDecoder.DecodeString(411403960) & strFolder, True)
     End Sub
 
-    Private Sub PopulateEntryList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
-        ComboBox1.Items.Clear()
+    Private Sub PopulateEntryList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboMP3Maker.SelectedIndexChanged
+        cboMP3Player.Items.Clear()
         Dim i As Integer
-        ' Only entries whose column matches the ComboBox6 selection are listed.
+        ' Only entries whose column matches the cboMP3Maker selection are listed.
         For i = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
-            If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i).Item(StringDecoder.DecodeString(411404983)) = ComboBox6.SelectedItem Then
-                ComboBox1.Items.Add(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i).Item(StringDecoder.DecodeString(411404967)))
+            If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i).Item(StringDecoder.DecodeString(411404983)) = cboMP3Maker.SelectedItem Then
+                cboMP3Player.Items.Add(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i).Item(StringDecoder.DecodeString(411404967)))
             End If
         Next
         ' Reselects the entry recorded in row 0 of the second table. If the name appears more than
         ' once, the last match stays selected.
-        For i = 0 To ComboBox1.Items.Count - 1
-            If ComboBox1.Items(i) = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404967)) Then
-                ComboBox1.SelectedIndex = i
+        For i = 0 To cboMP3Player.Items.Count - 1
+            If cboMP3Player.Items(i) = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404967)) Then
+                cboMP3Player.SelectedIndex = i
             End If
         Next
         ' Falls back to the first entry. With no entries, the list stays empty with nothing
         ' selected.
-        If ComboBox1.SelectedIndex = -1 AndAlso ComboBox1.Items.Count > 0 Then
-            ComboBox1.SelectedIndex = 0
+        If cboMP3Player.SelectedIndex = -1 AndAlso cboMP3Player.Items.Count > 0 Then
+            cboMP3Player.SelectedIndex = 0
         End If
     End Sub
 
-    Private Sub OnEntryKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TrackBar1.KeyDown
+    Private Sub OnEntryKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles trackJPEGQuality.KeyDown
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub OnEntryMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrackBar1.MouseUp
+    Private Sub OnEntryMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trackJPEGQuality.MouseUp
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub UpdateTrackLabel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
-        Label12.Text = CType(TrackBar1, TrackBar).Value & StringDecoder.DecodeString(411404038)
+    Private Sub UpdateTrackLabel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trackJPEGQuality.ValueChanged
+        lblJPEGQuality.Text = CType(trackJPEGQuality, TrackBar).Value & StringDecoder.DecodeString(411404038)
     End Sub
 
-    Private Sub DeleteSelectedEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub DeleteSelectedEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetTemplateToolStripMenuItem.Click
         Dim cLine As Integer
         For cLine = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
             ' Matching uses the combo texts, not SelectedItem. UpdateLocalDB runs after each row
             ' that matches.
-            If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Item(StringDecoder.DecodeString(411404983)) = ComboBox6.Text Then
-                If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Item(StringDecoder.DecodeString(411404967)) = ComboBox1.Text Then
+            If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Item(StringDecoder.DecodeString(411404983)) = cboMP3Maker.Text Then
+                If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Item(StringDecoder.DecodeString(411404967)) = cboMP3Player.Text Then
                     DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(cLine).Delete()
                     DataStore.UpdateLocalDB()
                 End If
@@ -401,7 +401,7 @@ Partial Public Class frmMain
         LoadSelectedEntry()
     End Sub
 
-    Private Sub ClearAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub ClearAllEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetAllTemplatesToolStripMenuItem.Click
         ' Removes every entry row. Row 0 of the second table is left as it is.
         DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Clear()
         DataStore.UpdateLocalDB()
@@ -443,8 +443,8 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub OnVisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox7.SelectedIndexChanged
-        If Button3.Visible Then
+    Private Sub OnVisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboEncoding.SelectedIndexChanged
+        If cmdCopyToPlayer.Visible Then
             ' Regenerates only while the send button is visible and nothing is busy, clearing
             ' TextValueZero and restarting at page 1.
             If Not _isBusy Then
@@ -456,7 +456,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub MarkSettingsEdited(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox2.TextChanged
+    Private Sub MarkSettingsEdited(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenHeight.TextChanged, txtScreenWidth.TextChanged
         ' Sets the flag only; no generation happens here.
         _autoRegenerate = True
     End Sub
@@ -470,7 +470,7 @@ Partial Public Class frmMain
     ''' Opens the document's text in frmEdit, which copies it back on closing, then draws the
     ''' current page again.
     ''' </summary>
-    Private Sub EditDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub EditDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEditDocument.Click
         frmEdit.DocumentTextBox.Text = AppStrings.TextValueZero
         frmEdit.ShowDialog()
         GenerateEbook(True, True)
@@ -489,7 +489,7 @@ Partial Public Class frmMain
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub MarkPendingChanges(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarginTopTextBox.TextChanged, MarginBottomTextBox.TextChanged, MarginLeftTextBox.TextChanged, TextBox4.TextChanged
+    Private Sub MarkPendingChanges(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarginTopTextBox.TextChanged, MarginBottomTextBox.TextChanged, MarginLeftTextBox.TextChanged, MarginRightTextBox.TextChanged
         _hasPendingChanges = True
     End Sub
 

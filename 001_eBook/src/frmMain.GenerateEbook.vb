@@ -43,18 +43,18 @@ Partial Public Class frmMain
             If DrawOnePage = False Then Me.Cursor = Cursors.WaitCursor
             ' Disabled for the batch and re-enabled at Finish.
             If Preview = False Then
-                Me.Button2.Enabled = False
-                Me.GroupBox4.Enabled = False
-                Me.GroupBox9.Enabled = False
-                Me.GroupBox7.Enabled = False
-                Me.GroupBox8.Enabled = False
-                Me.GroupBox3.Enabled = False
+                Me.cmdOpen.Enabled = False
+                Me.GroupImage.Enabled = False
+                Me.groupBackground.Enabled = False
+                Me.GroupFont.Enabled = False
+                Me.groupColors.Enabled = False
+                Me.GroupPage.Enabled = False
                 Me.EmergencyGroupBox.Enabled = False
-                Me.GroupBox5.Enabled = False
-                Me.GroupBox6.Enabled = False
-                Me.GroupBox13.Enabled = False
-                Me.CheckBox1.Enabled = False
-                Me.Label11.Visible = False
+                Me.GroupReturns.Enabled = False
+                Me.GroupOrientation.Enabled = False
+                Me.groupMargins.Enabled = False
+                Me.chkAntialias.Enabled = False
+                Me.lblURL.Visible = False
             End If
             ' Starting the count at -1 makes the first increment store at index 0.
             If Preview = False Then
@@ -63,10 +63,10 @@ Partial Public Class frmMain
                 _pageIndex = 0
             End If
             If Preview = False Then
-                Me.Button1.Text = StringDecoder.DecodeString(411403948)
-                Me.ProgressBar1.Visible = True
+                Me.cmdConvert.Text = StringDecoder.DecodeString(411403948)
+                Me.ProgressBar.Visible = True
             End If
-            If _needsFileReload = True Then Me.ComboBox3.SelectedIndex = Me.ComboBox3.Items.Count - 1
+            If _needsFileReload = True Then Me.cboPagesPerFolder.SelectedIndex = Me.cboPagesPerFolder.Items.Count - 1
             ' ft becomes the part after the last separator string. sp takes what follows the last
             ' second delimiter and picks the reader below, and ft keeps only what precedes it.
             idx = InStrRev(_currentPath, StringDecoder.DecodeString(411403960))
@@ -80,35 +80,35 @@ Partial Public Class frmMain
                 sp = Mid(ft, idx + 1)
                 ft = Mid(ft, 1, idx - 1)
             End If
-            ' No parent folder is made when the ComboBox1 choice puts batch folders beside it
+            ' No parent folder is made when the cboMP3Player choice puts batch folders beside it
             ' rather than inside it.
-            If Preview = False AndAlso (Not Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Or (Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) And Me.ComboBox3.SelectedItem = AppStrings.TextValueOne)) Then
+            If Preview = False AndAlso (Not Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Or (Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne)) Then
                 If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft) = False Then
                     Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft)
                 End If
             End If
             ' The bitmap is always saved at the same pixel size; only the layout turns. With
-            ' TextBox1 = 600 and TextBox2 = 800, an unrotated page is 800 wide by 600 high. A
+            ' txtScreenHeight = 600 and txtScreenWidth = 800, an unrotated page is 800 wide by 600 high. A
             ' rotated page is laid out 600 by 800, and RotateFlip then turns it back to 800 by
             ' 600.
-            If Me.CheckBox3.Checked = True Or Me.CheckBox2.Checked = True Then
-                ScreenX = CInt(Me.TextBox1.Text)
-                ScreenY = CInt(Me.TextBox2.Text)
+            If Me.chkRotate90.Checked = True Or Me.chkRotate270.Checked = True Then
+                ScreenX = CInt(Me.txtScreenHeight.Text)
+                ScreenY = CInt(Me.txtScreenWidth.Text)
             Else
-                ScreenX = CInt(Me.TextBox2.Text)
-                ScreenY = CInt(Me.TextBox1.Text)
+                ScreenX = CInt(Me.txtScreenWidth.Text)
+                ScreenY = CInt(Me.txtScreenHeight.Text)
             End If
-            If Me.CheckBox5.Checked = False Then
-                bgColor = Me.Label10.BackColor
-                bh = GetColorBrush(Me.Label9.BackColor)
+            If Me.chkInverse.Checked = False Then
+                bgColor = Me.lblBackColor.BackColor
+                bh = GetColorBrush(Me.lblForeColor.BackColor)
             Else
-                bgColor = Me.Label9.BackColor
-                bh = GetColorBrush(Me.Label10.BackColor)
+                bgColor = Me.lblForeColor.BackColor
+                bh = GetColorBrush(Me.lblBackColor.BackColor)
             End If
             Dim b1 As Bitmap
             Dim gr As Graphics
             Dim vh As Integer
-            Select Case Me.ComboBox2.SelectedItem
+            Select Case Me.cboImageType.SelectedItem
                 Case StringDecoder.DecodeString(411404292)
                     imgFormat = ImageFormat.Jpeg
                 Case StringDecoder.DecodeString(411402892)
@@ -121,23 +121,23 @@ Partial Public Class frmMain
             ' it.
             ls = CInt(Val(Me.MarginTopTextBox.Text))
             rs = CInt(Val(Me.MarginLeftTextBox.Text))
-            ts = CInt(Val(Me.TextBox4.Text))
+            ts = CInt(Val(Me.MarginRightTextBox.Text))
             bs = CInt(Val(Me.MarginBottomTextBox.Text))
             ' 16-bit RGB565, so colours are reduced to 5-6-5 bits.
             b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
             gr = Graphics.FromImage(b1)
-            If Me.CheckBox1.Checked = True Then
+            If Me.chkAntialias.Checked = True Then
                 gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
             Else
                 gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
             End If
             Dim Style As FontStyle
-            If Me.ComboBox5.SelectedIndex = -1 Or Me.ComboBox5.Items.Count = 0 Then
+            If Me.cboFont.SelectedIndex = -1 Or Me.cboFont.Items.Count = 0 Then
                 Style = PickFontStyle(StringDecoder.DecodeString(411404302))
-                textFont = New System.Drawing.Font(StringDecoder.DecodeString(411404302), CSng(Me.ComboBox4.SelectedItem), Style)
+                textFont = New System.Drawing.Font(StringDecoder.DecodeString(411404302), CSng(Me.cboFontSize.SelectedItem), Style)
             Else
-                Style = PickFontStyle(Me.ComboBox5.SelectedItem.ToString)
-                textFont = New System.Drawing.Font(Me.ComboBox5.SelectedItem.ToString, CSng(Me.ComboBox4.SelectedItem), Style)
+                Style = PickFontStyle(Me.cboFont.SelectedItem.ToString)
+                textFont = New System.Drawing.Font(Me.cboFont.SelectedItem.ToString, CSng(Me.cboFontSize.SelectedItem), Style)
             End If
             vh = CInt(gr.MeasureString(StringDecoder.DecodeString(411403992), textFont).Height)
             ' Example: ScreenY 800, margins 8 and 8, line height 20 gives (800 - 16) / 20 = 39.2,
@@ -187,12 +187,12 @@ Partial Public Class frmMain
             If AppStrings.TextValueZero <> String.Empty Then
                 ot = AppStrings.TextValueZero.ToUpper
                 ' The value is set from charPos - 1, so it never passes this maximum.
-                Me.ProgressBar1.Maximum = AppStrings.TextValueZero.Length
+                Me.ProgressBar.Maximum = AppStrings.TextValueZero.Length
                 ' This path shape must match the ones built at rollover and in the final rename,
                 ' or those steps look for a folder that does not exist.
-                If Preview = False AndAlso Not Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
-                    FolderName = StringDecoder.DecodeString(411404011) & Format(CInt(Me.ComboBox3.SelectedItem), StringDecoder.DecodeString(411404023))
-                    If Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                If Preview = False AndAlso Not Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
+                    FolderName = StringDecoder.DecodeString(411404011) & Format(CInt(Me.cboPagesPerFolder.SelectedItem), StringDecoder.DecodeString(411404023))
+                    If Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
                         If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName) = False Then
                             Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
                         End If
@@ -247,17 +247,17 @@ Partial Public Class frmMain
                     ' flushes dl and closes the page.
                     If flag = False Then
                         ' charPos > 1 keeps charPos - 1 a valid start for Mid, which throws on a
-                        ' start below 1. With CheckBox6 checked, a doubled character, or one after
+                        ' start below 1. With chkIgnoreEnters checked, a doubled character, or one after
                         ' the character excluded below, ends the paragraph with a blank line (fl).
-                        ' With CheckBox6 unchecked, every occurrence ends the line. With it
+                        ' With chkIgnoreEnters unchecked, every occurrence ends the line. With it
                         ' checked and the character alone, it becomes a single joiner, so lines
                         ' flow together.
                         If String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411405448)) AndAlso charPos > 1 Then
-                            If (String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411405448)) Or String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411403796))) And Me.CheckBox6.Checked = True Then
+                            If (String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411405448)) Or String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411403796))) And Me.chkIgnoreEnters.Checked = True Then
                                 jp = True
                                 fl = True
                                 charPos += 1
-                            ElseIf Not Me.CheckBox6.Checked Then
+                            ElseIf Not Me.chkIgnoreEnters.Checked Then
                                 jp = True
                                 charPos += 1
                             ElseIf Len(dl) > 0 AndAlso Not String.Equals(Strings.Right(dl, 1), StringDecoder.DecodeString(411404588)) Then
@@ -288,7 +288,7 @@ Partial Public Class frmMain
                     End If
                     If jp = True Or charPos > Len(AppStrings.TextValueZero) Then
                         If Not lineNo > maxLines Then
-                            If Me.CheckBox7.Checked = False Then
+                            If Me.chkRightToLeft.Checked = False Then
                                 ' Line y is textFont.Height times (lineNo - 1) plus ls: height 19,
                                 ' ls 8, lineNo 3 gives 46.
                                 gr.DrawString(dl, textFont, bh, rs, (textFont.Height * (lineNo - 1) + ls))
@@ -332,14 +332,14 @@ Partial Public Class frmMain
                             End If
                             ' The number is drawn before rotation, so it ends up in the rotated
                             ' corner.
-                            If Me.CheckBox4.Checked = True Then
+                            If Me.chkPageNumbers.Checked = True Then
                                 Using numberFont As New System.Drawing.Font(StringDecoder.DecodeString(411404302), 7, Style)
                                     gr.DrawString(rp.ToString, numberFont, bh, ScreenX - System.Windows.Forms.TextRenderer.MeasureText(rp.ToString, numberFont).Width + 5, -1)
                                 End Using
                             End If
-                            If Me.CheckBox3.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate90FlipNone)
-                            If Me.CheckBox2.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate270FlipNone)
-                            ProgressBar1.Value = CInt(charPos - 1)
+                            If Me.chkRotate90.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                            If Me.chkRotate270.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                            ProgressBar.Value = CInt(charPos - 1)
                             If DrawOnePage = False Or (DrawOnePage = True And _currentPage = rp) Then
                                 ' DoEvents lets the picture repaint mid-loop; other queued UI
                                 ' handlers also run before the next page.
@@ -349,15 +349,15 @@ Partial Public Class frmMain
                                 Application.DoEvents()
                                 ' The temp file exists only to show the encoded result. JPEG and
                                 ' PNG are loaded back into the picture box, so compression shows,
-                                ' and its size fills Label13. Example: 51,000 bytes shows as 50.
+                                ' and its size fills lblFilesize. Example: 51,000 bytes shows as 50.
                                 If File.Exists(Path.GetTempPath() & StringDecoder.DecodeString(411403824)) = True Then
                                     File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
                                 End If
-                                Select Case Me.ComboBox2.SelectedItem
+                                Select Case Me.cboImageType.SelectedItem
                                     Case StringDecoder.DecodeString(411404292)
-                                        SaveJpeg(Path.GetTempPath() & StringDecoder.DecodeString(411403824), b1, CType(Me.TrackBar1, System.Windows.Forms.TrackBar).Value)
+                                        SaveJpeg(Path.GetTempPath() & StringDecoder.DecodeString(411403824), b1, CType(Me.trackJPEGQuality, System.Windows.Forms.TrackBar).Value)
                                     Case StringDecoder.DecodeString(411402902)
-                                        If Me.CheckBox8.Checked Then
+                                        If Me.chkCompressPNG.Checked Then
                                             If File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)) = False Then
                                                 MsgBox(StringDecoder.DecodeString(411403858))
                                                 GoTo Finish
@@ -382,17 +382,17 @@ Partial Public Class frmMain
                                         b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403824), imgFormat)
                                 End Select
                                 ' A failed load leaves b1 displayed.
-                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411404292) Or Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411402902) Then
+                                If Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411404292) Or Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411402902) Then
                                     Try
                                         PreviewPictureBox.Load(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
                                     Catch ex As Exception
                                     End Try
                                 End If
-                                ' On failure Label13 keeps its previous value.
+                                ' On failure lblFilesize keeps its previous value.
                                 Try
                                     Dim Size As Integer = FileLen(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
                                     File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
-                                    Me.Label13.Text = Math.Round(Size / 1024R) & StringDecoder.DecodeString(411404246)
+                                    Me.lblFilesize.Text = Math.Round(Size / 1024R) & StringDecoder.DecodeString(411404246)
                                 Catch
                                 End Try
                             End If
@@ -407,16 +407,16 @@ Partial Public Class frmMain
                                     _isRegenerationPending = False
                                     Exit Do
                                 End If
-                                If Not Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
+                                If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
                                     fp += 1
                                     ' fp counts the pages in the current batch folder. With 50 per
                                     ' folder, page 51 resets fp to 1 and opens a folder named for
                                     ' pages 51 to 100, the planned end. The true end is written in
                                     ' by the rename after the loop.
-                                    If fp > Me.ComboBox3.SelectedItem Then
+                                    If fp > Me.cboPagesPerFolder.SelectedItem Then
                                         fp = 1
-                                        FolderName = Format(pg, StringDecoder.DecodeString(411404023)) & StringDecoder.DecodeString(411404256) & Format(Me.ComboBox3.SelectedItem + pg - 1, StringDecoder.DecodeString(411404023))
-                                        If Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                                        FolderName = Format(pg, StringDecoder.DecodeString(411404023)) & StringDecoder.DecodeString(411404256) & Format(Me.cboPagesPerFolder.SelectedItem + pg - 1, StringDecoder.DecodeString(411404023))
+                                        If Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
                                             If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName) = False Then
                                                 Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
                                             End If
@@ -441,28 +441,28 @@ Partial Public Class frmMain
                                     HtmlFileName = ft & StringDecoder.DecodeString(411404588) & Format(pg, StringDecoder.DecodeString(411404023))
                                 End If
                                 Dim Extension As String = String.Empty
-                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411404292) Then
+                                If Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411404292) Then
                                     Extension = StringDecoder.DecodeString(411404264)
                                 End If
-                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411402892) Then
+                                If Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411402892) Then
                                     Extension = StringDecoder.DecodeString(411404274)
                                 End If
-                                If Me.ComboBox2.SelectedItem = StringDecoder.DecodeString(411402902) Then
+                                If Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411402902) Then
                                     Extension = StringDecoder.DecodeString(411404284)
                                 End If
                                 Dim SavePath As String
-                                If Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
+                                If Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
                                     SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
-                                ElseIf Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                                ElseIf Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
                                     SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
                                 Else
                                     SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
                                 End If
-                                Select Case Me.ComboBox2.SelectedItem
+                                Select Case Me.cboImageType.SelectedItem
                                     Case StringDecoder.DecodeString(411404292)
-                                        SaveJpeg(SavePath, b1, CType(Me.TrackBar1, System.Windows.Forms.TrackBar).Value)
+                                        SaveJpeg(SavePath, b1, CType(Me.trackJPEGQuality, System.Windows.Forms.TrackBar).Value)
                                     Case StringDecoder.DecodeString(411402902)
-                                        If Me.CheckBox8.Checked Then
+                                        If Me.chkCompressPNG.Checked Then
                                             If File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)) = False Then
                                                 MsgBox(StringDecoder.DecodeString(411403858))
                                                 Exit Sub
@@ -487,11 +487,11 @@ Partial Public Class frmMain
                             End If
                             ' RotateFlip has swapped b1's width and height, so the next page needs
                             ' a fresh bitmap in layout size, with its own Graphics and text hint.
-                            If Me.CheckBox3.Checked Or Me.CheckBox2.Checked Then
+                            If Me.chkRotate90.Checked Or Me.chkRotate270.Checked Then
                                 gr.Dispose()
                                 b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
                                 gr = Graphics.FromImage(b1)
-                                If Me.CheckBox1.Checked = True Then
+                                If Me.chkAntialias.Checked = True Then
                                     gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
                                 Else
                                     gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
@@ -519,13 +519,13 @@ Partial Public Class frmMain
                     ' appended: a range ending in 100 with pg = 73 ends in 73. A folder already
                     ' holding the target name is deleted with its contents first. Names without
                     ' the joiner, or already ending in the real last page, are left as they are.
-                    If Not Me.ComboBox3.SelectedItem = AppStrings.TextValueOne Then
+                    If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
                         Dim bn As String = FolderName
                         idx = InStr(1, bn, StringDecoder.DecodeString(411404256))
                         If idx > 0 Then
                             bn = Mid(bn, 1, idx) & Format(pg, StringDecoder.DecodeString(411404023))
                             If bn <> FolderName AndAlso Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
-                                If Me.ComboBox1.SelectedItem = StringDecoder.DecodeString(411403968) Then
+                                If Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
                                     If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn) Then
                                         Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn, True)
                                     End If
@@ -549,22 +549,22 @@ Finish:
             ' The cursor is reset even when DrawOnePage never set it.
             Me.Cursor = Cursors.Default
             If Preview = False Then
-                Me.Button2.Enabled = True
-                Me.GroupBox4.Enabled = True
-                Me.GroupBox9.Enabled = True
-                Me.GroupBox7.Enabled = True
-                Me.GroupBox8.Enabled = True
-                Me.GroupBox3.Enabled = True
+                Me.cmdOpen.Enabled = True
+                Me.GroupImage.Enabled = True
+                Me.groupBackground.Enabled = True
+                Me.GroupFont.Enabled = True
+                Me.groupColors.Enabled = True
+                Me.GroupPage.Enabled = True
                 Me.EmergencyGroupBox.Enabled = True
-                Me.GroupBox5.Enabled = True
-                Me.GroupBox6.Enabled = True
-                Me.GroupBox13.Enabled = True
-                Me.ProgressBar1.Visible = False
-                Me.CheckBox1.Enabled = True
-                Me.Button1.Text = AppStrings.TextValueTwo
-                Me.Label11.Visible = True
+                Me.GroupReturns.Enabled = True
+                Me.GroupOrientation.Enabled = True
+                Me.groupMargins.Enabled = True
+                Me.ProgressBar.Visible = False
+                Me.chkAntialias.Enabled = True
+                Me.cmdConvert.Text = AppStrings.TextValueTwo
+                Me.lblURL.Visible = True
             End If
-            If Preview = False Then Me.Button3.Enabled = True
+            If Preview = False Then Me.cmdCopyToPlayer.Enabled = True
         End If
     End Sub
 End Class

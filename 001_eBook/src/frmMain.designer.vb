@@ -16,50 +16,50 @@ Partial Class frmMain
         Me.FirstInfoLabel = New System.Windows.Forms.Label
         Me.DownPictureBox = New System.Windows.Forms.PictureBox
         Me.UpPictureBox = New System.Windows.Forms.PictureBox
-        Me.Label5 = New System.Windows.Forms.Label
+        Me.lblLoading = New System.Windows.Forms.Label
         Me.PreviewPictureBox = New System.Windows.Forms.PictureBox
         Me.BigWatchPictureBox = New System.Windows.Forms.PictureBox
-        Me.Label11 = New System.Windows.Forms.Label
-        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox
-        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.lblURL = New System.Windows.Forms.Label
+        Me.ProgressBar = New System.Windows.Forms.ProgressBar
+        Me.GroupPlayer = New System.Windows.Forms.GroupBox
+        Me.mnuMP3Player = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.ResetTemplateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ResetAllTemplatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ForeColorLabel = New System.Windows.Forms.Label
         Me.BlackPictureBox = New System.Windows.Forms.PictureBox
         Me.HeaderPictureBox = New System.Windows.Forms.PictureBox
-        Me.Label13 = New System.Windows.Forms.Label
-        Me.ComboBox6 = New System.Windows.Forms.ComboBox
+        Me.lblFilesize = New System.Windows.Forms.Label
+        Me.cboMP3Maker = New System.Windows.Forms.ComboBox
         Me.Label3 = New System.Windows.Forms.Label
-        Me.ComboBox2 = New System.Windows.Forms.ComboBox
+        Me.cboImageType = New System.Windows.Forms.ComboBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
-        Me.TextBox1 = New System.Windows.Forms.TextBox
-        Me.TextBox2 = New System.Windows.Forms.TextBox
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox
-        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.txtScreenHeight = New System.Windows.Forms.TextBox
+        Me.txtScreenWidth = New System.Windows.Forms.TextBox
+        Me.cboMP3Player = New System.Windows.Forms.ComboBox
+        Me.GroupPage = New System.Windows.Forms.GroupBox
         Me.Label4 = New System.Windows.Forms.Label
-        Me.ComboBox3 = New System.Windows.Forms.ComboBox
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
-        Me.Button3 = New System.Windows.Forms.Button
+        Me.cboPagesPerFolder = New System.Windows.Forms.ComboBox
+        Me.cmdConvert = New System.Windows.Forms.Button
+        Me.cmdOpen = New System.Windows.Forms.Button
+        Me.cmdCopyToPlayer = New System.Windows.Forms.Button
         Me.TabControl1 = New System.Windows.Forms.TabControl
         Me.TabPage4 = New System.Windows.Forms.TabPage
-        Me.GroupBox8 = New System.Windows.Forms.GroupBox
+        Me.groupColors = New System.Windows.Forms.GroupBox
         Me.ColorPercentLabel = New System.Windows.Forms.Label
         Me.FooterPictureBox = New System.Windows.Forms.PictureBox
         Me.ForeColorTrackBar = New Dotnetrix.Controls.TrackBar
-        Me.Label10 = New System.Windows.Forms.Label
-        Me.Label9 = New System.Windows.Forms.Label
+        Me.lblBackColor = New System.Windows.Forms.Label
+        Me.lblForeColor = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
-        Me.GroupBox7 = New System.Windows.Forms.GroupBox
+        Me.GroupFont = New System.Windows.Forms.GroupBox
         Me.Label6 = New System.Windows.Forms.Label
-        Me.ComboBox4 = New System.Windows.Forms.ComboBox
-        Me.ComboBox5 = New System.Windows.Forms.ComboBox
+        Me.cboFontSize = New System.Windows.Forms.ComboBox
+        Me.cboFont = New System.Windows.Forms.ComboBox
         Me.TabPage5 = New System.Windows.Forms.TabPage
-        Me.GroupBox13 = New System.Windows.Forms.GroupBox
-        Me.TextBox4 = New System.Windows.Forms.TextBox
+        Me.groupMargins = New System.Windows.Forms.GroupBox
+        Me.MarginRightTextBox = New System.Windows.Forms.TextBox
         Me.RightMarginLabel = New System.Windows.Forms.Label
         Me.MarginBottomTextBox = New System.Windows.Forms.TextBox
         Me.BottomMarginLabel = New System.Windows.Forms.Label
@@ -69,31 +69,31 @@ Partial Class frmMain
         Me.TopMarginLabel = New System.Windows.Forms.Label
         Me.TabPage2 = New System.Windows.Forms.TabPage
         Me.GroupBox11 = New System.Windows.Forms.GroupBox
-        Me.ComboBox7 = New System.Windows.Forms.ComboBox
-        Me.GroupBox6 = New System.Windows.Forms.GroupBox
-        Me.CheckBox7 = New System.Windows.Forms.CheckBox
-        Me.GroupBox5 = New System.Windows.Forms.GroupBox
-        Me.CheckBox6 = New System.Windows.Forms.CheckBox
+        Me.cboEncoding = New System.Windows.Forms.ComboBox
+        Me.GroupOrientation = New System.Windows.Forms.GroupBox
+        Me.chkRightToLeft = New System.Windows.Forms.CheckBox
+        Me.GroupReturns = New System.Windows.Forms.GroupBox
+        Me.chkIgnoreEnters = New System.Windows.Forms.CheckBox
         Me.TabPage1 = New System.Windows.Forms.TabPage
-        Me.GroupBox10 = New System.Windows.Forms.GroupBox
-        Me.Label12 = New System.Windows.Forms.Label
-        Me.TrackBar1 = New Dotnetrix.Controls.TrackBar
-        Me.GroupBox9 = New System.Windows.Forms.GroupBox
-        Me.Button4 = New System.Windows.Forms.Button
-        Me.TextBox3 = New System.Windows.Forms.TextBox
-        Me.GroupBox4 = New System.Windows.Forms.GroupBox
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox
-        Me.CheckBox2 = New System.Windows.Forms.CheckBox
-        Me.CheckBox3 = New System.Windows.Forms.CheckBox
-        Me.CheckBox4 = New System.Windows.Forms.CheckBox
-        Me.CheckBox5 = New System.Windows.Forms.CheckBox
-        Me.GroupBox12 = New System.Windows.Forms.GroupBox
-        Me.CheckBox8 = New System.Windows.Forms.CheckBox
+        Me.groupJPEG = New System.Windows.Forms.GroupBox
+        Me.lblJPEGQuality = New System.Windows.Forms.Label
+        Me.trackJPEGQuality = New Dotnetrix.Controls.TrackBar
+        Me.groupBackground = New System.Windows.Forms.GroupBox
+        Me.cmdBrowseBackground = New System.Windows.Forms.Button
+        Me.txtBackgroundImage = New System.Windows.Forms.TextBox
+        Me.GroupImage = New System.Windows.Forms.GroupBox
+        Me.chkAntialias = New System.Windows.Forms.CheckBox
+        Me.chkRotate270 = New System.Windows.Forms.CheckBox
+        Me.chkRotate90 = New System.Windows.Forms.CheckBox
+        Me.chkPageNumbers = New System.Windows.Forms.CheckBox
+        Me.chkInverse = New System.Windows.Forms.CheckBox
+        Me.groupPNG = New System.Windows.Forms.GroupBox
+        Me.chkCompressPNG = New System.Windows.Forms.CheckBox
         Me.TabPage3 = New System.Windows.Forms.TabPage
         Me.EmergencyGroupBox = New System.Windows.Forms.GroupBox
         Me.EmergencyLabel = New System.Windows.Forms.Label
         Me.EmergencyModeComboBox = New System.Windows.Forms.ComboBox
-        Me.Button5 = New System.Windows.Forms.Button
+        Me.cmdEditDocument = New System.Windows.Forms.Button
         Me.ButtonDownPressedPictureBox = New System.Windows.Forms.PictureBox
         Me.ButtonDownPictureBox = New System.Windows.Forms.PictureBox
         Me.ButtonUpPressedPictureBox = New System.Windows.Forms.PictureBox
@@ -105,29 +105,29 @@ Partial Class frmMain
         CType(Me.UpPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PreviewPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BigWatchPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox2.SuspendLayout()
-        Me.ContextMenuStrip1.SuspendLayout()
+        Me.GroupPlayer.SuspendLayout()
+        Me.mnuMP3Player.SuspendLayout()
         CType(Me.BlackPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.HeaderPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox3.SuspendLayout()
+        Me.GroupPage.SuspendLayout()
         Me.TabControl1.SuspendLayout()
         Me.TabPage4.SuspendLayout()
-        Me.GroupBox8.SuspendLayout()
+        Me.groupColors.SuspendLayout()
         CType(Me.FooterPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ForeColorTrackBar, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox7.SuspendLayout()
+        Me.GroupFont.SuspendLayout()
         Me.TabPage5.SuspendLayout()
-        Me.GroupBox13.SuspendLayout()
+        Me.groupMargins.SuspendLayout()
         Me.TabPage2.SuspendLayout()
         Me.GroupBox11.SuspendLayout()
-        Me.GroupBox6.SuspendLayout()
-        Me.GroupBox5.SuspendLayout()
+        Me.GroupOrientation.SuspendLayout()
+        Me.GroupReturns.SuspendLayout()
         Me.TabPage1.SuspendLayout()
-        Me.GroupBox10.SuspendLayout()
-        CType(Me.TrackBar1, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox9.SuspendLayout()
-        Me.GroupBox4.SuspendLayout()
-        Me.GroupBox12.SuspendLayout()
+        Me.groupJPEG.SuspendLayout()
+        CType(Me.trackJPEGQuality, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.groupBackground.SuspendLayout()
+        Me.GroupImage.SuspendLayout()
+        Me.groupPNG.SuspendLayout()
         Me.TabPage3.SuspendLayout()
         Me.EmergencyGroupBox.SuspendLayout()
         CType(Me.ButtonDownPressedPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -141,8 +141,8 @@ Partial Class frmMain
         '
         resources.ApplyResources(Me.GroupBox1, StringDecoder.DecodeString(411403718))
         Me.GroupBox1.Controls.Add(Me.PicturePanel)
-        Me.GroupBox1.Controls.Add(Me.Label11)
-        Me.GroupBox1.Controls.Add(Me.ProgressBar1)
+        Me.GroupBox1.Controls.Add(Me.lblURL)
+        Me.GroupBox1.Controls.Add(Me.ProgressBar)
         Me.GroupBox1.Name = StringDecoder.DecodeString(411403718)
         Me.GroupBox1.TabStop = False
         '
@@ -154,7 +154,7 @@ Partial Class frmMain
         Me.PicturePanel.Controls.Add(Me.FirstInfoLabel)
         Me.PicturePanel.Controls.Add(Me.DownPictureBox)
         Me.PicturePanel.Controls.Add(Me.UpPictureBox)
-        Me.PicturePanel.Controls.Add(Me.Label5)
+        Me.PicturePanel.Controls.Add(Me.lblLoading)
         Me.PicturePanel.Controls.Add(Me.PreviewPictureBox)
         Me.PicturePanel.Controls.Add(Me.BigWatchPictureBox)
         resources.ApplyResources(Me.PicturePanel, StringDecoder.DecodeString(411403737))
@@ -197,12 +197,12 @@ Partial Class frmMain
         Me.UpPictureBox.Name = StringDecoder.DecodeString(411403566)
         Me.UpPictureBox.TabStop = False
         '
-        'Label5
+        'lblLoading
         '
-        resources.ApplyResources(Me.Label5, StringDecoder.DecodeString(411403578))
-        Me.Label5.BackColor = System.Drawing.Color.Black
-        Me.Label5.ForeColor = System.Drawing.SystemColors.ControlDark
-        Me.Label5.Name = StringDecoder.DecodeString(411403578)
+        resources.ApplyResources(Me.lblLoading, StringDecoder.DecodeString(411403578))
+        Me.lblLoading.BackColor = System.Drawing.Color.Black
+        Me.lblLoading.ForeColor = System.Drawing.SystemColors.ControlDark
+        Me.lblLoading.Name = StringDecoder.DecodeString(411403578)
         '
         'PreviewPictureBox
         '
@@ -218,53 +218,53 @@ Partial Class frmMain
         Me.BigWatchPictureBox.Name = StringDecoder.DecodeString(411403612)
         Me.BigWatchPictureBox.TabStop = False
         '
-        'Label11
+        'lblURL
         '
-        resources.ApplyResources(Me.Label11, StringDecoder.DecodeString(411403630))
-        Me.Label11.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label11.ForeColor = System.Drawing.Color.DarkBlue
-        Me.Label11.Name = StringDecoder.DecodeString(411403630)
+        resources.ApplyResources(Me.lblURL, StringDecoder.DecodeString(411403630))
+        Me.lblURL.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblURL.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblURL.Name = StringDecoder.DecodeString(411403630)
         '
-        'ProgressBar1
+        'ProgressBar
         '
-        resources.ApplyResources(Me.ProgressBar1, StringDecoder.DecodeString(411403643))
-        Me.ProgressBar1.Name = StringDecoder.DecodeString(411403643)
+        resources.ApplyResources(Me.ProgressBar, StringDecoder.DecodeString(411403643))
+        Me.ProgressBar.Name = StringDecoder.DecodeString(411403643)
         '
-        'GroupBox2
+        'GroupPlayer
         '
-        Me.GroupBox2.ContextMenuStrip = Me.ContextMenuStrip1
-        Me.GroupBox2.Controls.Add(Me.ForeColorLabel)
-        Me.GroupBox2.Controls.Add(Me.BlackPictureBox)
-        Me.GroupBox2.Controls.Add(Me.HeaderPictureBox)
-        Me.GroupBox2.Controls.Add(Me.Label13)
-        Me.GroupBox2.Controls.Add(Me.ComboBox6)
-        Me.GroupBox2.Controls.Add(Me.Label3)
-        Me.GroupBox2.Controls.Add(Me.ComboBox2)
-        Me.GroupBox2.Controls.Add(Me.Label1)
-        Me.GroupBox2.Controls.Add(Me.Label2)
-        Me.GroupBox2.Controls.Add(Me.TextBox1)
-        Me.GroupBox2.Controls.Add(Me.TextBox2)
-        Me.GroupBox2.Controls.Add(Me.ComboBox1)
-        Me.GroupBox2.ForeColor = System.Drawing.SystemColors.ControlText
-        resources.ApplyResources(Me.GroupBox2, StringDecoder.DecodeString(411409037))
-        Me.GroupBox2.Name = StringDecoder.DecodeString(411409037)
-        Me.GroupBox2.TabStop = False
+        Me.GroupPlayer.ContextMenuStrip = Me.mnuMP3Player
+        Me.GroupPlayer.Controls.Add(Me.ForeColorLabel)
+        Me.GroupPlayer.Controls.Add(Me.BlackPictureBox)
+        Me.GroupPlayer.Controls.Add(Me.HeaderPictureBox)
+        Me.GroupPlayer.Controls.Add(Me.lblFilesize)
+        Me.GroupPlayer.Controls.Add(Me.cboMP3Maker)
+        Me.GroupPlayer.Controls.Add(Me.Label3)
+        Me.GroupPlayer.Controls.Add(Me.cboImageType)
+        Me.GroupPlayer.Controls.Add(Me.Label1)
+        Me.GroupPlayer.Controls.Add(Me.Label2)
+        Me.GroupPlayer.Controls.Add(Me.txtScreenHeight)
+        Me.GroupPlayer.Controls.Add(Me.txtScreenWidth)
+        Me.GroupPlayer.Controls.Add(Me.cboMP3Player)
+        Me.GroupPlayer.ForeColor = System.Drawing.SystemColors.ControlText
+        resources.ApplyResources(Me.GroupPlayer, StringDecoder.DecodeString(411409037))
+        Me.GroupPlayer.Name = StringDecoder.DecodeString(411409037)
+        Me.GroupPlayer.TabStop = False
         '
-        'ContextMenuStrip1
+        'mnuMP3Player
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2})
-        Me.ContextMenuStrip1.Name = StringDecoder.DecodeString(411409055)
-        resources.ApplyResources(Me.ContextMenuStrip1, StringDecoder.DecodeString(411409055))
+        Me.mnuMP3Player.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ResetTemplateToolStripMenuItem, Me.ResetAllTemplatesToolStripMenuItem})
+        Me.mnuMP3Player.Name = StringDecoder.DecodeString(411409055)
+        resources.ApplyResources(Me.mnuMP3Player, StringDecoder.DecodeString(411409055))
         '
-        'ToolStripMenuItem1
+        'ResetTemplateToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = StringDecoder.DecodeString(411409074)
-        resources.ApplyResources(Me.ToolStripMenuItem1, StringDecoder.DecodeString(411409074))
+        Me.ResetTemplateToolStripMenuItem.Name = StringDecoder.DecodeString(411409074)
+        resources.ApplyResources(Me.ResetTemplateToolStripMenuItem, StringDecoder.DecodeString(411409074))
         '
-        'ToolStripMenuItem2
+        'ResetAllTemplatesToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = StringDecoder.DecodeString(411409111)
-        resources.ApplyResources(Me.ToolStripMenuItem2, StringDecoder.DecodeString(411409111))
+        Me.ResetAllTemplatesToolStripMenuItem.Name = StringDecoder.DecodeString(411409111)
+        resources.ApplyResources(Me.ResetAllTemplatesToolStripMenuItem, StringDecoder.DecodeString(411409111))
         '
         'ForeColorLabel
         '
@@ -285,31 +285,31 @@ Partial Class frmMain
         Me.HeaderPictureBox.Name = StringDecoder.DecodeString(411408925)
         Me.HeaderPictureBox.TabStop = False
         '
-        'Label13
+        'lblFilesize
         '
-        resources.ApplyResources(Me.Label13, StringDecoder.DecodeString(411408943))
-        Me.Label13.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.Label13.Name = StringDecoder.DecodeString(411408943)
+        resources.ApplyResources(Me.lblFilesize, StringDecoder.DecodeString(411408943))
+        Me.lblFilesize.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblFilesize.Name = StringDecoder.DecodeString(411408943)
         '
-        'ComboBox6
+        'cboMP3Maker
         '
-        Me.ComboBox6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox6.FormattingEnabled = True
-        resources.ApplyResources(Me.ComboBox6, StringDecoder.DecodeString(411408961))
-        Me.ComboBox6.Name = StringDecoder.DecodeString(411408961)
-        Me.ComboBox6.Sorted = True
+        Me.cboMP3Maker.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboMP3Maker.FormattingEnabled = True
+        resources.ApplyResources(Me.cboMP3Maker, StringDecoder.DecodeString(411408961))
+        Me.cboMP3Maker.Name = StringDecoder.DecodeString(411408961)
+        Me.cboMP3Maker.Sorted = True
         '
         'Label3
         '
         resources.ApplyResources(Me.Label3, StringDecoder.DecodeString(411408979))
         Me.Label3.Name = StringDecoder.DecodeString(411408979)
         '
-        'ComboBox2
+        'cboImageType
         '
-        Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox2.FormattingEnabled = True
-        resources.ApplyResources(Me.ComboBox2, StringDecoder.DecodeString(411408998))
-        Me.ComboBox2.Name = StringDecoder.DecodeString(411408998)
+        Me.cboImageType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboImageType.FormattingEnabled = True
+        resources.ApplyResources(Me.cboImageType, StringDecoder.DecodeString(411408998))
+        Me.cboImageType.Name = StringDecoder.DecodeString(411408998)
         '
         'Label1
         '
@@ -321,64 +321,64 @@ Partial Class frmMain
         resources.ApplyResources(Me.Label2, StringDecoder.DecodeString(411409295))
         Me.Label2.Name = StringDecoder.DecodeString(411409295)
         '
-        'TextBox1
+        'txtScreenHeight
         '
-        resources.ApplyResources(Me.TextBox1, StringDecoder.DecodeString(411409316))
-        Me.TextBox1.Name = StringDecoder.DecodeString(411409316)
+        resources.ApplyResources(Me.txtScreenHeight, StringDecoder.DecodeString(411409316))
+        Me.txtScreenHeight.Name = StringDecoder.DecodeString(411409316)
         '
-        'TextBox2
+        'txtScreenWidth
         '
-        resources.ApplyResources(Me.TextBox2, StringDecoder.DecodeString(411409338))
-        Me.TextBox2.Name = StringDecoder.DecodeString(411409338)
+        resources.ApplyResources(Me.txtScreenWidth, StringDecoder.DecodeString(411409338))
+        Me.txtScreenWidth.Name = StringDecoder.DecodeString(411409338)
         '
-        'ComboBox1
+        'cboMP3Player
         '
-        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox1.FormattingEnabled = True
-        resources.ApplyResources(Me.ComboBox1, StringDecoder.DecodeString(411409359))
-        Me.ComboBox1.Name = StringDecoder.DecodeString(411409359)
-        Me.ComboBox1.Sorted = True
+        Me.cboMP3Player.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboMP3Player.FormattingEnabled = True
+        resources.ApplyResources(Me.cboMP3Player, StringDecoder.DecodeString(411409359))
+        Me.cboMP3Player.Name = StringDecoder.DecodeString(411409359)
+        Me.cboMP3Player.Sorted = True
         '
-        'GroupBox3
+        'GroupPage
         '
-        Me.GroupBox3.Controls.Add(Me.Label4)
-        Me.GroupBox3.Controls.Add(Me.ComboBox3)
-        resources.ApplyResources(Me.GroupBox3, StringDecoder.DecodeString(411409378))
-        Me.GroupBox3.Name = StringDecoder.DecodeString(411409378)
-        Me.GroupBox3.TabStop = False
+        Me.GroupPage.Controls.Add(Me.Label4)
+        Me.GroupPage.Controls.Add(Me.cboPagesPerFolder)
+        resources.ApplyResources(Me.GroupPage, StringDecoder.DecodeString(411409378))
+        Me.GroupPage.Name = StringDecoder.DecodeString(411409378)
+        Me.GroupPage.TabStop = False
         '
         'Label4
         '
         resources.ApplyResources(Me.Label4, StringDecoder.DecodeString(411404700))
         Me.Label4.Name = StringDecoder.DecodeString(411404700)
         '
-        'ComboBox3
+        'cboPagesPerFolder
         '
-        Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox3.FormattingEnabled = True
-        resources.ApplyResources(Me.ComboBox3, StringDecoder.DecodeString(411409394))
-        Me.ComboBox3.Name = StringDecoder.DecodeString(411409394)
+        Me.cboPagesPerFolder.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboPagesPerFolder.FormattingEnabled = True
+        resources.ApplyResources(Me.cboPagesPerFolder, StringDecoder.DecodeString(411409394))
+        Me.cboPagesPerFolder.Name = StringDecoder.DecodeString(411409394)
         '
-        'Button1
+        'cmdConvert
         '
-        resources.ApplyResources(Me.Button1, StringDecoder.DecodeString(411409162))
-        Me.Button1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Button1.Name = StringDecoder.DecodeString(411409162)
-        Me.Button1.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.cmdConvert, StringDecoder.DecodeString(411409162))
+        Me.cmdConvert.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdConvert.Name = StringDecoder.DecodeString(411409162)
+        Me.cmdConvert.UseVisualStyleBackColor = True
         '
-        'Button2
+        'cmdOpen
         '
-        resources.ApplyResources(Me.Button2, StringDecoder.DecodeString(411409179))
-        Me.Button2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Button2.Name = StringDecoder.DecodeString(411409179)
-        Me.Button2.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.cmdOpen, StringDecoder.DecodeString(411409179))
+        Me.cmdOpen.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdOpen.Name = StringDecoder.DecodeString(411409179)
+        Me.cmdOpen.UseVisualStyleBackColor = True
         '
-        'Button3
+        'cmdCopyToPlayer
         '
-        resources.ApplyResources(Me.Button3, StringDecoder.DecodeString(411409193))
-        Me.Button3.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Button3.Name = StringDecoder.DecodeString(411409193)
-        Me.Button3.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.cmdCopyToPlayer, StringDecoder.DecodeString(411409193))
+        Me.cmdCopyToPlayer.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdCopyToPlayer.Name = StringDecoder.DecodeString(411409193)
+        Me.cmdCopyToPlayer.UseVisualStyleBackColor = True
         '
         'TabControl1
         '
@@ -393,24 +393,24 @@ Partial Class frmMain
         '
         'TabPage4
         '
-        Me.TabPage4.Controls.Add(Me.GroupBox8)
-        Me.TabPage4.Controls.Add(Me.GroupBox7)
+        Me.TabPage4.Controls.Add(Me.groupColors)
+        Me.TabPage4.Controls.Add(Me.GroupFont)
         resources.ApplyResources(Me.TabPage4, StringDecoder.DecodeString(411409233))
         Me.TabPage4.Name = StringDecoder.DecodeString(411409233)
         Me.TabPage4.UseVisualStyleBackColor = True
         '
-        'GroupBox8
+        'groupColors
         '
-        Me.GroupBox8.Controls.Add(Me.ColorPercentLabel)
-        Me.GroupBox8.Controls.Add(Me.FooterPictureBox)
-        Me.GroupBox8.Controls.Add(Me.ForeColorTrackBar)
-        Me.GroupBox8.Controls.Add(Me.Label10)
-        Me.GroupBox8.Controls.Add(Me.Label9)
-        Me.GroupBox8.Controls.Add(Me.Label7)
-        Me.GroupBox8.Controls.Add(Me.Label8)
-        resources.ApplyResources(Me.GroupBox8, StringDecoder.DecodeString(411409248))
-        Me.GroupBox8.Name = StringDecoder.DecodeString(411409248)
-        Me.GroupBox8.TabStop = False
+        Me.groupColors.Controls.Add(Me.ColorPercentLabel)
+        Me.groupColors.Controls.Add(Me.FooterPictureBox)
+        Me.groupColors.Controls.Add(Me.ForeColorTrackBar)
+        Me.groupColors.Controls.Add(Me.lblBackColor)
+        Me.groupColors.Controls.Add(Me.lblForeColor)
+        Me.groupColors.Controls.Add(Me.Label7)
+        Me.groupColors.Controls.Add(Me.Label8)
+        resources.ApplyResources(Me.groupColors, StringDecoder.DecodeString(411409248))
+        Me.groupColors.Name = StringDecoder.DecodeString(411409248)
+        Me.groupColors.TabStop = False
         '
         'ColorPercentLabel
         '
@@ -434,20 +434,20 @@ Partial Class frmMain
         Me.ForeColorTrackBar.TickFrequency = 10
         Me.ForeColorTrackBar.Value = 255
         '
-        'Label10
+        'lblBackColor
         '
-        Me.Label10.BackColor = System.Drawing.Color.White
-        Me.Label10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        resources.ApplyResources(Me.Label10, StringDecoder.DecodeString(411408562))
-        Me.Label10.Name = StringDecoder.DecodeString(411408562)
+        Me.lblBackColor.BackColor = System.Drawing.Color.White
+        Me.lblBackColor.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        resources.ApplyResources(Me.lblBackColor, StringDecoder.DecodeString(411408562))
+        Me.lblBackColor.Name = StringDecoder.DecodeString(411408562)
         '
-        'Label9
+        'lblForeColor
         '
-        Me.Label9.BackColor = System.Drawing.Color.Black
-        Me.Label9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label9.ForeColor = System.Drawing.Color.Gray
-        resources.ApplyResources(Me.Label9, StringDecoder.DecodeString(411408581))
-        Me.Label9.Name = StringDecoder.DecodeString(411408581)
+        Me.lblForeColor.BackColor = System.Drawing.Color.Black
+        Me.lblForeColor.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblForeColor.ForeColor = System.Drawing.Color.Gray
+        resources.ApplyResources(Me.lblForeColor, StringDecoder.DecodeString(411408581))
+        Me.lblForeColor.Name = StringDecoder.DecodeString(411408581)
         '
         'Label7
         '
@@ -459,59 +459,59 @@ Partial Class frmMain
         resources.ApplyResources(Me.Label8, StringDecoder.DecodeString(411408613))
         Me.Label8.Name = StringDecoder.DecodeString(411408613)
         '
-        'GroupBox7
+        'GroupFont
         '
-        Me.GroupBox7.Controls.Add(Me.Label6)
-        Me.GroupBox7.Controls.Add(Me.ComboBox4)
-        Me.GroupBox7.Controls.Add(Me.ComboBox5)
-        resources.ApplyResources(Me.GroupBox7, StringDecoder.DecodeString(411408626))
-        Me.GroupBox7.Name = StringDecoder.DecodeString(411408626)
-        Me.GroupBox7.TabStop = False
+        Me.GroupFont.Controls.Add(Me.Label6)
+        Me.GroupFont.Controls.Add(Me.cboFontSize)
+        Me.GroupFont.Controls.Add(Me.cboFont)
+        resources.ApplyResources(Me.GroupFont, StringDecoder.DecodeString(411408626))
+        Me.GroupFont.Name = StringDecoder.DecodeString(411408626)
+        Me.GroupFont.TabStop = False
         '
         'Label6
         '
         resources.ApplyResources(Me.Label6, StringDecoder.DecodeString(411404687))
         Me.Label6.Name = StringDecoder.DecodeString(411404687)
         '
-        'ComboBox4
+        'cboFontSize
         '
-        Me.ComboBox4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox4.FormattingEnabled = True
-        resources.ApplyResources(Me.ComboBox4, StringDecoder.DecodeString(411408386))
-        Me.ComboBox4.Name = StringDecoder.DecodeString(411408386)
+        Me.cboFontSize.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboFontSize.FormattingEnabled = True
+        resources.ApplyResources(Me.cboFontSize, StringDecoder.DecodeString(411408386))
+        Me.cboFontSize.Name = StringDecoder.DecodeString(411408386)
         '
-        'ComboBox5
+        'cboFont
         '
-        Me.ComboBox5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox5.FormattingEnabled = True
-        resources.ApplyResources(Me.ComboBox5, StringDecoder.DecodeString(411408404))
-        Me.ComboBox5.Name = StringDecoder.DecodeString(411408404)
+        Me.cboFont.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboFont.FormattingEnabled = True
+        resources.ApplyResources(Me.cboFont, StringDecoder.DecodeString(411408404))
+        Me.cboFont.Name = StringDecoder.DecodeString(411408404)
         '
         'TabPage5
         '
-        Me.TabPage5.Controls.Add(Me.GroupBox13)
+        Me.TabPage5.Controls.Add(Me.groupMargins)
         resources.ApplyResources(Me.TabPage5, StringDecoder.DecodeString(411408418))
         Me.TabPage5.Name = StringDecoder.DecodeString(411408418)
         Me.TabPage5.UseVisualStyleBackColor = True
         '
-        'GroupBox13
+        'groupMargins
         '
-        Me.GroupBox13.Controls.Add(Me.TextBox4)
-        Me.GroupBox13.Controls.Add(Me.RightMarginLabel)
-        Me.GroupBox13.Controls.Add(Me.MarginBottomTextBox)
-        Me.GroupBox13.Controls.Add(Me.BottomMarginLabel)
-        Me.GroupBox13.Controls.Add(Me.MarginLeftTextBox)
-        Me.GroupBox13.Controls.Add(Me.LeftMarginLabel)
-        Me.GroupBox13.Controls.Add(Me.MarginTopTextBox)
-        Me.GroupBox13.Controls.Add(Me.TopMarginLabel)
-        resources.ApplyResources(Me.GroupBox13, StringDecoder.DecodeString(411408433))
-        Me.GroupBox13.Name = StringDecoder.DecodeString(411408433)
-        Me.GroupBox13.TabStop = False
+        Me.groupMargins.Controls.Add(Me.MarginRightTextBox)
+        Me.groupMargins.Controls.Add(Me.RightMarginLabel)
+        Me.groupMargins.Controls.Add(Me.MarginBottomTextBox)
+        Me.groupMargins.Controls.Add(Me.BottomMarginLabel)
+        Me.groupMargins.Controls.Add(Me.MarginLeftTextBox)
+        Me.groupMargins.Controls.Add(Me.LeftMarginLabel)
+        Me.groupMargins.Controls.Add(Me.MarginTopTextBox)
+        Me.groupMargins.Controls.Add(Me.TopMarginLabel)
+        resources.ApplyResources(Me.groupMargins, StringDecoder.DecodeString(411408433))
+        Me.groupMargins.Name = StringDecoder.DecodeString(411408433)
+        Me.groupMargins.TabStop = False
         '
-        'TextBox4
+        'MarginRightTextBox
         '
-        resources.ApplyResources(Me.TextBox4, StringDecoder.DecodeString(411408452))
-        Me.TextBox4.Name = StringDecoder.DecodeString(411408452)
+        resources.ApplyResources(Me.MarginRightTextBox, StringDecoder.DecodeString(411408452))
+        Me.MarginRightTextBox.Name = StringDecoder.DecodeString(411408452)
         '
         'RightMarginLabel
         '
@@ -551,166 +551,166 @@ Partial Class frmMain
         'TabPage2
         '
         Me.TabPage2.Controls.Add(Me.GroupBox11)
-        Me.TabPage2.Controls.Add(Me.GroupBox6)
-        Me.TabPage2.Controls.Add(Me.GroupBox5)
+        Me.TabPage2.Controls.Add(Me.GroupOrientation)
+        Me.TabPage2.Controls.Add(Me.GroupReturns)
         resources.ApplyResources(Me.TabPage2, StringDecoder.DecodeString(411408842))
         Me.TabPage2.Name = StringDecoder.DecodeString(411408842)
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.ComboBox7)
+        Me.GroupBox11.Controls.Add(Me.cboEncoding)
         resources.ApplyResources(Me.GroupBox11, StringDecoder.DecodeString(411408857))
         Me.GroupBox11.Name = StringDecoder.DecodeString(411408857)
         Me.GroupBox11.TabStop = False
         '
-        'ComboBox7
+        'cboEncoding
         '
-        Me.ComboBox7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox7.FormattingEnabled = True
-        resources.ApplyResources(Me.ComboBox7, StringDecoder.DecodeString(411408873))
-        Me.ComboBox7.Name = StringDecoder.DecodeString(411408873)
+        Me.cboEncoding.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboEncoding.FormattingEnabled = True
+        resources.ApplyResources(Me.cboEncoding, StringDecoder.DecodeString(411408873))
+        Me.cboEncoding.Name = StringDecoder.DecodeString(411408873)
         '
-        'GroupBox6
+        'GroupOrientation
         '
-        Me.GroupBox6.Controls.Add(Me.CheckBox7)
-        resources.ApplyResources(Me.GroupBox6, StringDecoder.DecodeString(411408891))
-        Me.GroupBox6.Name = StringDecoder.DecodeString(411408891)
-        Me.GroupBox6.TabStop = False
+        Me.GroupOrientation.Controls.Add(Me.chkRightToLeft)
+        resources.ApplyResources(Me.GroupOrientation, StringDecoder.DecodeString(411408891))
+        Me.GroupOrientation.Name = StringDecoder.DecodeString(411408891)
+        Me.GroupOrientation.TabStop = False
         '
-        'CheckBox7
+        'chkRightToLeft
         '
-        resources.ApplyResources(Me.CheckBox7, StringDecoder.DecodeString(411408658))
-        Me.CheckBox7.Name = StringDecoder.DecodeString(411408658)
-        Me.CheckBox7.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkRightToLeft, StringDecoder.DecodeString(411408658))
+        Me.chkRightToLeft.Name = StringDecoder.DecodeString(411408658)
+        Me.chkRightToLeft.UseVisualStyleBackColor = True
         '
-        'GroupBox5
+        'GroupReturns
         '
-        Me.GroupBox5.Controls.Add(Me.CheckBox6)
-        resources.ApplyResources(Me.GroupBox5, StringDecoder.DecodeString(411408679))
-        Me.GroupBox5.Name = StringDecoder.DecodeString(411408679)
-        Me.GroupBox5.TabStop = False
+        Me.GroupReturns.Controls.Add(Me.chkIgnoreEnters)
+        resources.ApplyResources(Me.GroupReturns, StringDecoder.DecodeString(411408679))
+        Me.GroupReturns.Name = StringDecoder.DecodeString(411408679)
+        Me.GroupReturns.TabStop = False
         '
-        'CheckBox6
+        'chkIgnoreEnters
         '
-        resources.ApplyResources(Me.CheckBox6, StringDecoder.DecodeString(411408698))
-        Me.CheckBox6.Checked = True
-        Me.CheckBox6.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.CheckBox6.Name = StringDecoder.DecodeString(411408698)
-        Me.CheckBox6.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkIgnoreEnters, StringDecoder.DecodeString(411408698))
+        Me.chkIgnoreEnters.Checked = True
+        Me.chkIgnoreEnters.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkIgnoreEnters.Name = StringDecoder.DecodeString(411408698)
+        Me.chkIgnoreEnters.UseVisualStyleBackColor = True
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.GroupBox10)
-        Me.TabPage1.Controls.Add(Me.GroupBox9)
-        Me.TabPage1.Controls.Add(Me.GroupBox4)
-        Me.TabPage1.Controls.Add(Me.GroupBox12)
+        Me.TabPage1.Controls.Add(Me.groupJPEG)
+        Me.TabPage1.Controls.Add(Me.groupBackground)
+        Me.TabPage1.Controls.Add(Me.GroupImage)
+        Me.TabPage1.Controls.Add(Me.groupPNG)
         resources.ApplyResources(Me.TabPage1, StringDecoder.DecodeString(411408720))
         Me.TabPage1.Name = StringDecoder.DecodeString(411408720)
         Me.TabPage1.UseVisualStyleBackColor = True
         '
-        'GroupBox10
+        'groupJPEG
         '
-        Me.GroupBox10.Controls.Add(Me.Label12)
-        Me.GroupBox10.Controls.Add(Me.TrackBar1)
-        resources.ApplyResources(Me.GroupBox10, StringDecoder.DecodeString(411408735))
-        Me.GroupBox10.Name = StringDecoder.DecodeString(411408735)
-        Me.GroupBox10.TabStop = False
+        Me.groupJPEG.Controls.Add(Me.lblJPEGQuality)
+        Me.groupJPEG.Controls.Add(Me.trackJPEGQuality)
+        resources.ApplyResources(Me.groupJPEG, StringDecoder.DecodeString(411408735))
+        Me.groupJPEG.Name = StringDecoder.DecodeString(411408735)
+        Me.groupJPEG.TabStop = False
         '
-        'Label12
+        'lblJPEGQuality
         '
-        Me.Label12.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        resources.ApplyResources(Me.Label12, StringDecoder.DecodeString(411408751))
-        Me.Label12.Name = StringDecoder.DecodeString(411408751)
+        Me.lblJPEGQuality.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        resources.ApplyResources(Me.lblJPEGQuality, StringDecoder.DecodeString(411408751))
+        Me.lblJPEGQuality.Name = StringDecoder.DecodeString(411408751)
         '
-        'TrackBar1
+        'trackJPEGQuality
         '
-        resources.ApplyResources(Me.TrackBar1, StringDecoder.DecodeString(411410052))
-        Me.TrackBar1.Maximum = 100
-        Me.TrackBar1.Minimum = 1
-        Me.TrackBar1.Name = StringDecoder.DecodeString(411410052)
-        Me.TrackBar1.TickFrequency = 10
-        Me.TrackBar1.Value = 1
+        resources.ApplyResources(Me.trackJPEGQuality, StringDecoder.DecodeString(411410052))
+        Me.trackJPEGQuality.Maximum = 100
+        Me.trackJPEGQuality.Minimum = 1
+        Me.trackJPEGQuality.Name = StringDecoder.DecodeString(411410052)
+        Me.trackJPEGQuality.TickFrequency = 10
+        Me.trackJPEGQuality.Value = 1
         '
-        'GroupBox9
+        'groupBackground
         '
-        Me.GroupBox9.Controls.Add(Me.Button4)
-        Me.GroupBox9.Controls.Add(Me.TextBox3)
-        resources.ApplyResources(Me.GroupBox9, StringDecoder.DecodeString(411410075))
-        Me.GroupBox9.Name = StringDecoder.DecodeString(411410075)
-        Me.GroupBox9.TabStop = False
+        Me.groupBackground.Controls.Add(Me.cmdBrowseBackground)
+        Me.groupBackground.Controls.Add(Me.txtBackgroundImage)
+        resources.ApplyResources(Me.groupBackground, StringDecoder.DecodeString(411410075))
+        Me.groupBackground.Name = StringDecoder.DecodeString(411410075)
+        Me.groupBackground.TabStop = False
         '
-        'Button4
+        'cmdBrowseBackground
         '
-        resources.ApplyResources(Me.Button4, StringDecoder.DecodeString(411410097))
-        Me.Button4.Name = StringDecoder.DecodeString(411410097)
-        Me.Button4.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.cmdBrowseBackground, StringDecoder.DecodeString(411410097))
+        Me.cmdBrowseBackground.Name = StringDecoder.DecodeString(411410097)
+        Me.cmdBrowseBackground.UseVisualStyleBackColor = True
         '
-        'TextBox3
+        'txtBackgroundImage
         '
-        resources.ApplyResources(Me.TextBox3, StringDecoder.DecodeString(411410123))
-        Me.TextBox3.Name = StringDecoder.DecodeString(411410123)
+        resources.ApplyResources(Me.txtBackgroundImage, StringDecoder.DecodeString(411410123))
+        Me.txtBackgroundImage.Name = StringDecoder.DecodeString(411410123)
         '
-        'GroupBox4
+        'GroupImage
         '
-        Me.GroupBox4.Controls.Add(Me.CheckBox1)
-        Me.GroupBox4.Controls.Add(Me.CheckBox2)
-        Me.GroupBox4.Controls.Add(Me.CheckBox3)
-        Me.GroupBox4.Controls.Add(Me.CheckBox4)
-        Me.GroupBox4.Controls.Add(Me.CheckBox5)
-        resources.ApplyResources(Me.GroupBox4, StringDecoder.DecodeString(411410148))
-        Me.GroupBox4.Name = StringDecoder.DecodeString(411410148)
-        Me.GroupBox4.TabStop = False
+        Me.GroupImage.Controls.Add(Me.chkAntialias)
+        Me.GroupImage.Controls.Add(Me.chkRotate270)
+        Me.GroupImage.Controls.Add(Me.chkRotate90)
+        Me.GroupImage.Controls.Add(Me.chkPageNumbers)
+        Me.GroupImage.Controls.Add(Me.chkInverse)
+        resources.ApplyResources(Me.GroupImage, StringDecoder.DecodeString(411410148))
+        Me.GroupImage.Name = StringDecoder.DecodeString(411410148)
+        Me.GroupImage.TabStop = False
         '
-        'CheckBox1
+        'chkAntialias
         '
-        resources.ApplyResources(Me.CheckBox1, StringDecoder.DecodeString(411410165))
-        Me.CheckBox1.Checked = True
-        Me.CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.CheckBox1.Name = StringDecoder.DecodeString(411410165)
-        Me.CheckBox1.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkAntialias, StringDecoder.DecodeString(411410165))
+        Me.chkAntialias.Checked = True
+        Me.chkAntialias.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkAntialias.Name = StringDecoder.DecodeString(411410165)
+        Me.chkAntialias.UseVisualStyleBackColor = True
         '
-        'CheckBox2
+        'chkRotate270
         '
-        resources.ApplyResources(Me.CheckBox2, StringDecoder.DecodeString(411409928))
-        Me.CheckBox2.Name = StringDecoder.DecodeString(411409928)
-        Me.CheckBox2.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkRotate270, StringDecoder.DecodeString(411409928))
+        Me.chkRotate270.Name = StringDecoder.DecodeString(411409928)
+        Me.chkRotate270.UseVisualStyleBackColor = True
         '
-        'CheckBox3
+        'chkRotate90
         '
-        resources.ApplyResources(Me.CheckBox3, StringDecoder.DecodeString(411409947))
-        Me.CheckBox3.Name = StringDecoder.DecodeString(411409947)
-        Me.CheckBox3.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkRotate90, StringDecoder.DecodeString(411409947))
+        Me.chkRotate90.Name = StringDecoder.DecodeString(411409947)
+        Me.chkRotate90.UseVisualStyleBackColor = True
         '
-        'CheckBox4
+        'chkPageNumbers
         '
-        resources.ApplyResources(Me.CheckBox4, StringDecoder.DecodeString(411409965))
-        Me.CheckBox4.Name = StringDecoder.DecodeString(411409965)
-        Me.CheckBox4.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkPageNumbers, StringDecoder.DecodeString(411409965))
+        Me.chkPageNumbers.Name = StringDecoder.DecodeString(411409965)
+        Me.chkPageNumbers.UseVisualStyleBackColor = True
         '
-        'CheckBox5
+        'chkInverse
         '
-        resources.ApplyResources(Me.CheckBox5, StringDecoder.DecodeString(411409986))
-        Me.CheckBox5.Name = StringDecoder.DecodeString(411409986)
-        Me.CheckBox5.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkInverse, StringDecoder.DecodeString(411409986))
+        Me.chkInverse.Name = StringDecoder.DecodeString(411409986)
+        Me.chkInverse.UseVisualStyleBackColor = True
         '
-        'GroupBox12
+        'groupPNG
         '
-        Me.GroupBox12.Controls.Add(Me.CheckBox8)
-        resources.ApplyResources(Me.GroupBox12, StringDecoder.DecodeString(411410003))
-        Me.GroupBox12.Name = StringDecoder.DecodeString(411410003)
-        Me.GroupBox12.TabStop = False
+        Me.groupPNG.Controls.Add(Me.chkCompressPNG)
+        resources.ApplyResources(Me.groupPNG, StringDecoder.DecodeString(411410003))
+        Me.groupPNG.Name = StringDecoder.DecodeString(411410003)
+        Me.groupPNG.TabStop = False
         '
-        'CheckBox8
+        'chkCompressPNG
         '
-        resources.ApplyResources(Me.CheckBox8, StringDecoder.DecodeString(411410018))
-        Me.CheckBox8.Name = StringDecoder.DecodeString(411410018)
-        Me.CheckBox8.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.chkCompressPNG, StringDecoder.DecodeString(411410018))
+        Me.chkCompressPNG.Name = StringDecoder.DecodeString(411410018)
+        Me.chkCompressPNG.UseVisualStyleBackColor = True
         '
         'TabPage3
         '
         Me.TabPage3.Controls.Add(Me.EmergencyGroupBox)
-        Me.TabPage3.Controls.Add(Me.GroupBox3)
+        Me.TabPage3.Controls.Add(Me.GroupPage)
         resources.ApplyResources(Me.TabPage3, StringDecoder.DecodeString(411410039))
         Me.TabPage3.Name = StringDecoder.DecodeString(411410039)
         Me.TabPage3.UseVisualStyleBackColor = True
@@ -735,12 +735,12 @@ Partial Class frmMain
         resources.ApplyResources(Me.EmergencyModeComboBox, StringDecoder.DecodeString(411410344))
         Me.EmergencyModeComboBox.Name = StringDecoder.DecodeString(411410344)
         '
-        'Button5
+        'cmdEditDocument
         '
-        resources.ApplyResources(Me.Button5, StringDecoder.DecodeString(411410367))
-        Me.Button5.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Button5.Name = StringDecoder.DecodeString(411410367)
-        Me.Button5.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.cmdEditDocument, StringDecoder.DecodeString(411410367))
+        Me.cmdEditDocument.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdEditDocument.Name = StringDecoder.DecodeString(411410367)
+        Me.cmdEditDocument.UseVisualStyleBackColor = True
         '
         'ButtonDownPressedPictureBox
         '
@@ -783,7 +783,7 @@ Partial Class frmMain
         '
         'frmMain
         '
-        Me.AcceptButton = Me.Button2
+        Me.AcceptButton = Me.cmdOpen
         Me.AllowDrop = True
         resources.ApplyResources(Me, StringDecoder.DecodeString(411404387))
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -792,13 +792,13 @@ Partial Class frmMain
         Me.Controls.Add(Me.ButtonUpPressedPictureBox)
         Me.Controls.Add(Me.ButtonUpPictureBox)
         Me.Controls.Add(Me.PictureBox3)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.cmdEditDocument)
+        Me.Controls.Add(Me.GroupPlayer)
         Me.Controls.Add(Me.TabControl1)
-        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.cmdCopyToPlayer)
         Me.Controls.Add(Me.GroupBox1)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.cmdOpen)
+        Me.Controls.Add(Me.cmdConvert)
         Me.ForeColor = System.Drawing.Color.Gray
         Me.KeyPreview = True
         Me.Name = StringDecoder.DecodeString(411410238)
@@ -809,40 +809,40 @@ Partial Class frmMain
         CType(Me.UpPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PreviewPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BigWatchPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox2.ResumeLayout(False)
-        Me.GroupBox2.PerformLayout()
-        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.GroupPlayer.ResumeLayout(False)
+        Me.GroupPlayer.PerformLayout()
+        Me.mnuMP3Player.ResumeLayout(False)
         CType(Me.BlackPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HeaderPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox3.ResumeLayout(False)
-        Me.GroupBox3.PerformLayout()
+        Me.GroupPage.ResumeLayout(False)
+        Me.GroupPage.PerformLayout()
         Me.TabControl1.ResumeLayout(False)
         Me.TabPage4.ResumeLayout(False)
-        Me.GroupBox8.ResumeLayout(False)
-        Me.GroupBox8.PerformLayout()
+        Me.groupColors.ResumeLayout(False)
+        Me.groupColors.PerformLayout()
         CType(Me.FooterPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ForeColorTrackBar, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox7.ResumeLayout(False)
-        Me.GroupBox7.PerformLayout()
+        Me.GroupFont.ResumeLayout(False)
+        Me.GroupFont.PerformLayout()
         Me.TabPage5.ResumeLayout(False)
-        Me.GroupBox13.ResumeLayout(False)
-        Me.GroupBox13.PerformLayout()
+        Me.groupMargins.ResumeLayout(False)
+        Me.groupMargins.PerformLayout()
         Me.TabPage2.ResumeLayout(False)
         Me.GroupBox11.ResumeLayout(False)
-        Me.GroupBox6.ResumeLayout(False)
-        Me.GroupBox6.PerformLayout()
-        Me.GroupBox5.ResumeLayout(False)
-        Me.GroupBox5.PerformLayout()
+        Me.GroupOrientation.ResumeLayout(False)
+        Me.GroupOrientation.PerformLayout()
+        Me.GroupReturns.ResumeLayout(False)
+        Me.GroupReturns.PerformLayout()
         Me.TabPage1.ResumeLayout(False)
-        Me.GroupBox10.ResumeLayout(False)
-        Me.GroupBox10.PerformLayout()
-        CType(Me.TrackBar1, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox9.ResumeLayout(False)
-        Me.GroupBox9.PerformLayout()
-        Me.GroupBox4.ResumeLayout(False)
-        Me.GroupBox4.PerformLayout()
-        Me.GroupBox12.ResumeLayout(False)
-        Me.GroupBox12.PerformLayout()
+        Me.groupJPEG.ResumeLayout(False)
+        Me.groupJPEG.PerformLayout()
+        CType(Me.trackJPEGQuality, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.groupBackground.ResumeLayout(False)
+        Me.groupBackground.PerformLayout()
+        Me.GroupImage.ResumeLayout(False)
+        Me.GroupImage.PerformLayout()
+        Me.groupPNG.ResumeLayout(False)
+        Me.groupPNG.PerformLayout()
         Me.TabPage3.ResumeLayout(False)
         Me.EmergencyGroupBox.ResumeLayout(False)
         Me.EmergencyGroupBox.PerformLayout()

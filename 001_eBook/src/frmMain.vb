@@ -83,7 +83,6 @@ Partial Public Class frmMain
     Friend WithEvents cmdEditDocument As System.Windows.Forms.Button
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents groupMargins As System.Windows.Forms.GroupBox
-    Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents txtMarginRight As System.Windows.Forms.TextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents txtMarginBottom As System.Windows.Forms.TextBox
@@ -93,9 +92,7 @@ Partial Public Class frmMain
     Friend WithEvents txtMarginTop As System.Windows.Forms.TextBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupEmergency As System.Windows.Forms.GroupBox
-    Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents picBlack As System.Windows.Forms.PictureBox
-    Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents TrackBarForeColor As Dotnetrix.Controls.TrackBar
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents lblColorPercent As System.Windows.Forms.Label
@@ -105,10 +102,7 @@ Partial Public Class frmMain
     Friend WithEvents picButtonDown As System.Windows.Forms.PictureBox
     Friend WithEvents picButtonDownPressed As System.Windows.Forms.PictureBox
     Friend WithEvents picBigWatch As System.Windows.Forms.PictureBox
-    Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label10 As System.Windows.Forms.Label
 
     <DllImport("user32", EntryPoint:="SystemParametersInfo", CharSet:=CharSet.Auto, SetLastError:=True)> _
     Private Shared Function SystemParametersInfo(ByVal uiAction As UInteger, ByVal uiParam As UInteger, ByRef pvParam As UInteger, ByVal fWinIni As UInteger) As Boolean
@@ -126,8 +120,8 @@ Partial Public Class frmMain
     ''' named-encoding branch reach the caller.
     ''' </summary>
     Public Function ReadTextFile(ByVal filename As String) As String
-        If Not (ComboBox7.SelectedItem = AppStrings.TextValueThree) Then
-            Dim Encodage As System.Text.Encoding = System.Text.Encoding.GetEncoding(ComboBox7.SelectedItem)
+        If Not (cboEncoding.SelectedItem = AppStrings.TextValueThree) Then
+            Dim Encodage As System.Text.Encoding = System.Text.Encoding.GetEncoding(cboEncoding.SelectedItem)
             Dim reader As New IO.StreamReader(filename, Encodage)
             Dim text As String = reader.ReadToEnd
             reader.Close()
@@ -287,7 +281,7 @@ Partial Public Class frmMain
         DataStore.SaveConfig()
     End Sub
     Private Sub InitializeOptions(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Label13.Text = String.Empty
+        lblFilesize.Text = String.Empty
 
         ' Only the first two letters of the culture name are compared, so every region of that
         ' language matches. This must run before the combo boxes below are filled, because
@@ -299,9 +293,9 @@ Partial Public Class frmMain
             AppStrings.TextValueThree = StringDecoder.DecodeString(411405574)
         End If
 
-        Label11.Text = AppStrings.TextValueFour
+        lblURL.Text = AppStrings.TextValueFour
         ' AutoSize is turned on only for an empty label; otherwise the designer size is kept.
-        If AppStrings.TextValueFour = String.Empty Then Label11.AutoSize = True
+        If AppStrings.TextValueFour = String.Empty Then lblURL.AutoSize = True
 
         ' LoadConfig must come before the DataStore tables are read further down in this method.
         DataStore.LoadConfig()
@@ -311,61 +305,61 @@ Partial Public Class frmMain
         _imagesEnabled = IsWordInstalled()
 
         ' Add Degree Symbol
-        CheckBox3.Text = CheckBox3.Text & Chr(176)
-        CheckBox2.Text = CheckBox2.Text & Chr(176)
+        chkRotate90.Text = chkRotate90.Text & Chr(176)
+        chkRotate270.Text = chkRotate270.Text & Chr(176)
 
         ' Font Size
         Dim i As Integer
         ' Sizes 6 to 20 (15 items), then 22 to 32 in steps of 2 (6 items), for 21 items in all.
         ' Index 1 selects size 7.
         For i = 6 To 20
-            ComboBox4.Items.Add(i)
+            cboFontSize.Items.Add(i)
         Next
 
         For i = 22 To 32 Step 2
-            ComboBox4.Items.Add(i)
+            cboFontSize.Items.Add(i)
         Next
 
-        ComboBox4.SelectedIndex = 1
+        cboFontSize.SelectedIndex = 1
 
         ' Fonts
         Dim OneFamily As FontFamily
         For Each OneFamily In FontFamily.Families
-            ComboBox5.Items.Add(OneFamily.Name)
+            cboFont.Items.Add(OneFamily.Name)
         Next
 
-        If ComboBox5.Items.Count > 0 Then
-            For i = 0 To ComboBox5.Items.Count - 1
+        If cboFont.Items.Count > 0 Then
+            For i = 0 To cboFont.Items.Count - 1
                 ' The first font whose late-bound result equals the decoded name is selected.
-                If NewLateBinding.LateGet(Nothing, GetType(Strings), StringDecoder.DecodeString(411405603), New Object() {ComboBox5.Items(i)}, Nothing, Nothing, Nothing) = StringDecoder.DecodeString(411405615) Then
-                    ComboBox5.SelectedIndex = i
+                If NewLateBinding.LateGet(Nothing, GetType(Strings), StringDecoder.DecodeString(411405603), New Object() {cboFont.Items(i)}, Nothing, Nothing, Nothing) = StringDecoder.DecodeString(411405615) Then
+                    cboFont.SelectedIndex = i
                     Exit For
                 End If
             Next
             ' When the loop finishes without Exit For, i ends at Items.Count, one past the last
             ' index, so no font matched and the first font is used.
-            If i > ComboBox5.Items.Count - 1 Then
-                ComboBox5.SelectedIndex = 0
+            If i > cboFont.Items.Count - 1 Then
+                cboFont.SelectedIndex = 0
             End If
         End If
 
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411405627))
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411405636))
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411405646))
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411405656))
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411405666))
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411405676))
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411405686))
-        ComboBox3.Items.Add(StringDecoder.DecodeString(411402881))
-        ComboBox3.Items.Add(AppStrings.TextValueOne)
-        ComboBox3.SelectedIndex = 1
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405627))
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405636))
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405646))
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405656))
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405666))
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405676))
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405686))
+        cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411402881))
+        cboPagesPerFolder.Items.Add(AppStrings.TextValueOne)
+        cboPagesPerFolder.SelectedIndex = 1
 
-        ComboBox2.Items.Add(StringDecoder.DecodeString(411404292))
-        ComboBox2.Items.Add(StringDecoder.DecodeString(411402892))
-        ComboBox2.Items.Add(StringDecoder.DecodeString(411402902))
+        cboImageType.Items.Add(StringDecoder.DecodeString(411404292))
+        cboImageType.Items.Add(StringDecoder.DecodeString(411402892))
+        cboImageType.Items.Add(StringDecoder.DecodeString(411402902))
 
         ' Encoding
-        ComboBox7.Items.Add(AppStrings.TextValueThree)
+        cboEncoding.Items.Add(AppStrings.TextValueThree)
 
         ' Encoding names are sorted for display. The auto entry was added first, so index 0 stays
         ' the auto choice and ReadTextFile takes that branch by default.
@@ -379,48 +373,48 @@ Partial Public Class frmMain
 
         System.Array.Sort(ArrStr)
         For i = 0 To Arr.Length - 1
-            ComboBox7.Items.Add(ArrStr(i))
+            cboEncoding.Items.Add(ArrStr(i))
         Next
 
-        ComboBox7.SelectedIndex = 0
+        cboEncoding.SelectedIndex = 0
 
         EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411404524))
         EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402912))
         EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402924))
 
         Dim A As Integer
-        ' Should_Add becomes True when the row's value is already in ComboBox6, so each value is
+        ' Should_Add becomes True when the row's value is already in cboMP3Maker, so each value is
         ' added only once, in the order it first appears.
         For i = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
             Dim Should_Add As Boolean = False
-            For A = 0 To ComboBox6.Items.Count - 1
-                If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)) = ComboBox6.Items(A) Then
+            For A = 0 To cboMP3Maker.Items.Count - 1
+                If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)) = cboMP3Maker.Items(A) Then
                     Should_Add = True
                     Exit For
                 End If
             Next
             If Not Should_Add Then
                 ' We add the item
-                ComboBox6.Items.Add(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)))
+                cboMP3Maker.Items.Add(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)))
             End If
         Next
 
-        For i = 0 To ComboBox6.Items.Count - 1
+        For i = 0 To cboMP3Maker.Items.Count - 1
             ' This reads Rows(0) of the second table, so that table must hold at least one row.
             ' Without Exit For the last match wins, but the loop above leaves at most one.
-            If ComboBox6.Items(i) = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0)(StringDecoder.DecodeString(411404983)) Then
-                ComboBox6.SelectedIndex = i
+            If cboMP3Maker.Items(i) = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0)(StringDecoder.DecodeString(411404983)) Then
+                cboMP3Maker.SelectedIndex = i
             End If
         Next
 
         ' Falls back to the first entry. This needs the first table to have added at least one
         ' item, or setting index 0 fails.
-        If ComboBox6.SelectedIndex = -1 Then
-            ComboBox6.SelectedIndex = 0
+        If cboMP3Maker.SelectedIndex = -1 Then
+            cboMP3Maker.SelectedIndex = 0
         End If
 
     End Sub
-    Private Sub RegenerateOnDragDrop(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+    Private Sub RegenerateOnDragDrop(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMP3Player.SelectedIndexChanged
         ' The current entry is saved before another is loaded so its edits are not lost. _isBusy
         ' keeps the change handlers fired during loading from each regenerating, leaving one
         ' GenerateEbook call at the end.
@@ -430,7 +424,7 @@ Partial Public Class frmMain
         GenerateEbook(True, False)
         _isBusy = False
     End Sub
-    Private Sub HandleResize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize, Button1.Click
+    Private Sub HandleResize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize, cmdConvert.Click
         ' While the wait cursor shows, a resize only records that regeneration is owed instead of
         ' running GenerateEbook again.
         If Me.Cursor = Cursors.WaitCursor Then
@@ -442,7 +436,7 @@ Partial Public Class frmMain
         ' Page numbering restarts because the layout has been regenerated.
         _currentPage = 1
     End Sub
-    Private Sub RegenerateOnTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
+    Private Sub RegenerateOnTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBackgroundImage.TextChanged
         ' Skipped while _isBusy, so bulk control updates do not regenerate once per control.
         If Not _isBusy Then
             GenerateEbook(True, True)
@@ -452,25 +446,25 @@ Partial Public Class frmMain
         ' The text colour is the grey whose red, green and blue are 255 minus the value, the
         ' inverse of what LoadSelectedEntry sets the bar to.
         Dim grey As Integer = 255 - CType(ForeColorTrackBar, TrackBar).Value
-        Label9.BackColor = Color.FromArgb(grey, grey, grey)
+        lblForeColor.BackColor = Color.FromArgb(grey, grey, grey)
         If Not _isBusy Then
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub RegenerateOnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged, ComboBox5.SelectedIndexChanged
+    Private Sub RegenerateOnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFontSize.SelectedIndexChanged, cboFont.SelectedIndexChanged
         If Not _isBusy Then
             GenerateEbook(True, True)
         End If
     End Sub
-    Private Sub OnFirstOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
-        ' CheckBox3 and CheckBox2 are mutually exclusive. _isSyncingOptions stops the handler of
+    Private Sub OnFirstOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRotate90.CheckedChanged
+        ' chkRotate90 and chkRotate270 are mutually exclusive. _isSyncingOptions stops the handler of
         ' the box being unchecked here from regenerating a second time. It is cleared only after
         ' GenerateEbook returns.
         If Not _isSyncingOptions AndAlso Not _isBusy Then
-            If CheckBox3.Checked Then
+            If chkRotate90.Checked Then
                 _isSyncingOptions = True
-                CheckBox2.Checked = False
+                chkRotate270.Checked = False
             End If
             ' Rotation changes the page layout, so the page index restarts at 1.
             _currentPage = 1
@@ -478,11 +472,11 @@ Partial Public Class frmMain
             _isSyncingOptions = False
         End If
     End Sub
-    Private Sub OnSecondOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+    Private Sub OnSecondOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRotate270.CheckedChanged
         If Not _isSyncingOptions AndAlso Not _isBusy Then
-            If CheckBox2.Checked Then
+            If chkRotate270.Checked Then
                 _isSyncingOptions = True
-                CheckBox3.Checked = False
+                chkRotate90.Checked = False
             End If
             _currentPage = 1
             GenerateEbook(True, False)
@@ -492,7 +486,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region " Open File "
-    Private Sub BrowseForInputFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub BrowseForInputFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpen.Click
         Dim dlgOpen As New OpenFileDialog
         dlgOpen.CheckFileExists = True
 
