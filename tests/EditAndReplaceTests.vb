@@ -48,7 +48,7 @@ Public Class EditAndReplaceTests
     ' closes the window, and the pages then use the edited text.
     <Fact>
     Public Sub TheEditButtonKeepsTheEditedTextOnClosing()
-        AppStrings.TextValueZero = "first text"
+        AppStrings.DocumentText = "first text"
         Dim seen As String = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
@@ -64,7 +64,7 @@ Public Class EditAndReplaceTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.cmdEditDocument, {EventArgs.Empty})
         timer.Dispose()
         Assert.Equal("first text", seen)
-        Assert.Equal("edited text", AppStrings.TextValueZero)
+        Assert.Equal("edited text", AppStrings.DocumentText)
     End Sub
 
     <Fact>

@@ -3,10 +3,10 @@ Friend Module AppStrings
     ''' <summary>
     ''' Starts as Nothing, unlike the other values, which start empty.
     ''' </summary>
-    Public TextValueZero As String
-    Public TextValueOne As String = ""
-    Public TextValueTwo As String = ""
-    Public TextValueThree As String = ""
-    Public TextValueFour As String = ""
+    Public DocumentText As String
+    Public AllPagesItem As String = ""
+    Public ConvertButtonText As String = ""
+    Public AutoEncodingItem As String = ""
+    Public URLText As String = ""
 
 End Module

@@ -1,9 +1,9 @@
 Public Class frmEdit
     ''' <summary>
-    ''' The text is copied to AppStrings.TextValueZero on close so it outlasts this window.
+    ''' The text is copied to AppStrings.DocumentText on close so it outlasts this window.
     ''' </summary>
     Private Sub frmEdit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        AppStrings.TextValueZero = DocumentTextBox.Text
+        AppStrings.DocumentText = DocumentTextBox.Text
     End Sub
 
     Private Sub frmEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -46,22 +46,22 @@ Partial Public Class frmMain
         GenerateEbook(True, False)
     End Sub
 
-    Private Sub OnValueFieldLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenWidth.Leave
+    Private Sub OnScreenWidthLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenWidth.Leave
         ' Val returns 0 for blank or non-numeric text, so such input is reset to the default.
         ' Leading digits are kept, as in Val("12abc") = 12.
         If Val(txtScreenWidth.Text) = 0 Then
             txtScreenWidth.Text = StringDecoder.DecodeString(411403114)
         End If
-        If _autoRegenerate Then
+        If _screenSizeEdited Then
             GenerateEbook(True, True)
         End If
     End Sub
 
-    Private Sub OnSecondValueLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenHeight.Leave
+    Private Sub OnScreenHeightLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenHeight.Leave
         If Val(txtScreenHeight.Text) = 0 Then
             txtScreenHeight.Text = StringDecoder.DecodeString(411403124)
         End If
-        If _autoRegenerate Then
+        If _screenSizeEdited Then
             GenerateEbook(True, True)
         End If
     End Sub
@@ -392,10 +392,10 @@ Partial Public Class frmMain
                     A_bDrop = True
                 Case StringDecoder.DecodeString(411403911)
                     A_bDrop = True
-                ' This type is accepted only while _imagesEnabled is set; otherwise it falls
+                ' This type is accepted only while _wordInstalled is set; otherwise it falls
                 ' through to a beep.
                 Case StringDecoder.DecodeString(411403921)
-                    If _imagesEnabled Then
+                    If _wordInstalled Then
                         A_bDrop = True
                     End If
                 Case Else
@@ -407,7 +407,7 @@ Partial Public Class frmMain
             Else
                 _currentPath = fileName
                 ' The cached text is cleared so that the next generation reads the new file.
-                AppStrings.TextValueZero = String.Empty
+                AppStrings.DocumentText = String.Empty
                 RefreshControlStates()
             End If
         End If
@@ -462,7 +462,7 @@ Partial Public Class frmMain
         ' cached text and page are reset so the output starts fresh.
         If cmdConvert.Visible = True Then
             If Not _isBusy Then
-                AppStrings.TextValueZero = String.Empty
+                AppStrings.DocumentText = String.Empty
                 _currentPage = 1
                 GenerateEbook(False, False)
             End If

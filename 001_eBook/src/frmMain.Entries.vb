@@ -44,9 +44,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SaveCurrentEntry()
-        If _outputFilePath <> String.Empty Then
+        If _currentEntry <> String.Empty Then
             ' An empty key or a missing row (-1) means nothing is written.
-            Dim iCurrentIndex As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
+            Dim iCurrentIndex As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _currentEntry)
             If iCurrentIndex <> -1 Then
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404835)) = txtScreenWidth.Text
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404853)) = txtScreenHeight.Text
@@ -106,8 +106,8 @@ Partial Public Class frmMain
         If Not cboMP3Player.SelectedItem Is Nothing Then
 
             ' Saves made later through SaveCurrentEntry look up their row with this key.
-            _outputFilePath = cboMP3Player.SelectedItem
-            Dim iCurrentLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _outputFilePath)
+            _currentEntry = cboMP3Player.SelectedItem
+            Dim iCurrentLine As Integer = DataStore.LocateRecord(StringDecoder.DecodeString(411404819), StringDecoder.DecodeString(411404967), _currentEntry)
             If iCurrentLine <> -1 Then
                 txtScreenWidth.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404835))
                 txtScreenHeight.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404853))
@@ -144,7 +144,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub BrowseEbookFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowseBackground.Click
+    Private Sub BrowseBackgroundImage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowseBackground.Click
         Dim objFileDialog As New OpenFileDialog()
         objFileDialog.CheckFileExists = True
         objFileDialog.Filter = StringDecoder.DecodeString(411404046)
@@ -168,8 +168,8 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub LaunchAppFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblURL.Click
-        RunProgram(StringDecoder.DecodeString(411403396) & AppStrings.TextValueFour)
+    Private Sub OpenURL(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblURL.Click
+        RunProgram(StringDecoder.DecodeString(411403396) & AppStrings.URLText)
     End Sub
 
     Private Sub OnHelpKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -261,8 +261,8 @@ Partial Public Class frmMain
         cmdEditDocument.Enabled = False
         lblURL.Visible = False
         ProgressBar.Minimum = 0
-        ' The bar's range comes from _pageIndex, not from a count of the files to be copied.
-        ProgressBar.Maximum = _pageIndex
+        ' The bar's range comes from _savedPageCount, not from a count of the files to be copied.
+        ProgressBar.Maximum = _savedPageCount
         ProgressBar.Value = 0
         ProgressBar.Visible = True
         Application.DoEvents()
@@ -306,12 +306,12 @@ Partial Public Class frmMain
             If Strings.Right(strTarget, 1) <> StringDecoder.DecodeString(411403960) Then
                 strTarget &= StringDecoder.DecodeString(411403960)
             End If
-            If cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Not (cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne) Then
-                ' The loop runs from 0 through _copyFileCount inclusive, so _copyFileNames must
-                ' hold _copyFileCount + 1 names.
-                For iPos = 0 To _copyFileCount
+            If cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Not (cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem) Then
+                ' The loop runs from 0 through _copyFolderCount inclusive, so _copyFolderNames must
+                ' hold _copyFolderCount + 1 names.
+                For iPos = 0 To _copyFolderCount
                     ' The source is always a folder on the user's desktop, whatever the target is.
-                    CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), strTarget & _copyFileNames(iPos), True)
+                    CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & _copyFolderNames(iPos), strTarget & _copyFolderNames(iPos), True)
                 Next
                 Exit Sub
             End If
@@ -329,9 +329,9 @@ Partial Public Class frmMain
         End If
         If strTarget = String.Empty Then Exit Sub
         Dim iPos As Integer
-        If cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Not (cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne) Then
-            For iPos = 0 To _copyFileCount
-                CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), strTarget & StringDecoder.DecodeString(411403960) & _copyFileNames(iPos), True)
+        If cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Not (cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem) Then
+            For iPos = 0 To _copyFolderCount
+                CopyDirectoryTree(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & _copyFolderNames(iPos), strTarget & StringDecoder.DecodeString(411403960) & _copyFolderNames(iPos), True)
             Next
             Exit Sub
         End If
@@ -372,11 +372,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnEntryKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles trackJPEGQuality.KeyDown
+    Private Sub RegenerateOnQualityKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles trackJPEGQuality.KeyDown
         GenerateEbook(True, True)
     End Sub
 
-    Private Sub OnEntryMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trackJPEGQuality.MouseUp
+    Private Sub RegenerateOnQualityMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trackJPEGQuality.MouseUp
         GenerateEbook(True, True)
     End Sub
 
@@ -443,12 +443,12 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub OnVisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboEncoding.SelectedIndexChanged
+    Private Sub RereadOnEncodingChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboEncoding.SelectedIndexChanged
         If cmdCopyToPlayer.Visible Then
             ' Regenerates only while the send button is visible and nothing is busy, clearing
-            ' TextValueZero and restarting at page 1.
+            ' DocumentText and restarting at page 1.
             If Not _isBusy Then
-                AppStrings.TextValueZero = String.Empty
+                AppStrings.DocumentText = String.Empty
                 _currentPage = 1
                 GenerateEbook(True, False)
             End If
@@ -456,13 +456,13 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub MarkSettingsEdited(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenHeight.TextChanged, txtScreenWidth.TextChanged
+    Private Sub MarkScreenSizeEdited(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtScreenHeight.TextChanged, txtScreenWidth.TextChanged
         ' Sets the flag only; no generation happens here.
-        _autoRegenerate = True
+        _screenSizeEdited = True
     End Sub
 
     Private Sub MarkSettingsClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        _autoRegenerate = True
+        _screenSizeEdited = True
     End Sub
 
 
@@ -471,7 +471,7 @@ Partial Public Class frmMain
     ''' current page again.
     ''' </summary>
     Private Sub EditDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEditDocument.Click
-        frmEdit.DocumentTextBox.Text = AppStrings.TextValueZero
+        frmEdit.DocumentTextBox.Text = AppStrings.DocumentText
         frmEdit.ShowDialog()
         GenerateEbook(True, True)
     End Sub

@@ -38,7 +38,7 @@ Partial Public Class frmMain
         Dim atPageStart As Boolean
         Dim imagePath As String
         If File.Exists(_currentPath) Then
-            _autoRegenerate = False
+            _screenSizeEdited = False
             _hasPendingChanges = False
             If DrawOnePage = False Then Me.Cursor = Cursors.WaitCursor
             ' Disabled for the batch and re-enabled at Finish.
@@ -58,9 +58,9 @@ Partial Public Class frmMain
             End If
             ' Starting the count at -1 makes the first increment store at index 0.
             If Preview = False Then
-                _copyFileCount = -1
-                _copyFileNames = New String(0) {}
-                _pageIndex = 0
+                _copyFolderCount = -1
+                _copyFolderNames = New String(0) {}
+                _savedPageCount = 0
             End If
             If Preview = False Then
                 Me.cmdConvert.Text = StringDecoder.DecodeString(411403948)
@@ -82,7 +82,7 @@ Partial Public Class frmMain
             End If
             ' No parent folder is made when the cboMP3Player choice puts batch folders beside it
             ' rather than inside it.
-            If Preview = False AndAlso (Not Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Or (Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne)) Then
+            If Preview = False AndAlso (Not Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Or (Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem)) Then
                 If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft) = False Then
                     Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft)
                 End If
@@ -146,60 +146,60 @@ Partial Public Class frmMain
             gr.Clear(bgColor)
             ' The extracted text is cached and read only while the cache is empty, so changing
             ' layout settings reruns pagination without reading the file again.
-            If AppStrings.TextValueZero = String.Empty Then
+            If AppStrings.DocumentText = String.Empty Then
                 If _needsFileReload = False Then
                     Select Case sp.ToUpper
                         Case StringDecoder.DecodeString(411402580)
-                            AppStrings.TextValueZero = ReadTextFile(_currentPath)
+                            AppStrings.DocumentText = ReadTextFile(_currentPath)
                         Case StringDecoder.DecodeString(411402590), StringDecoder.DecodeString(411402600)
-                            AppStrings.TextValueZero = ReadTextFile(_currentPath)
-                            AppStrings.TextValueZero = System.Web.HttpUtility.HtmlDecode(AppStrings.TextValueZero)
-                            AppStrings.TextValueZero = StripHTML(AppStrings.TextValueZero)
+                            AppStrings.DocumentText = ReadTextFile(_currentPath)
+                            AppStrings.DocumentText = System.Web.HttpUtility.HtmlDecode(AppStrings.DocumentText)
+                            AppStrings.DocumentText = StripHTML(AppStrings.DocumentText)
                         Case StringDecoder.DecodeString(411402621)
-                            AppStrings.TextValueZero = ExtractBookText(_currentPath)
-                            AppStrings.TextValueZero = System.Web.HttpUtility.HtmlDecode(AppStrings.TextValueZero)
-                            AppStrings.TextValueZero = StripHTML(AppStrings.TextValueZero)
+                            AppStrings.DocumentText = ExtractBookText(_currentPath)
+                            AppStrings.DocumentText = System.Web.HttpUtility.HtmlDecode(AppStrings.DocumentText)
+                            AppStrings.DocumentText = StripHTML(AppStrings.DocumentText)
                         Case StringDecoder.DecodeString(411403911)
-                            AppStrings.TextValueZero = ExtractTextViaEnvironmentTool(_currentPath)
-                            AppStrings.TextValueZero = System.Web.HttpUtility.HtmlDecode(AppStrings.TextValueZero)
-                            AppStrings.TextValueZero = StripHTML(AppStrings.TextValueZero)
+                            AppStrings.DocumentText = ExtractTextViaEnvironmentTool(_currentPath)
+                            AppStrings.DocumentText = System.Web.HttpUtility.HtmlDecode(AppStrings.DocumentText)
+                            AppStrings.DocumentText = StripHTML(AppStrings.DocumentText)
                         Case StringDecoder.DecodeString(411402611)
-                            AppStrings.TextValueZero = ConvertToText(_currentPath)
-                        ' When _imagesEnabled is off, the cache stays empty and no page is
+                            AppStrings.DocumentText = ConvertToText(_currentPath)
+                        ' When _wordInstalled is off, the cache stays empty and no page is
                         ' produced.
                         Case StringDecoder.DecodeString(411403921)
-                            If _imagesEnabled = True Then
-                                AppStrings.TextValueZero = ExtractDOC(_currentPath)
+                            If _wordInstalled = True Then
+                                AppStrings.DocumentText = ExtractDOC(_currentPath)
                             End If
                         Case StringDecoder.DecodeString(411404000)
-                            If _imagesEnabled = True Then
-                                AppStrings.TextValueZero = ExtractDOC(_currentPath)
+                            If _wordInstalled = True Then
+                                AppStrings.DocumentText = ExtractDOC(_currentPath)
                             End If
                         Case Else
-                            AppStrings.TextValueZero = ReadTextFile(_currentPath)
+                            AppStrings.DocumentText = ReadTextFile(_currentPath)
                     End Select
                 Else
-                    AppStrings.TextValueZero = My.Computer.FileSystem.ReadAllText(_currentPath, System.Text.Encoding.Default)
+                    AppStrings.DocumentText = My.Computer.FileSystem.ReadAllText(_currentPath, System.Text.Encoding.Default)
                 End If
             End If
             Dim ot As String
             ' An empty text produces no pages and goes straight to restoring the form.
-            If AppStrings.TextValueZero <> String.Empty Then
-                ot = AppStrings.TextValueZero.ToUpper
+            If AppStrings.DocumentText <> String.Empty Then
+                ot = AppStrings.DocumentText.ToUpper
                 ' The value is set from charPos - 1, so it never passes this maximum.
-                Me.ProgressBar.Maximum = AppStrings.TextValueZero.Length
+                Me.ProgressBar.Maximum = AppStrings.DocumentText.Length
                 ' This path shape must match the ones built at rollover and in the final rename,
                 ' or those steps look for a folder that does not exist.
-                If Preview = False AndAlso Not Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
+                If Preview = False AndAlso Not Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
                     FolderName = StringDecoder.DecodeString(411404011) & Format(CInt(Me.cboPagesPerFolder.SelectedItem), StringDecoder.DecodeString(411404023))
                     If Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
                         If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName) = False Then
                             Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
                         End If
                         If Preview = False Then
-                            _copyFileCount += 1
-                            ReDim Preserve _copyFileNames(_copyFileCount)
-                            _copyFileNames(_copyFileCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
+                            _copyFolderCount += 1
+                            ReDim Preserve _copyFolderNames(_copyFolderCount)
+                            _copyFolderNames(_copyFolderCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
                         End If
                     Else
                         If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName) = False Then
@@ -218,22 +218,22 @@ Partial Public Class frmMain
                     ' and is left unconsumed. The next pass then meets it again with atPageStart
                     ' set, reads the text up to the end marker into lb, and skips the end marker
                     ' plus at most one of each of the two following characters.
-                    If String.Equals(Mid(AppStrings.TextValueZero, charPos, 2), StringDecoder.DecodeString(411403778)) And _needsFileReload = True Then
+                    If String.Equals(Mid(AppStrings.DocumentText, charPos, 2), StringDecoder.DecodeString(411403778)) And _needsFileReload = True Then
                         If flag = False And charPos > 2 And atPageStart = False Then
                             flag = True
                             jp = True
                         Else
                             atPageStart = False
-                            markerEnd = InStr(charPos, AppStrings.TextValueZero, StringDecoder.DecodeString(411403787))
+                            markerEnd = InStr(charPos, AppStrings.DocumentText, StringDecoder.DecodeString(411403787))
                             If markerEnd > 0 Then
-                                lb = Mid(AppStrings.TextValueZero, charPos + 2, markerEnd - charPos - 2)
+                                lb = Mid(AppStrings.DocumentText, charPos + 2, markerEnd - charPos - 2)
                                 charPos = markerEnd + 2
-                                If String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411405448)) Then charPos += 1
-                                If String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411403796)) Then charPos += 1
+                                If String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411405448)) Then charPos += 1
+                                If String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411403796)) Then charPos += 1
                             End If
                             ' Keeps charPos at most one past the end, so the loop condition ends
                             ' the run.
-                            If charPos > Len(AppStrings.TextValueZero) Then charPos = Len(AppStrings.TextValueZero) + 1
+                            If charPos > Len(AppStrings.DocumentText) Then charPos = Len(AppStrings.DocumentText) + 1
                         End If
                     End If
                     ' The marker is matched in the upper-cased copy, so case is ignored. This
@@ -252,8 +252,8 @@ Partial Public Class frmMain
                         ' With chkIgnoreEnters unchecked, every occurrence ends the line. With it
                         ' checked and the character alone, it becomes a single joiner, so lines
                         ' flow together.
-                        If String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411405448)) AndAlso charPos > 1 Then
-                            If (String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411405448)) Or String.Equals(Mid(AppStrings.TextValueZero, charPos - 1, 1), StringDecoder.DecodeString(411403796))) And Me.chkIgnoreEnters.Checked = True Then
+                        If String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411405448)) AndAlso charPos > 1 Then
+                            If (String.Equals(Mid(AppStrings.DocumentText, charPos - 1, 1), StringDecoder.DecodeString(411405448)) Or String.Equals(Mid(AppStrings.DocumentText, charPos - 1, 1), StringDecoder.DecodeString(411403796))) And Me.chkIgnoreEnters.Checked = True Then
                                 jp = True
                                 fl = True
                                 charPos += 1
@@ -264,7 +264,7 @@ Partial Public Class frmMain
                                 dl = dl & StringDecoder.DecodeString(411404588)
                             End If
                         End If
-                        If Len(dl) > 0 AndAlso gr.MeasureString(dl & Mid(AppStrings.TextValueZero, charPos, 1), textFont).Width > CInt(ScreenX - rs - ts) Then
+                        If Len(dl) > 0 AndAlso gr.MeasureString(dl & Mid(AppStrings.DocumentText, charPos, 1), textFont).Width > CInt(ScreenX - rs - ts) Then
                             ' When the line would overflow, it breaks at the last joiner in dl.
                             ' With dl 13 characters long and its last joiner at position 10,
                             ' charPos moves back 3 so those characters are read again on the next
@@ -280,13 +280,13 @@ Partial Public Class frmMain
                             jp = True
                         End If
                         If Not jp Then
-                            If Mid(AppStrings.TextValueZero, charPos, 1) <> StringDecoder.DecodeString(411403796) And Mid(AppStrings.TextValueZero, charPos, 1) <> StringDecoder.DecodeString(411405448) AndAlso Not (dl = String.Empty And String.Equals(Mid(AppStrings.TextValueZero, charPos, 1), StringDecoder.DecodeString(411404588))) Then
-                                dl = dl & Mid(AppStrings.TextValueZero, charPos, 1)
+                            If Mid(AppStrings.DocumentText, charPos, 1) <> StringDecoder.DecodeString(411403796) And Mid(AppStrings.DocumentText, charPos, 1) <> StringDecoder.DecodeString(411405448) AndAlso Not (dl = String.Empty And String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411404588))) Then
+                                dl = dl & Mid(AppStrings.DocumentText, charPos, 1)
                             End If
                             charPos += 1
                         End If
                     End If
-                    If jp = True Or charPos > Len(AppStrings.TextValueZero) Then
+                    If jp = True Or charPos > Len(AppStrings.DocumentText) Then
                         If Not lineNo > maxLines Then
                             If Me.chkRightToLeft.Checked = False Then
                                 ' Line y is textFont.Height times (lineNo - 1) plus ls: height 19,
@@ -307,7 +307,7 @@ Partial Public Class frmMain
                         ' then end only at a start marker or at the end of the text, and lines
                         ' past maxLines are counted but never drawn because of the lineNo check
                         ' above.
-                        If (lineNo > maxLines And _needsFileReload = False) Or charPos > Len(AppStrings.TextValueZero) Or flag Then
+                        If (lineNo > maxLines And _needsFileReload = False) Or charPos > Len(AppStrings.DocumentText) Or flag Then
                             ' pg and rp advance together here and nowhere else, so both hold the
                             ' 1-based number of the page just finished.
                             pg = pg + 1
@@ -407,7 +407,7 @@ Partial Public Class frmMain
                                     _isRegenerationPending = False
                                     Exit Do
                                 End If
-                                If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
+                                If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
                                     fp += 1
                                     ' fp counts the pages in the current batch folder. With 50 per
                                     ' folder, page 51 resets fp to 1 and opens a folder named for
@@ -421,9 +421,9 @@ Partial Public Class frmMain
                                                 Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
                                             End If
                                             If Preview = False Then
-                                                _copyFileCount += 1
-                                                ReDim Preserve _copyFileNames(_copyFileCount)
-                                                _copyFileNames(_copyFileCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
+                                                _copyFolderCount += 1
+                                                ReDim Preserve _copyFolderNames(_copyFolderCount)
+                                                _copyFolderNames(_copyFolderCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
                                             End If
                                         Else
                                             If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName) = False Then
@@ -451,7 +451,7 @@ Partial Public Class frmMain
                                     Extension = StringDecoder.DecodeString(411404284)
                                 End If
                                 Dim SavePath As String
-                                If Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
+                                If Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
                                     SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
                                 ElseIf Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
                                     SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
@@ -483,7 +483,7 @@ Partial Public Class frmMain
                                     Case Else
                                         b1.Save(SavePath, imgFormat)
                                 End Select
-                                _pageIndex += 1
+                                _savedPageCount += 1
                             End If
                             ' RotateFlip has swapped b1's width and height, so the next page needs
                             ' a fresh bitmap in layout size, with its own Graphics and text hint.
@@ -506,7 +506,7 @@ Partial Public Class frmMain
                         End If
                         dl = String.Empty
                     End If
-                Loop While charPos <= Len(AppStrings.TextValueZero)
+                Loop While charPos <= Len(AppStrings.DocumentText)
                 ' When the requested page is past the end, no page was shown this run, and
                 ' _currentPage is clamped to the last page.
                 If DrawOnePage = True Then
@@ -519,7 +519,7 @@ Partial Public Class frmMain
                     ' appended: a range ending in 100 with pg = 73 ends in 73. A folder already
                     ' holding the target name is deleted with its contents first. Names without
                     ' the joiner, or already ending in the real last page, are left as they are.
-                    If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.TextValueOne Then
+                    If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
                         Dim bn As String = FolderName
                         idx = InStr(1, bn, StringDecoder.DecodeString(411404256))
                         If idx > 0 Then
@@ -530,7 +530,7 @@ Partial Public Class frmMain
                                         Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn, True)
                                     End If
                                     Directory.Move(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName, Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn)
-                                    If Preview = False Then _copyFileNames(_copyFileCount) = ft & StringDecoder.DecodeString(411404588) & bn
+                                    If Preview = False Then _copyFolderNames(_copyFolderCount) = ft & StringDecoder.DecodeString(411404588) & bn
                                 Else
                                     If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
                                         Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn, True)
@@ -561,7 +561,7 @@ Finish:
                 Me.groupMargins.Enabled = True
                 Me.ProgressBar.Visible = False
                 Me.chkAntialias.Enabled = True
-                Me.cmdConvert.Text = AppStrings.TextValueTwo
+                Me.cmdConvert.Text = AppStrings.ConvertButtonText
                 Me.lblURL.Visible = True
             End If
             If Preview = False Then Me.cmdCopyToPlayer.Enabled = True

@@ -6,18 +6,18 @@ Imports href.Utils.EncodingTools
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Dim _copyFileNames() As String
-    Dim _copyFileCount As Integer
+    Dim _copyFolderNames() As String
+    Dim _copyFolderCount As Integer
     Dim _isSyncingOptions As Boolean
     Dim _currentPath As String
     Dim _isRegenerationPending As Boolean
     Dim _needsFileReload As Boolean = False
-    Dim _outputFilePath As String
-    Dim _pageIndex As Integer
-    Dim _imagesEnabled As Boolean
+    Dim _currentEntry As String
+    Dim _savedPageCount As Integer
+    Dim _wordInstalled As Boolean
     Dim _isBusy As Boolean
     Dim _exportFormat As String
-    Dim _autoRegenerate As Boolean
+    Dim _screenSizeEdited As Boolean
     Dim _hasPendingChanges As Boolean
     Dim _inputsEdited As Boolean
     Dim _currentPage As Integer = 1
@@ -114,13 +114,13 @@ Partial Public Class frmMain
 
 #Region " Utils "
     ''' <summary>
-    ''' The encoding list's first entry, AppStrings.TextValueThree, selects OpenTextFile's own
+    ''' The encoding list's first entry, AppStrings.AutoEncodingItem, selects OpenTextFile's own
     ''' encoding handling. Any other entry is an EncodingInfo.Name and is passed to
     ''' Encoding.GetEncoding. Only that first branch catches errors; exceptions from the
     ''' named-encoding branch reach the caller.
     ''' </summary>
     Public Function ReadTextFile(ByVal filename As String) As String
-        If Not (cboEncoding.SelectedItem = AppStrings.TextValueThree) Then
+        If Not (cboEncoding.SelectedItem = AppStrings.AutoEncodingItem) Then
             Dim Encodage As System.Text.Encoding = System.Text.Encoding.GetEncoding(cboEncoding.SelectedItem)
             Dim reader As New IO.StreamReader(filename, Encodage)
             Dim text As String = reader.ReadToEnd
@@ -285,24 +285,24 @@ Partial Public Class frmMain
 
         ' Only the first two letters of the culture name are compared, so every region of that
         ' language matches. This must run before the combo boxes below are filled, because
-        ' TextValueOne and TextValueThree are added as items. ReadTextFile later compares against
-        ' TextValueThree.
+        ' AllPagesItem and AutoEncodingItem are added as items. ReadTextFile later compares against
+        ' AutoEncodingItem.
         If Mid(Globalization.CultureInfo.CurrentCulture.Name.ToLower, 1, 2) = StringDecoder.DecodeString(411405779) Then
-            AppStrings.TextValueOne = StringDecoder.DecodeString(411405788)
-            AppStrings.TextValueTwo = StringDecoder.DecodeString(411405800)
-            AppStrings.TextValueThree = StringDecoder.DecodeString(411405574)
+            AppStrings.AllPagesItem = StringDecoder.DecodeString(411405788)
+            AppStrings.ConvertButtonText = StringDecoder.DecodeString(411405800)
+            AppStrings.AutoEncodingItem = StringDecoder.DecodeString(411405574)
         End If
 
-        lblURL.Text = AppStrings.TextValueFour
+        lblURL.Text = AppStrings.URLText
         ' AutoSize is turned on only for an empty label; otherwise the designer size is kept.
-        If AppStrings.TextValueFour = String.Empty Then lblURL.AutoSize = True
+        If AppStrings.URLText = String.Empty Then lblURL.AutoSize = True
 
         ' LoadConfig must come before the DataStore tables are read further down in this method.
         DataStore.LoadConfig()
 
         ' Besides the file-type filter used in BrowseForInputFile, this call also sets
         ' _exportFormat.
-        _imagesEnabled = IsWordInstalled()
+        _wordInstalled = IsWordInstalled()
 
         ' Add Degree Symbol
         chkRotate90.Text = chkRotate90.Text & Chr(176)
@@ -351,7 +351,7 @@ Partial Public Class frmMain
         cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405676))
         cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411405686))
         cboPagesPerFolder.Items.Add(StringDecoder.DecodeString(411402881))
-        cboPagesPerFolder.Items.Add(AppStrings.TextValueOne)
+        cboPagesPerFolder.Items.Add(AppStrings.AllPagesItem)
         cboPagesPerFolder.SelectedIndex = 1
 
         cboImageType.Items.Add(StringDecoder.DecodeString(411404292))
@@ -359,7 +359,7 @@ Partial Public Class frmMain
         cboImageType.Items.Add(StringDecoder.DecodeString(411402902))
 
         ' Encoding
-        cboEncoding.Items.Add(AppStrings.TextValueThree)
+        cboEncoding.Items.Add(AppStrings.AutoEncodingItem)
 
         ' Encoding names are sorted for display. The auto entry was added first, so index 0 stays
         ' the auto choice and ReadTextFile takes that branch by default.
@@ -414,7 +414,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Private Sub RegenerateOnDragDrop(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMP3Player.SelectedIndexChanged
+    Private Sub SwitchEntry(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMP3Player.SelectedIndexChanged
         ' The current entry is saved before another is loaded so its edits are not lost. _isBusy
         ' keeps the change handlers fired during loading from each regenerating, leaving one
         ' GenerateEbook call at the end.
@@ -457,7 +457,7 @@ Partial Public Class frmMain
             GenerateEbook(True, True)
         End If
     End Sub
-    Private Sub OnFirstOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRotate90.CheckedChanged
+    Private Sub OnRotate90Checked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRotate90.CheckedChanged
         ' chkRotate90 and chkRotate270 are mutually exclusive. _isSyncingOptions stops the handler of
         ' the box being unchecked here from regenerating a second time. It is cleared only after
         ' GenerateEbook returns.
@@ -472,7 +472,7 @@ Partial Public Class frmMain
             _isSyncingOptions = False
         End If
     End Sub
-    Private Sub OnSecondOptionChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRotate270.CheckedChanged
+    Private Sub OnRotate270Checked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRotate270.CheckedChanged
         If Not _isSyncingOptions AndAlso Not _isBusy Then
             If chkRotate270.Checked Then
                 _isSyncingOptions = True
@@ -492,7 +492,7 @@ Partial Public Class frmMain
 
         ' The offered file types depend on whether IsWordInstalled found the registry key at load
         ' time.
-        If _imagesEnabled Then
+        If _wordInstalled Then
             dlgOpen.Filter = StringDecoder.DecodeString(411402936)
         Else
             dlgOpen.Filter = StringDecoder.DecodeString(411403175)
@@ -502,9 +502,9 @@ Partial Public Class frmMain
 
         ' A cancelled dialog leaves FileName empty and nothing changes.
         If dlgOpen.FileName <> String.Empty Then
-            AppStrings.TextValueZero = String.Empty
+            AppStrings.DocumentText = String.Empty
             _currentPath = dlgOpen.FileName
-            ' Choosing a new file clears the reload flag and the stored AppStrings.TextValueZero
+            ' Choosing a new file clears the reload flag and the stored AppStrings.DocumentText
             ' before RefreshControlStates updates the controls.
             _needsFileReload = False
             RefreshControlStates()
