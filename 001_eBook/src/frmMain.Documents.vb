@@ -71,8 +71,8 @@ Partial Public Class frmMain
         ' GenerateEbook call.
         If Not _isBusy Then
             If cboImageType.SelectedItem = StringDecoder.DecodeString(411403134) Then
-                ' groupJPEG follows groupBackground's enabled state, so its options stay locked while
-                ' the main panel is locked.
+                ' groupJPEG follows groupBackground's enabled state, so it stays locked while
+                ' generation has locked the options.
                 groupJPEG.Enabled = groupBackground.Enabled
                 groupJPEG.Visible = True
             Else
@@ -92,9 +92,9 @@ Partial Public Class frmMain
     End Sub
 
     Function ExtractBookText(ByVal fileName As String) As String
-        Dim A_sTempfIleSTring As String
+        Dim combinedText As String
 
-        Dim A_sFolder As String
+        Dim bookText As String
 
         If IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411402386)) = False Then
             MsgBox(StringDecoder.DecodeString(411402407), MsgBoxStyle.OkOnly)
@@ -117,9 +117,7 @@ Partial Public Class frmMain
         MyProcess.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411402386)
         MyProcess.StartInfo.WindowStyle = System.Diagnostics.ProcessWindowStyle.Hidden
 
-        Dim argument As String
-        argument = StringDecoder.DecodeString(411402466) & _currentPath & StringDecoder.DecodeString(411402474) & Path.GetTempPath & StringDecoder.DecodeString(411402484)
-        MyProcess.StartInfo.Arguments = argument
+        MyProcess.StartInfo.Arguments = StringDecoder.DecodeString(411402466) & _currentPath & StringDecoder.DecodeString(411402474) & Path.GetTempPath & StringDecoder.DecodeString(411402484)
         MyProcess.Start()
         ' This blocks the UI thread until the tool exits. The exit code is never read, so success
         ' is judged only by which output files exist.
@@ -135,20 +133,20 @@ Partial Public Class frmMain
                     ' The value starts 7 characters after the first marker and ends at the next
                     ' delimiter. A line with no delimiter after the marker is skipped.
                     If nPos2 = 0 Then Continue For
-                    Dim A_sOEBPS As String = Mid(flLines(nCounter), nPos + 7, nPos2 - nPos - 7)
+                    Dim itemId As String = Mid(flLines(nCounter), nPos + 7, nPos2 - nPos - 7)
                     For nCounter2 As Integer = 0 To UBound(flLines)
-                        nPos2 = InStr(flLines(nCounter2).ToLower, StringDecoder.DecodeString(411402271) & A_sOEBPS.ToLower & StringDecoder.DecodeString(411402466))
+                        nPos2 = InStr(flLines(nCounter2).ToLower, StringDecoder.DecodeString(411402271) & itemId.ToLower & StringDecoder.DecodeString(411402466))
                         If nPos2 > 0 Then
                             nPos2 = InStr(flLines(nCounter2).ToLower, StringDecoder.DecodeString(411402282))
                             If nPos2 > 0 Then
                                 Dim nPos3 As Integer = InStr(nPos2 + 6, flLines(nCounter2), StringDecoder.DecodeString(411402466))
                                 If nPos3 > 0 Then
-                                    Dim A_sOEBPSFOlder As String = Mid(flLines(nCounter2), nPos2 + 6, nPos3 - nPos2 - 6)
+                                    Dim itemPath As String = Mid(flLines(nCounter2), nPos2 + 6, nPos3 - nPos2 - 6)
                                     ' The resolved path must stay under the extraction folder and
                                     ' the file must exist. Only then is its text appended, in the
                                     ' order the entries appear in the scanned file.
-                                    If IsWithinFolder(Path.GetTempPath & StringDecoder.DecodeString(411402295), A_sOEBPSFOlder) AndAlso File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402295) & A_sOEBPSFOlder) Then
-                                        A_sTempfIleSTring = A_sTempfIleSTring & File.ReadAllText(Path.GetTempPath & StringDecoder.DecodeString(411402295) & A_sOEBPSFOlder)
+                                    If IsWithinFolder(Path.GetTempPath & StringDecoder.DecodeString(411402295), itemPath) AndAlso File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402295) & itemPath) Then
+                                        combinedText = combinedText & File.ReadAllText(Path.GetTempPath & StringDecoder.DecodeString(411402295) & itemPath)
                                     End If
                                 End If
                             End If
@@ -158,32 +156,32 @@ Partial Public Class frmMain
             Next nCounter
             ' The combined text is written even when nothing matched, so an empty result file can
             ' exist.
-            File.WriteAllText(Path.GetTempPath & StringDecoder.DecodeString(411402452), A_sTempfIleSTring)
+            File.WriteAllText(Path.GetTempPath & StringDecoder.DecodeString(411402452), combinedText)
             ' Only the first file matching the pattern is processed.
             Exit For
         Next foundFile
         If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402452)) Then
-            A_sFolder = ReadTextFile(Path.GetTempPath & StringDecoder.DecodeString(411402452))
+            bookText = ReadTextFile(Path.GetTempPath & StringDecoder.DecodeString(411402452))
         End If
 
 
         ' If the combined text is empty, the fallback reads the largest matching file instead.
-        If A_sFolder = String.Empty Then
-            Dim nlarge As Integer
-            Dim A_sLargestFile As String = String.Empty
+        If bookText = String.Empty Then
+            Dim largestLength As Integer
+            Dim largestFile As String = String.Empty
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Path.GetTempPath & StringDecoder.DecodeString(411402436), FileIO.SearchOption.SearchTopLevelOnly, StringDecoder.DecodeString(411402312))
-                ' nlarge starts at 0, so zero-length files are never chosen. Lengths above
+                ' largestLength starts at 0, so zero-length files are never chosen. Lengths above
                 ' Integer.MaxValue make CInt throw an OverflowException.
-                If My.Computer.FileSystem.GetFileInfo(foundFile).Length > nlarge Then
-                    A_sLargestFile = foundFile
-                    nlarge = CInt(My.Computer.FileSystem.GetFileInfo(foundFile).Length)
+                If My.Computer.FileSystem.GetFileInfo(foundFile).Length > largestLength Then
+                    largestFile = foundFile
+                    largestLength = CInt(My.Computer.FileSystem.GetFileInfo(foundFile).Length)
                 End If
             Next foundFile
 
-            If A_sLargestFile = String.Empty Then
-                A_sFolder = String.Empty
+            If largestFile = String.Empty Then
+                bookText = String.Empty
             Else
-                A_sFolder = ReadTextFile(A_sLargestFile)
+                bookText = ReadTextFile(largestFile)
             End If
         End If
 
@@ -194,15 +192,15 @@ Partial Public Class frmMain
         If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402452)) Then
             File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411402452))
         End If
-        Return A_sFolder
+        Return bookText
 
     End Function
 
     Function ExtractTextViaEnvironmentTool(ByVal fileName As String) As String
-        Dim A_sTempfIleSTring As String
-        Dim A_sOEBPSFOlder2 As String
+        Dim combinedText As String
+        Dim itemPath As String
 
-        Dim A_sFolder As String
+        Dim bookText As String
 
         ' If the environment variable is unset, GetEnvironmentVariable returns Nothing and only
         ' the suffix is checked.
@@ -223,9 +221,7 @@ Partial Public Class frmMain
         MyProcess.StartInfo.FileName = System.Environment.GetEnvironmentVariable(StringDecoder.DecodeString(411402325)) & StringDecoder.DecodeString(411402338)
         MyProcess.StartInfo.WindowStyle = System.Diagnostics.ProcessWindowStyle.Hidden
 
-        Dim argument As String
-        argument = StringDecoder.DecodeString(411402643) & Path.GetTempPath & StringDecoder.DecodeString(411402661) & _currentPath
-        MyProcess.StartInfo.Arguments = argument
+        MyProcess.StartInfo.Arguments = StringDecoder.DecodeString(411402643) & Path.GetTempPath & StringDecoder.DecodeString(411402661) & _currentPath
         MyProcess.Start()
         MyProcess.WaitForExit()
 
@@ -237,29 +233,29 @@ Partial Public Class frmMain
                     ' The second search starts at nPos, so the second marker only counts when it
                     ' appears at or after the first one.
                     nPos = InStr(nPos, flLines(nCounter).ToLower, StringDecoder.DecodeString(411402709))
-                    ' A_sOEBPSFOlder2 is declared outside the loop, so it is cleared here: a line
+                    ' itemPath is declared outside the loop, so it is cleared here: a line
                     ' without the second marker or the end delimiter after it names no path.
-                    A_sOEBPSFOlder2 = Nothing
+                    itemPath = Nothing
                     If nPos > 0 Then
                         Dim nPos4 As Integer = InStr(nPos, flLines(nCounter), StringDecoder.DecodeString(411402723))
-                        If nPos4 > 0 Then A_sOEBPSFOlder2 = Mid(flLines(nCounter), nPos + 7, nPos4 - nPos - 7)
+                        If nPos4 > 0 Then itemPath = Mid(flLines(nCounter), nPos + 7, nPos4 - nPos - 7)
                     End If
-                    ' Before any path has been found, A_sOEBPSFOlder2 is Nothing. The
+                    ' Before any path has been found, itemPath is Nothing. The
                     ' concatenation then names the folder itself, which File.Exists rejects.
-                    If IsWithinFolder(Path.GetTempPath & StringDecoder.DecodeString(411402295), A_sOEBPSFOlder2) AndAlso File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402295) & A_sOEBPSFOlder2) Then
+                    If IsWithinFolder(Path.GetTempPath & StringDecoder.DecodeString(411402295), itemPath) AndAlso File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402295) & itemPath) Then
 
-                        A_sTempfIleSTring = A_sTempfIleSTring & File.ReadAllText(Path.GetTempPath & StringDecoder.DecodeString(411402295) & A_sOEBPSFOlder2)
+                        combinedText = combinedText & File.ReadAllText(Path.GetTempPath & StringDecoder.DecodeString(411402295) & itemPath)
                     End If
                 End If
 
 
             Next nCounter
-            File.WriteAllText(Path.GetTempPath & StringDecoder.DecodeString(411402629), A_sTempfIleSTring)
+            File.WriteAllText(Path.GetTempPath & StringDecoder.DecodeString(411402629), combinedText)
             Exit For
         Next foundFile
 
         If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402629)) Then
-            A_sFolder = ReadTextFile(Path.GetTempPath & StringDecoder.DecodeString(411402629))
+            bookText = ReadTextFile(Path.GetTempPath & StringDecoder.DecodeString(411402629))
         End If
 
         'Delete Temp Folder
@@ -269,11 +265,11 @@ Partial Public Class frmMain
         If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402629)) Then
             File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411402629))
         End If
-        Return A_sFolder
+        Return bookText
     End Function
 
     Function ConvertToText(ByVal fileName As String) As String
-        Dim A_sFolder As String
+        Dim bookText As String
 
         If IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411402732)) = False Then
             MsgBox(StringDecoder.DecodeString(411402496), MsgBoxStyle.OkOnly)
@@ -289,20 +285,18 @@ Partial Public Class frmMain
         MyProcess.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411402732)
         MyProcess.StartInfo.WindowStyle = System.Diagnostics.ProcessWindowStyle.Hidden
 
-        Dim argument As String
-        argument = StringDecoder.DecodeString(411402538) & _currentPath & StringDecoder.DecodeString(411402474) & Path.GetTempPath & StringDecoder.DecodeString(411402557)
-        MyProcess.StartInfo.Arguments = argument
+        MyProcess.StartInfo.Arguments = StringDecoder.DecodeString(411402538) & _currentPath & StringDecoder.DecodeString(411402474) & Path.GetTempPath & StringDecoder.DecodeString(411402557)
         MyProcess.Start()
         MyProcess.WaitForExit()
 
         If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411402524)) Then
-            A_sFolder = ReadTextFile(Path.GetTempPath & StringDecoder.DecodeString(411402524))
+            bookText = ReadTextFile(Path.GetTempPath & StringDecoder.DecodeString(411402524))
             File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411402524))
         Else
-            A_sFolder = String.Empty
+            bookText = String.Empty
         End If
 
-        Return A_sFolder
+        Return bookText
 
     End Function
 
@@ -373,7 +367,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OpenDocument(ByVal fileName As String)
-        Dim A_bDrop As Boolean
+        Dim accepted As Boolean
 
         ' The search starts at the end (-1), so the last delimiter is used. With no delimiter,
         ' nPoint is 0 and the drop is ignored without a beep.
@@ -383,26 +377,26 @@ Partial Public Class frmMain
             Dim sExtension As String = Mid(fileName, nPoint + 1).ToUpper
             Select Case sExtension
                 Case StringDecoder.DecodeString(411402580)
-                    A_bDrop = True
+                    accepted = True
                 Case StringDecoder.DecodeString(411402590), StringDecoder.DecodeString(411402600)
-                    A_bDrop = True
+                    accepted = True
                 Case StringDecoder.DecodeString(411402611)
-                    A_bDrop = True
+                    accepted = True
                 Case StringDecoder.DecodeString(411402621)
-                    A_bDrop = True
+                    accepted = True
                 Case StringDecoder.DecodeString(411403911)
-                    A_bDrop = True
+                    accepted = True
                 ' This type is accepted only while _wordInstalled is set; otherwise it falls
                 ' through to a beep.
                 Case StringDecoder.DecodeString(411403921)
                     If _wordInstalled Then
-                        A_bDrop = True
+                        accepted = True
                     End If
                 Case Else
-                    A_bDrop = False
+                    accepted = False
             End Select
 
-            If Not A_bDrop Then
+            If Not accepted Then
                 Beep()
             Else
                 _currentPath = fileName
@@ -419,7 +413,7 @@ Partial Public Class frmMain
     ''' that is not installed.
     ''' </summary>
     Private Function PickFontStyle(ByVal fontName As String) As FontStyle
-        Dim A_FontStyle As FontStyle
+        Dim availableStyle As FontStyle
         Dim myFamily As FontFamily
 
         ' Create a FontFamily from the given name.
@@ -427,26 +421,26 @@ Partial Public Class frmMain
 
         ' Check whether the font face supports regular text.
         If myFamily.IsStyleAvailable(FontStyle.Regular) Then
-            A_FontStyle = FontStyle.Regular
+            availableStyle = FontStyle.Regular
 
         Else
             If myFamily.IsStyleAvailable(FontStyle.Bold) Then
-                A_FontStyle = FontStyle.Bold
+                availableStyle = FontStyle.Bold
 
             Else
                 If myFamily.IsStyleAvailable(FontStyle.Italic) Then
-                    A_FontStyle = FontStyle.Italic
+                    availableStyle = FontStyle.Italic
 
                 Else
                     If myFamily.IsStyleAvailable(FontStyle.Underline) Then
-                        A_FontStyle = FontStyle.Underline
+                        availableStyle = FontStyle.Underline
 
                     Else
                         If myFamily.IsStyleAvailable(FontStyle.Strikeout) Then
-                            A_FontStyle = FontStyle.Strikeout
+                            availableStyle = FontStyle.Strikeout
 
                         Else
-                            A_FontStyle = FontStyle.Regular
+                            availableStyle = FontStyle.Regular
 
                         End If
                     End If
@@ -454,7 +448,7 @@ Partial Public Class frmMain
             End If
         End If
         myFamily.Dispose()
-        Return A_FontStyle
+        Return availableStyle
     End Function
 
     Private Sub RegenerateOnShow(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -57,7 +57,7 @@ Partial Public Class frmMain
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405197)) = chkRotate270.Checked
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405213)) = chkAntialias.Checked
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405232)) = txtBackgroundImage.Text
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405254)) = CType(trackJPEGQuality, TrackBar).Value
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405254)) = trackJPEGQuality.Value
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405272)) = chkCompressPNG.Checked
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405290)) = cboFont.SelectedItem
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405305)) = cboFontSize.SelectedItem
@@ -118,10 +118,10 @@ Partial Public Class frmMain
                 chkRotate270.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405197))
                 chkAntialias.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405213))
                 txtBackgroundImage.Text = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405232))
-                CType(trackJPEGQuality, TrackBar).Value = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405254))
+                trackJPEGQuality.Value = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405254))
                 ' Kept in the same format as UpdateTrackLabel so the label matches the restored
                 ' value.
-                lblJPEGQuality.Text = CType(trackJPEGQuality, TrackBar).Value & StringDecoder.DecodeString(411404038)
+                lblJPEGQuality.Text = trackJPEGQuality.Value & StringDecoder.DecodeString(411404038)
                 chkCompressPNG.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405272))
                 SelectComboItem(cboFont, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405290)))
                 SelectComboItem(cboFontSize, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405305)))
@@ -130,7 +130,7 @@ Partial Public Class frmMain
                 ' Derived rather than stored: the trackbar is set to 255 minus the red channel of
                 ' the restored colour, so a red of 55 gives 200 and the result always falls in 0
                 ' to 255.
-                CType(ForeColorTrackBar, TrackBar).Value = 255 - lblForeColor.BackColor.R
+                ForeColorTrackBar.Value = 255 - lblForeColor.BackColor.R
                 chkIgnoreEnters.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411404998))
                 chkRightToLeft.Checked = DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405026))
                 SelectComboItem(cboEncoding, DataStore.theData.Tables(StringDecoder.DecodeString(411404952)).Rows(0).Item(StringDecoder.DecodeString(411405044)))
@@ -381,7 +381,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub UpdateTrackLabel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trackJPEGQuality.ValueChanged
-        lblJPEGQuality.Text = CType(trackJPEGQuality, TrackBar).Value & StringDecoder.DecodeString(411404038)
+        lblJPEGQuality.Text = trackJPEGQuality.Value & StringDecoder.DecodeString(411404038)
     End Sub
 
     Private Sub DeleteSelectedEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetTemplateToolStripMenuItem.Click

@@ -10,30 +10,30 @@ Partial Public Class frmMain
     ''' every page is shown and saved under a folder on the desktop.
     ''' </summary>
     Public Sub GenerateEbook(ByVal Preview As Boolean, Optional ByVal DrawOnePage As Boolean = False)
-        Dim lb As String
+        Dim markerText As String
         Dim charPos As Integer = 1
         Dim lineNo As Integer = 1
         Dim pg As Integer = 0
         Dim rp As Integer = 0
-        Dim dl As String = String.Empty
-        Dim fl As Boolean
+        Dim lineText As String = String.Empty
+        Dim blankLineAfter As Boolean
         Dim textFont As Font
-        Dim jp As Boolean
+        Dim lineBreak As Boolean
         Dim spacePos As Integer, markerEnd As Integer
-        Dim ls As Integer = 8
-        Dim rs As Integer = 8
-        Dim ts As Integer = 8
-        Dim bs As Integer = 8
+        Dim topMargin As Integer = 8
+        Dim leftMargin As Integer = 8
+        Dim rightMargin As Integer = 8
+        Dim bottomMargin As Integer = 8
         Dim ScreenX As Integer, ScreenY As Integer
-        Dim ft As String
-        Dim bh As Brush
+        Dim baseName As String
+        Dim textBrush As Brush
         Dim bgColor As Color
         Dim imgFormat As ImageFormat
         Dim idx As Integer, maxLines As Integer
-        Dim fp As Integer
+        Dim folderPageCount As Integer
         Dim FolderName As String = String.Empty
-        Dim sp As String = String.Empty
-        Dim flag As Boolean = False
+        Dim fileExtension As String = String.Empty
+        Dim pageBreak As Boolean = False
         Dim pendingImage As Boolean
         Dim atPageStart As Boolean
         Dim imagePath As String
@@ -67,30 +67,31 @@ Partial Public Class frmMain
                 Me.ProgressBar.Visible = True
             End If
             If _needsFileReload = True Then Me.cboPagesPerFolder.SelectedIndex = Me.cboPagesPerFolder.Items.Count - 1
-            ' ft becomes the part after the last separator string. sp takes what follows the last
-            ' second delimiter and picks the reader below, and ft keeps only what precedes it.
+            ' baseName becomes the part after the last separator string. fileExtension takes what
+            ' follows the last second delimiter and picks the reader below, and baseName keeps only
+            ' what precedes it.
             idx = InStrRev(_currentPath, StringDecoder.DecodeString(411403960))
             If idx > 0 Then
-                ft = Mid(_currentPath, idx + 1)
+                baseName = Mid(_currentPath, idx + 1)
             Else
-                ft = _currentPath
+                baseName = _currentPath
             End If
-            idx = InStrRev(ft, StringDecoder.DecodeString(411402572))
+            idx = InStrRev(baseName, StringDecoder.DecodeString(411402572))
             If idx > 0 Then
-                sp = Mid(ft, idx + 1)
-                ft = Mid(ft, 1, idx - 1)
+                fileExtension = Mid(baseName, idx + 1)
+                baseName = Mid(baseName, 1, idx - 1)
             End If
             ' No parent folder is made when the cboMP3Player choice puts batch folders beside it
             ' rather than inside it.
             If Preview = False AndAlso (Not Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Or (Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) And Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem)) Then
-                If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft) = False Then
-                    Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft)
+                If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName) = False Then
+                    Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName)
                 End If
             End If
             ' The bitmap is always saved at the same pixel size; only the layout turns. With
-            ' txtScreenHeight = 600 and txtScreenWidth = 800, an unrotated page is 800 wide by 600 high. A
-            ' rotated page is laid out 600 by 800, and RotateFlip then turns it back to 800 by
-            ' 600.
+            ' txtScreenHeight = 600 and txtScreenWidth = 800, an unrotated page is 800 wide by 600
+            ' high. A rotated page is laid out 600 by 800, and RotateFlip then turns it back to 800
+            ' by 600.
             If Me.chkRotate90.Checked = True Or Me.chkRotate270.Checked = True Then
                 ScreenX = CInt(Me.txtScreenHeight.Text)
                 ScreenY = CInt(Me.txtScreenWidth.Text)
@@ -100,14 +101,14 @@ Partial Public Class frmMain
             End If
             If Me.chkInverse.Checked = False Then
                 bgColor = Me.lblBackColor.BackColor
-                bh = GetColorBrush(Me.lblForeColor.BackColor)
+                textBrush = GetColorBrush(Me.lblForeColor.BackColor)
             Else
                 bgColor = Me.lblForeColor.BackColor
-                bh = GetColorBrush(Me.lblBackColor.BackColor)
+                textBrush = GetColorBrush(Me.lblBackColor.BackColor)
             End If
-            Dim b1 As Bitmap
+            Dim pageBitmap As Bitmap
             Dim gr As Graphics
-            Dim vh As Integer
+            Dim lineHeight As Integer
             Select Case Me.cboImageType.SelectedItem
                 Case StringDecoder.DecodeString(411404292)
                     imgFormat = ImageFormat.Jpeg
@@ -116,16 +117,14 @@ Partial Public Class frmMain
                 Case StringDecoder.DecodeString(411402902)
                     imgFormat = ImageFormat.Png
             End Select
-            ' ls is the top offset, rs the left x, ts the space kept on the right and bs the
-            ' bottom. Val turns non-numeric text into 0, while CInt on the screen size throws on
-            ' it.
-            ls = CInt(Val(Me.MarginTopTextBox.Text))
-            rs = CInt(Val(Me.MarginLeftTextBox.Text))
-            ts = CInt(Val(Me.MarginRightTextBox.Text))
-            bs = CInt(Val(Me.MarginBottomTextBox.Text))
+            ' Val turns non-numeric text into 0, while CInt on the screen size throws on it.
+            topMargin = CInt(Val(Me.MarginTopTextBox.Text))
+            leftMargin = CInt(Val(Me.MarginLeftTextBox.Text))
+            rightMargin = CInt(Val(Me.MarginRightTextBox.Text))
+            bottomMargin = CInt(Val(Me.MarginBottomTextBox.Text))
             ' 16-bit RGB565, so colours are reduced to 5-6-5 bits.
-            b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
-            gr = Graphics.FromImage(b1)
+            pageBitmap = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
+            gr = Graphics.FromImage(pageBitmap)
             If Me.chkAntialias.Checked = True Then
                 gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
             Else
@@ -139,16 +138,16 @@ Partial Public Class frmMain
                 Style = PickFontStyle(Me.cboFont.SelectedItem.ToString)
                 textFont = New System.Drawing.Font(Me.cboFont.SelectedItem.ToString, CSng(Me.cboFontSize.SelectedItem), Style)
             End If
-            vh = CInt(gr.MeasureString(StringDecoder.DecodeString(411403992), textFont).Height)
+            lineHeight = CInt(gr.MeasureString(StringDecoder.DecodeString(411403992), textFont).Height)
             ' Example: ScreenY 800, margins 8 and 8, line height 20 gives (800 - 16) / 20 = 39.2,
             ' truncated to 39 lines.
-            maxLines = CInt(Fix((ScreenY - ls - bs) / vh))
+            maxLines = CInt(Fix((ScreenY - topMargin - bottomMargin) / lineHeight))
             gr.Clear(bgColor)
             ' The extracted text is cached and read only while the cache is empty, so changing
             ' layout settings reruns pagination without reading the file again.
             If AppStrings.DocumentText = String.Empty Then
                 If _needsFileReload = False Then
-                    Select Case sp.ToUpper
+                    Select Case fileExtension.ToUpper
                         Case StringDecoder.DecodeString(411402580)
                             AppStrings.DocumentText = ReadTextFile(_currentPath)
                         Case StringDecoder.DecodeString(411402590), StringDecoder.DecodeString(411402600)
@@ -182,10 +181,10 @@ Partial Public Class frmMain
                     AppStrings.DocumentText = My.Computer.FileSystem.ReadAllText(_currentPath, System.Text.Encoding.Default)
                 End If
             End If
-            Dim ot As String
+            Dim upperText As String
             ' An empty text produces no pages and goes straight to restoring the form.
             If AppStrings.DocumentText <> String.Empty Then
-                ot = AppStrings.DocumentText.ToUpper
+                upperText = AppStrings.DocumentText.ToUpper
                 ' The value is set from charPos - 1, so it never passes this maximum.
                 Me.ProgressBar.Maximum = AppStrings.DocumentText.Length
                 ' This path shape must match the ones built at rollover and in the final rename,
@@ -193,40 +192,40 @@ Partial Public Class frmMain
                 If Preview = False AndAlso Not Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
                     FolderName = StringDecoder.DecodeString(411404011) & Format(CInt(Me.cboPagesPerFolder.SelectedItem), StringDecoder.DecodeString(411404023))
                     If Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
-                        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName) = False Then
-                            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
+                        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & FolderName) = False Then
+                            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & FolderName)
                         End If
                         If Preview = False Then
                             _copyFolderCount += 1
                             ReDim Preserve _copyFolderNames(_copyFolderCount)
-                            _copyFolderNames(_copyFolderCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
+                            _copyFolderNames(_copyFolderCount) = baseName & StringDecoder.DecodeString(411404588) & FolderName
                         End If
                     Else
-                        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName) = False Then
-                            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName)
+                        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & FolderName) = False Then
+                            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & FolderName)
                         End If
                     End If
                 End If
                 Do
-                    jp = False
-                    fl = False
+                    lineBreak = False
+                    blankLineAfter = False
                     If pendingImage = True Then
-                        flag = True
-                        jp = True
+                        pageBreak = True
+                        lineBreak = True
                     End If
-                    ' A start marker that is not at the top of a page only ends the current page
-                    ' and is left unconsumed. The next pass then meets it again with atPageStart
-                    ' set, reads the text up to the end marker into lb, and skips the end marker
+                    ' A start marker that is not at the top of a page only ends the current page and
+                    ' is left unconsumed. The next pass then meets it again with atPageStart set,
+                    ' reads the text up to the end marker into markerText, and skips the end marker
                     ' plus at most one of each of the two following characters.
                     If String.Equals(Mid(AppStrings.DocumentText, charPos, 2), StringDecoder.DecodeString(411403778)) And _needsFileReload = True Then
-                        If flag = False And charPos > 2 And atPageStart = False Then
-                            flag = True
-                            jp = True
+                        If pageBreak = False And charPos > 2 And atPageStart = False Then
+                            pageBreak = True
+                            lineBreak = True
                         Else
                             atPageStart = False
                             markerEnd = InStr(charPos, AppStrings.DocumentText, StringDecoder.DecodeString(411403787))
                             If markerEnd > 0 Then
-                                lb = Mid(AppStrings.DocumentText, charPos + 2, markerEnd - charPos - 2)
+                                markerText = Mid(AppStrings.DocumentText, charPos + 2, markerEnd - charPos - 2)
                                 charPos = markerEnd + 2
                                 If String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411405448)) Then charPos += 1
                                 If String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411403796)) Then charPos += 1
@@ -237,68 +236,69 @@ Partial Public Class frmMain
                         End If
                     End If
                     ' The marker is matched in the upper-cased copy, so case is ignored. This
-                    ' relies on ot keeping the same positions as the original text.
-                    If String.Equals(Mid(ot, charPos, 13), StringDecoder.DecodeString(411403804)) And _needsFileReload = False Then
-                        jp = True
+                    ' relies on upperText keeping the same positions as the original text.
+                    If String.Equals(Mid(upperText, charPos, 13), StringDecoder.DecodeString(411403804)) And _needsFileReload = False Then
+                        lineBreak = True
                         charPos += 13
-                        flag = True
+                        pageBreak = True
                     End If
                     ' Once a page break is pending, no character is read, so this pass only
-                    ' flushes dl and closes the page.
-                    If flag = False Then
+                    ' flushes lineText and closes the page.
+                    If pageBreak = False Then
                         ' charPos > 1 keeps charPos - 1 a valid start for Mid, which throws on a
-                        ' start below 1. With chkIgnoreEnters checked, a doubled character, or one after
-                        ' the character excluded below, ends the paragraph with a blank line (fl).
-                        ' With chkIgnoreEnters unchecked, every occurrence ends the line. With it
-                        ' checked and the character alone, it becomes a single joiner, so lines
-                        ' flow together.
+                        ' start below 1. With chkIgnoreEnters checked, a doubled character, or one
+                        ' after the character excluded below, ends the paragraph with a blank line
+                        ' (blankLineAfter). With chkIgnoreEnters unchecked, every occurrence ends
+                        ' the line. With it checked and the character alone, it becomes a single
+                        ' joiner, so lines flow together.
                         If String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411405448)) AndAlso charPos > 1 Then
                             If (String.Equals(Mid(AppStrings.DocumentText, charPos - 1, 1), StringDecoder.DecodeString(411405448)) Or String.Equals(Mid(AppStrings.DocumentText, charPos - 1, 1), StringDecoder.DecodeString(411403796))) And Me.chkIgnoreEnters.Checked = True Then
-                                jp = True
-                                fl = True
+                                lineBreak = True
+                                blankLineAfter = True
                                 charPos += 1
                             ElseIf Not Me.chkIgnoreEnters.Checked Then
-                                jp = True
+                                lineBreak = True
                                 charPos += 1
-                            ElseIf Len(dl) > 0 AndAlso Not String.Equals(Strings.Right(dl, 1), StringDecoder.DecodeString(411404588)) Then
-                                dl = dl & StringDecoder.DecodeString(411404588)
+                            ElseIf Len(lineText) > 0 AndAlso Not String.Equals(Strings.Right(lineText, 1), StringDecoder.DecodeString(411404588)) Then
+                                lineText = lineText & StringDecoder.DecodeString(411404588)
                             End If
                         End If
-                        If Len(dl) > 0 AndAlso gr.MeasureString(dl & Mid(AppStrings.DocumentText, charPos, 1), textFont).Width > CInt(ScreenX - rs - ts) Then
-                            ' When the line would overflow, it breaks at the last joiner in dl.
-                            ' With dl 13 characters long and its last joiner at position 10,
-                            ' charPos moves back 3 so those characters are read again on the next
-                            ' line, and dl keeps its first 9. With no joiner in dl the line breaks
-                            ' mid-word, and the character just measured, not yet consumed, starts
-                            ' the next line. A character too wide for an empty line stands on it
-                            ' alone, so every line takes at least one character.
-                            spacePos = InStrRev(dl, StringDecoder.DecodeString(411404588))
+                        If Len(lineText) > 0 AndAlso gr.MeasureString(lineText & Mid(AppStrings.DocumentText, charPos, 1), textFont).Width > ScreenX - leftMargin - rightMargin Then
+                            ' When the line would overflow, it breaks at the last joiner in
+                            ' lineText. With lineText 13 characters long and its last joiner at
+                            ' position 10, charPos moves back 3 so those characters are read again
+                            ' on the next line, and lineText keeps its first 9. With no joiner in
+                            ' lineText the line breaks mid-word, and the character just measured,
+                            ' not yet consumed, starts the next line. A character too wide for an
+                            ' empty line stands on it alone, so every line takes at least one
+                            ' character.
+                            spacePos = InStrRev(lineText, StringDecoder.DecodeString(411404588))
                             If spacePos > 0 Then
-                                charPos = charPos - (Len(dl) - spacePos)
-                                dl = Mid(dl, 1, spacePos - 1)
+                                charPos = charPos - (Len(lineText) - spacePos)
+                                lineText = Mid(lineText, 1, spacePos - 1)
                             End If
-                            jp = True
+                            lineBreak = True
                         End If
-                        If Not jp Then
-                            If Mid(AppStrings.DocumentText, charPos, 1) <> StringDecoder.DecodeString(411403796) And Mid(AppStrings.DocumentText, charPos, 1) <> StringDecoder.DecodeString(411405448) AndAlso Not (dl = String.Empty And String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411404588))) Then
-                                dl = dl & Mid(AppStrings.DocumentText, charPos, 1)
+                        If Not lineBreak Then
+                            If Mid(AppStrings.DocumentText, charPos, 1) <> StringDecoder.DecodeString(411403796) And Mid(AppStrings.DocumentText, charPos, 1) <> StringDecoder.DecodeString(411405448) AndAlso Not (lineText = String.Empty And String.Equals(Mid(AppStrings.DocumentText, charPos, 1), StringDecoder.DecodeString(411404588))) Then
+                                lineText = lineText & Mid(AppStrings.DocumentText, charPos, 1)
                             End If
                             charPos += 1
                         End If
                     End If
-                    If jp = True Or charPos > Len(AppStrings.DocumentText) Then
+                    If lineBreak = True Or charPos > Len(AppStrings.DocumentText) Then
                         If Not lineNo > maxLines Then
                             If Me.chkRightToLeft.Checked = False Then
-                                ' Line y is textFont.Height times (lineNo - 1) plus ls: height 19,
-                                ' ls 8, lineNo 3 gives 46.
-                                gr.DrawString(dl, textFont, bh, rs, (textFont.Height * (lineNo - 1) + ls))
+                                ' Line y is textFont.Height times (lineNo - 1) plus topMargin:
+                                ' height 19, topMargin 8, lineNo 3 gives 46.
+                                gr.DrawString(lineText, textFont, textBrush, leftMargin, (textFont.Height * (lineNo - 1) + topMargin))
                             Else
-                                ' Right-aligned lines end ts / 2 from the right edge: ScreenX 600,
-                                ' ts 8 and a width of 200 gives x = 396.
-                                gr.DrawString(dl, textFont, bh, CSng(ScreenX - ts / 2R - gr.MeasureString(dl, textFont).Width), (textFont.Height * (lineNo - 1) + ls))
+                                ' Right-aligned lines end rightMargin / 2 from the right edge:
+                                ' ScreenX 600, rightMargin 8 and a width of 200 gives x = 396.
+                                gr.DrawString(lineText, textFont, textBrush, CSng(ScreenX - rightMargin / 2R - gr.MeasureString(lineText, textFont).Width), (textFont.Height * (lineNo - 1) + topMargin))
                             End If
                         End If
-                        If fl Then
+                        If blankLineAfter Then
                             lineNo = lineNo + 2
                         Else
                             lineNo = lineNo + 1
@@ -307,7 +307,7 @@ Partial Public Class frmMain
                         ' then end only at a start marker or at the end of the text, and lines
                         ' past maxLines are counted but never drawn because of the lineNo check
                         ' above.
-                        If (lineNo > maxLines And _needsFileReload = False) Or charPos > Len(AppStrings.DocumentText) Or flag Then
+                        If (lineNo > maxLines And _needsFileReload = False) Or charPos > Len(AppStrings.DocumentText) Or pageBreak Then
                             ' pg and rp advance together here and nowhere else, so both hold the
                             ' 1-based number of the page just finished.
                             pg = pg + 1
@@ -334,17 +334,17 @@ Partial Public Class frmMain
                             ' corner.
                             If Me.chkPageNumbers.Checked = True Then
                                 Using numberFont As New System.Drawing.Font(StringDecoder.DecodeString(411404302), 7, Style)
-                                    gr.DrawString(rp.ToString, numberFont, bh, ScreenX - System.Windows.Forms.TextRenderer.MeasureText(rp.ToString, numberFont).Width + 5, -1)
+                                    gr.DrawString(rp.ToString, numberFont, textBrush, ScreenX - System.Windows.Forms.TextRenderer.MeasureText(rp.ToString, numberFont).Width + 5, -1)
                                 End Using
                             End If
-                            If Me.chkRotate90.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate90FlipNone)
-                            If Me.chkRotate270.Checked = True Then b1.RotateFlip(RotateFlipType.Rotate270FlipNone)
-                            ProgressBar.Value = CInt(charPos - 1)
+                            If Me.chkRotate90.Checked = True Then pageBitmap.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                            If Me.chkRotate270.Checked = True Then pageBitmap.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                            ProgressBar.Value = charPos - 1
                             If DrawOnePage = False Or (DrawOnePage = True And _currentPage = rp) Then
                                 ' DoEvents lets the picture repaint mid-loop; other queued UI
                                 ' handlers also run before the next page.
                                 PreviewPictureBox.Visible = False
-                                PreviewPictureBox.Image = b1
+                                PreviewPictureBox.Image = pageBitmap
                                 PreviewPictureBox.Visible = True
                                 Application.DoEvents()
                                 ' The temp file exists only to show the encoded result. JPEG and
@@ -355,7 +355,7 @@ Partial Public Class frmMain
                                 End If
                                 Select Case Me.cboImageType.SelectedItem
                                     Case StringDecoder.DecodeString(411404292)
-                                        SaveJpeg(Path.GetTempPath() & StringDecoder.DecodeString(411403824), b1, CType(Me.trackJPEGQuality, System.Windows.Forms.TrackBar).Value)
+                                        SaveJpeg(Path.GetTempPath() & StringDecoder.DecodeString(411403824), pageBitmap, Me.trackJPEGQuality.Value)
                                     Case StringDecoder.DecodeString(411402902)
                                         If Me.chkCompressPNG.Checked Then
                                             If File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)) = False Then
@@ -363,7 +363,7 @@ Partial Public Class frmMain
                                                 GoTo Finish
                                             Else
                                                 If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411403885)) Then File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403885))
-                                                b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403885), imgFormat)
+                                                pageBitmap.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403885), imgFormat)
                                                 Dim proc As New Process()
                                                 proc.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)
                                                 proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -376,12 +376,12 @@ Partial Public Class frmMain
                                                 File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411403885))
                                             End If
                                         Else
-                                            b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403824), imgFormat)
+                                            pageBitmap.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403824), imgFormat)
                                         End If
                                     Case Else
-                                        b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403824), imgFormat)
+                                        pageBitmap.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403824), imgFormat)
                                 End Select
-                                ' A failed load leaves b1 displayed.
+                                ' A failed load leaves pageBitmap displayed.
                                 If Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411404292) Or Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411402902) Then
                                     Try
                                         PreviewPictureBox.Load(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
@@ -390,9 +390,9 @@ Partial Public Class frmMain
                                 End If
                                 ' On failure lblFilesize keeps its previous value.
                                 Try
-                                    Dim Size As Integer = FileLen(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
+                                    Dim fileSize As Integer = FileLen(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
                                     File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
-                                    Me.lblFilesize.Text = Math.Round(Size / 1024R) & StringDecoder.DecodeString(411404246)
+                                    Me.lblFilesize.Text = Math.Round(fileSize / 1024R) & StringDecoder.DecodeString(411404246)
                                 Catch
                                 End Try
                             End If
@@ -408,37 +408,37 @@ Partial Public Class frmMain
                                     Exit Do
                                 End If
                                 If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
-                                    fp += 1
-                                    ' fp counts the pages in the current batch folder. With 50 per
-                                    ' folder, page 51 resets fp to 1 and opens a folder named for
-                                    ' pages 51 to 100, the planned end. The true end is written in
-                                    ' by the rename after the loop.
-                                    If fp > Me.cboPagesPerFolder.SelectedItem Then
-                                        fp = 1
+                                    folderPageCount += 1
+                                    ' folderPageCount counts the pages in the current batch folder.
+                                    ' With 50 per folder, page 51 resets folderPageCount to 1 and
+                                    ' opens a folder named for pages 51 to 100, the planned end. The
+                                    ' true end is written in by the rename after the loop.
+                                    If folderPageCount > Me.cboPagesPerFolder.SelectedItem Then
+                                        folderPageCount = 1
                                         FolderName = Format(pg, StringDecoder.DecodeString(411404023)) & StringDecoder.DecodeString(411404256) & Format(Me.cboPagesPerFolder.SelectedItem + pg - 1, StringDecoder.DecodeString(411404023))
                                         If Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
-                                            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName) = False Then
-                                                Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName)
+                                            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & FolderName) = False Then
+                                                Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & FolderName)
                                             End If
                                             If Preview = False Then
                                                 _copyFolderCount += 1
                                                 ReDim Preserve _copyFolderNames(_copyFolderCount)
-                                                _copyFolderNames(_copyFolderCount) = ft & StringDecoder.DecodeString(411404588) & FolderName
+                                                _copyFolderNames(_copyFolderCount) = baseName & StringDecoder.DecodeString(411404588) & FolderName
                                             End If
                                         Else
-                                            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName) = False Then
-                                                Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName)
+                                            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & FolderName) = False Then
+                                                Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & FolderName)
                                             End If
                                         End If
                                     End If
                                 End If
-                                Dim HtmlFileName As String
+                                Dim PageFileName As String
                                 ' GetFileName keeps only the last segment of the marker text, so
                                 ' directory parts in it are dropped.
                                 If _needsFileReload = True Then
-                                    HtmlFileName = Path.GetFileName(lb)
+                                    PageFileName = Path.GetFileName(markerText)
                                 Else
-                                    HtmlFileName = ft & StringDecoder.DecodeString(411404588) & Format(pg, StringDecoder.DecodeString(411404023))
+                                    PageFileName = baseName & StringDecoder.DecodeString(411404588) & Format(pg, StringDecoder.DecodeString(411404023))
                                 End If
                                 Dim Extension As String = String.Empty
                                 If Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411404292) Then
@@ -452,15 +452,15 @@ Partial Public Class frmMain
                                 End If
                                 Dim SavePath As String
                                 If Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
-                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
+                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & PageFileName & StringDecoder.DecodeString(411402572) & Extension
                                 ElseIf Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
-                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
+                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & FolderName & StringDecoder.DecodeString(411403960) & PageFileName & StringDecoder.DecodeString(411402572) & Extension
                                 Else
-                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName & StringDecoder.DecodeString(411403960) & HtmlFileName & StringDecoder.DecodeString(411402572) & Extension
+                                    SavePath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & FolderName & StringDecoder.DecodeString(411403960) & PageFileName & StringDecoder.DecodeString(411402572) & Extension
                                 End If
                                 Select Case Me.cboImageType.SelectedItem
                                     Case StringDecoder.DecodeString(411404292)
-                                        SaveJpeg(SavePath, b1, CType(Me.trackJPEGQuality, System.Windows.Forms.TrackBar).Value)
+                                        SaveJpeg(SavePath, pageBitmap, Me.trackJPEGQuality.Value)
                                     Case StringDecoder.DecodeString(411402902)
                                         If Me.chkCompressPNG.Checked Then
                                             If File.Exists(AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)) = False Then
@@ -468,7 +468,7 @@ Partial Public Class frmMain
                                                 Exit Sub
                                             Else
                                                 If File.Exists(Path.GetTempPath & StringDecoder.DecodeString(411403885)) Then File.Delete(Path.GetTempPath() & StringDecoder.DecodeString(411403885))
-                                                b1.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403885), imgFormat)
+                                                pageBitmap.Save(Path.GetTempPath() & StringDecoder.DecodeString(411403885), imgFormat)
                                                 Dim proc As New Process()
                                                 proc.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory & StringDecoder.DecodeString(411403839)
                                                 proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -478,19 +478,20 @@ Partial Public Class frmMain
                                                 File.Delete(Path.GetTempPath & StringDecoder.DecodeString(411403885))
                                             End If
                                         Else
-                                            b1.Save(SavePath, imgFormat)
+                                            pageBitmap.Save(SavePath, imgFormat)
                                         End If
                                     Case Else
-                                        b1.Save(SavePath, imgFormat)
+                                        pageBitmap.Save(SavePath, imgFormat)
                                 End Select
                                 _savedPageCount += 1
                             End If
-                            ' RotateFlip has swapped b1's width and height, so the next page needs
-                            ' a fresh bitmap in layout size, with its own Graphics and text hint.
+                            ' RotateFlip has swapped pageBitmap's width and height, so the next page
+                            ' needs a fresh bitmap in layout size, with its own Graphics and text
+                            ' hint.
                             If Me.chkRotate90.Checked Or Me.chkRotate270.Checked Then
                                 gr.Dispose()
-                                b1 = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
-                                gr = Graphics.FromImage(b1)
+                                pageBitmap = New Bitmap(ScreenX, ScreenY, Imaging.PixelFormat.Format16bppRgb565)
+                                gr = Graphics.FromImage(pageBitmap)
                                 If Me.chkAntialias.Checked = True Then
                                     gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.ClearTypeGridFit
                                 Else
@@ -502,9 +503,9 @@ Partial Public Class frmMain
                             lineNo = 1
                             gr.Clear(bgColor)
                             atPageStart = True
-                            flag = False
+                            pageBreak = False
                         End If
-                        dl = String.Empty
+                        lineText = String.Empty
                     End If
                 Loop While charPos <= Len(AppStrings.DocumentText)
                 ' When the requested page is past the end, no page was shown this run, and
@@ -520,22 +521,22 @@ Partial Public Class frmMain
                     ' holding the target name is deleted with its contents first. Names without
                     ' the joiner, or already ending in the real last page, are left as they are.
                     If Not Me.cboPagesPerFolder.SelectedItem = AppStrings.AllPagesItem Then
-                        Dim bn As String = FolderName
-                        idx = InStr(1, bn, StringDecoder.DecodeString(411404256))
+                        Dim finalFolderName As String = FolderName
+                        idx = InStr(1, finalFolderName, StringDecoder.DecodeString(411404256))
                         If idx > 0 Then
-                            bn = Mid(bn, 1, idx) & Format(pg, StringDecoder.DecodeString(411404023))
-                            If bn <> FolderName AndAlso Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
+                            finalFolderName = Mid(finalFolderName, 1, idx) & Format(pg, StringDecoder.DecodeString(411404023))
+                            If finalFolderName <> FolderName AndAlso Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & finalFolderName) Then
                                 If Me.cboMP3Player.SelectedItem = StringDecoder.DecodeString(411403968) Then
-                                    If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn) Then
-                                        Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn, True)
+                                    If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & finalFolderName) Then
+                                        Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & finalFolderName, True)
                                     End If
-                                    Directory.Move(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & FolderName, Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411404588) & bn)
-                                    If Preview = False Then _copyFolderNames(_copyFolderCount) = ft & StringDecoder.DecodeString(411404588) & bn
+                                    Directory.Move(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & FolderName, Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411404588) & finalFolderName)
+                                    If Preview = False Then _copyFolderNames(_copyFolderCount) = baseName & StringDecoder.DecodeString(411404588) & finalFolderName
                                 Else
-                                    If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn) Then
-                                        Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn, True)
+                                    If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & finalFolderName) Then
+                                        Directory.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & finalFolderName, True)
                                     End If
-                                    Directory.Move(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & FolderName, Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & ft & StringDecoder.DecodeString(411403960) & bn)
+                                    Directory.Move(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & FolderName, Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & StringDecoder.DecodeString(411403960) & baseName & StringDecoder.DecodeString(411403960) & finalFolderName)
                                 End If
                             End If
                         End If

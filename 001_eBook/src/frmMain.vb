@@ -172,11 +172,12 @@ Partial Public Class frmMain
             ' below.
             SourceHTML = SourceHTML.Replace(Microsoft.VisualBasic.ChrW(13), ChrW(32))
             SourceHTML = SourceHTML.Replace(Microsoft.VisualBasic.ChrW(10), ChrW(32))
-            Dim StrRegEx As String
             ' The innermost Replace runs first (tabs to spaces, then the first pattern). Each
             ' pattern sees the output of all the ones nested inside it, so reordering entries
             ' changes the result. All but the first and the last three patterns ignore case.
-            StrRegEx = System.Text.RegularExpressions.Regex.Replace( _
+            ' After the case-insensitive patterns, LF is turned into CR and three more plain
+            ' replacements run on the result.
+            Return System.Text.RegularExpressions.Regex.Replace( _
         System.Text.RegularExpressions.Regex.Replace( _
         System.Text.RegularExpressions.Regex.Replace( _
         System.Text.RegularExpressions.Regex.Replace( _
@@ -240,9 +241,6 @@ Partial Public Class frmMain
     StringDecoder.DecodeString(411405448), StringDecoder.DecodeString(411404588)), _
     StringDecoder.DecodeString(411406189), StringDecoder.DecodeString(411404588)), _
     StringDecoder.DecodeString(411405716), StringDecoder.DecodeString(411404588))
-            ' After the case-insensitive patterns, LF is turned into CR and three more plain
-            ' replacements run on the result.
-            Return StrRegEx
 
         Catch ex As Exception
 
@@ -445,7 +443,7 @@ Partial Public Class frmMain
     Private Sub RegenerateOnValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ForeColorTrackBar.ValueChanged
         ' The text colour is the grey whose red, green and blue are 255 minus the value, the
         ' inverse of what LoadSelectedEntry sets the bar to.
-        Dim grey As Integer = 255 - CType(ForeColorTrackBar, TrackBar).Value
+        Dim grey As Integer = 255 - ForeColorTrackBar.Value
         lblForeColor.BackColor = Color.FromArgb(grey, grey, grey)
         If Not _isBusy Then
             GenerateEbook(True, True)
@@ -458,8 +456,8 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub OnRotate90Checked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRotate90.CheckedChanged
-        ' chkRotate90 and chkRotate270 are mutually exclusive. _isSyncingOptions stops the handler of
-        ' the box being unchecked here from regenerating a second time. It is cleared only after
+        ' chkRotate90 and chkRotate270 are mutually exclusive. _isSyncingOptions stops the handler
+        ' of the box being unchecked here from regenerating a second time. It is cleared only after
         ' GenerateEbook returns.
         If Not _isSyncingOptions AndAlso Not _isBusy Then
             If chkRotate90.Checked Then
