@@ -13,7 +13,7 @@ Public Class frmFindAndReplace
         End If
     End Function
 
-    Public Function WasWere(ByVal value As String) As String
+    Public Function WasWere(ByVal value As Integer) As String
         If value = 1 Then
             WasWere = "was"
         Else

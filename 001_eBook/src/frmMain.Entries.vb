@@ -86,7 +86,7 @@ Partial Public Class frmMain
     ''' First match wins. With no match, the first item is selected. An empty combo is left
     ''' unchanged.
     ''' </summary>
-    Private Sub SelectComboItem(ByVal cboCombo As ComboBox, ByVal strCol As String)
+    Private Sub SelectComboItem(ByVal cboCombo As ComboBox, ByVal strValue As String)
         Dim i As Integer
 
         If cboCombo.Items.Count = 0 Then
@@ -94,7 +94,7 @@ Partial Public Class frmMain
         End If
 
         For i = 0 To cboCombo.Items.Count - 1
-            If cboCombo.Items(i) = strCol Then
+            If cboCombo.Items(i) = strValue Then
                 cboCombo.SelectedIndex = i
                 Exit Sub
             End If

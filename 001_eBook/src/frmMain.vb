@@ -361,17 +361,17 @@ Partial Public Class frmMain
 
         ' Encoding names are sorted for display. The auto entry was added first, so index 0 stays
         ' the auto choice and ReadTextFile takes that branch by default.
-        Dim Arr() As System.Text.EncodingInfo = System.Text.Encoding.GetEncodings
-        Dim ArrStr() As Object
-        ReDim ArrStr(Arr.Length - 1)
+        Dim encodings() As System.Text.EncodingInfo = System.Text.Encoding.GetEncodings
+        Dim encodingNames() As Object
+        ReDim encodingNames(encodings.Length - 1)
 
-        For i = 0 To Arr.Length - 1
-            ArrStr(i) = Arr(i).Name
+        For i = 0 To encodings.Length - 1
+            encodingNames(i) = encodings(i).Name
         Next
 
-        System.Array.Sort(ArrStr)
-        For i = 0 To Arr.Length - 1
-            cboEncoding.Items.Add(ArrStr(i))
+        System.Array.Sort(encodingNames)
+        For i = 0 To encodings.Length - 1
+            cboEncoding.Items.Add(encodingNames(i))
         Next
 
         cboEncoding.SelectedIndex = 0
@@ -381,17 +381,17 @@ Partial Public Class frmMain
         EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402924))
 
         Dim A As Integer
-        ' Should_Add becomes True when the row's value is already in cboMP3Maker, so each value is
-        ' added only once, in the order it first appears.
+        ' alreadyListed becomes True when the row's value is already in cboMP3Maker, so each value
+        ' is added only once, in the order it first appears.
         For i = 0 To DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows.Count - 1
-            Dim Should_Add As Boolean = False
+            Dim alreadyListed As Boolean = False
             For A = 0 To cboMP3Maker.Items.Count - 1
                 If DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)) = cboMP3Maker.Items(A) Then
-                    Should_Add = True
+                    alreadyListed = True
                     Exit For
                 End If
             Next
-            If Not Should_Add Then
+            If Not alreadyListed Then
                 ' We add the item
                 cboMP3Maker.Items.Add(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(i)(StringDecoder.DecodeString(411404983)))
             End If
