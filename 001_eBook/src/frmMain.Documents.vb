@@ -304,7 +304,7 @@ Partial Public Class frmMain
     Private Sub PatchFileHeader(ByVal fileName As String)
 
         Dim fStream As FileStream
-        Dim rStream As FileStream
+        Dim wStream As FileStream
 
         Dim original() As Byte = New Byte() {}
         'Open an existing file
@@ -333,12 +333,12 @@ Partial Public Class frmMain
 
         'Create a new file
 
-        rStream = New FileStream(fileName, FileMode.CreateNew)
-        Dim w As New BinaryWriter(rStream)
+        wStream = New FileStream(fileName, FileMode.CreateNew)
+        Dim w As New BinaryWriter(wStream)
 
         'Write the entire contents of the original file to the new one
         w.Write(original)
-        rStream.Flush()
+        wStream.Flush()
 
         w.Close()
 

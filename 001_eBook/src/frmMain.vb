@@ -148,14 +148,14 @@ Partial Public Class frmMain
     ''' </summary>
     Public Function IsWordInstalled() As Boolean
         Dim reg As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot
-        Dim regKEY As Microsoft.Win32.RegistryKey
+        Dim regKey As Microsoft.Win32.RegistryKey
         Dim regSubKey As Microsoft.Win32.RegistryKey
 
-        regKEY = reg.OpenSubKey(StringDecoder.DecodeString(411406020))
-        If regKEY Is Nothing Then
+        regKey = reg.OpenSubKey(StringDecoder.DecodeString(411406020))
+        If regKey Is Nothing Then
             Return False
         Else
-            regKEY.Close()
+            regKey.Close()
             regSubKey = reg.OpenSubKey(StringDecoder.DecodeString(411406043))
             If regSubKey IsNot Nothing AndAlso Not regSubKey.GetValue(String.Empty) Is Nothing Then
                 _exportFormat = CStr(regSubKey.GetValue(String.Empty))
