@@ -31,15 +31,10 @@ Partial Class frmMain
     Friend WithEvents fourthInfoLabel As System.Windows.Forms.Label
     Friend WithEvents lblWatchName As System.Windows.Forms.Label
     Friend WithEvents firstInfoLabel As System.Windows.Forms.Label
-    Friend WithEvents PicturePanel As System.Windows.Forms.Panel
     Friend WithEvents ThirdInfoLabel As System.Windows.Forms.Label
     Friend WithEvents SecondInfoLabel As System.Windows.Forms.Label
-    Friend WithEvents UpPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents PreviewPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents RightMarginLabel As System.Windows.Forms.Label
     Friend WithEvents LeftMarginLabel As System.Windows.Forms.Label
-    Friend WithEvents TopMarginLabel As System.Windows.Forms.Label
     Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
-    Friend WithEvents EmergencyModeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
 End Class

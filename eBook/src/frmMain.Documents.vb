@@ -501,7 +501,7 @@ Partial Public Class frmMain
         Return Nothing
     End Function
 
-    Private Sub RegenerateIfVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPagesPerFolder.SelectedIndexChanged, EmergencyModeComboBox.SelectedIndexChanged
+    Private Sub RegenerateIfVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPagesPerFolder.SelectedIndexChanged, cboEmergencyMode.SelectedIndexChanged
         If cmdConvert.Visible AndAlso Not _isBusy Then
             GenerateEbook(True, True)
         End If

@@ -77,7 +77,7 @@ Partial Public Class frmMain
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405131)) = Val(MarginLeftTextBox.Text)
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405148)) = Val(MarginRightTextBox.Text)
                 DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411405166)) = cboPagesPerFolder.SelectedItem
-                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404419)) = EmergencyModeComboBox.SelectedItem
+                DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentIndex).Item(StringDecoder.DecodeString(411404419)) = cboEmergencyMode.SelectedItem
             End If
         End If
     End Sub
@@ -139,7 +139,7 @@ Partial Public Class frmMain
                 MarginLeftTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405131)))
                 MarginRightTextBox.Text = Val(DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405148)))
                 SelectComboItem(cboPagesPerFolder, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411405166)))
-                SelectComboItem(EmergencyModeComboBox, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404419)))
+                SelectComboItem(cboEmergencyMode, DataStore.theData.Tables(StringDecoder.DecodeString(411404819)).Rows(iCurrentLine).Item(StringDecoder.DecodeString(411404419)))
             End If
         End If
     End Sub
@@ -480,8 +480,8 @@ Partial Public Class frmMain
     ''' The hand cursors on the preview turn its page: back one, not below the first, or on one,
     ''' where GenerateEbook clamps a page past the end.
     ''' </summary>
-    Private Sub TurnPreviewPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpPictureBox.Click, DownPictureBox.Click
-        If sender Is UpPictureBox Then
+    Private Sub TurnPreviewPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picUp.Click, DownPictureBox.Click
+        If sender Is picUp Then
             _currentPage = Math.Max(1, _currentPage - 1)
         Else
             _currentPage += 1

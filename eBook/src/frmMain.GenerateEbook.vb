@@ -343,9 +343,9 @@ Partial Public Class frmMain
                             If DrawOnePage = False Or (DrawOnePage = True And _currentPage = rp) Then
                                 ' DoEvents lets the picture repaint mid-loop; other queued UI
                                 ' handlers also run before the next page.
-                                PreviewPictureBox.Visible = False
-                                PreviewPictureBox.Image = pageBitmap
-                                PreviewPictureBox.Visible = True
+                                picPreview.Visible = False
+                                picPreview.Image = pageBitmap
+                                picPreview.Visible = True
                                 Application.DoEvents()
                                 ' The temp file exists only to show the encoded result. JPEG and
                                 ' PNG are loaded back into the picture box, so compression shows,
@@ -384,7 +384,7 @@ Partial Public Class frmMain
                                 ' A failed load leaves pageBitmap displayed.
                                 If Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411404292) Or Me.cboImageType.SelectedItem = StringDecoder.DecodeString(411402902) Then
                                     Try
-                                        PreviewPictureBox.Load(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
+                                        picPreview.Load(Path.GetTempPath() & StringDecoder.DecodeString(411403824))
                                     Catch ex As Exception
                                     End Try
                                 End If

@@ -9,15 +9,15 @@ Partial Class frmMain
         Me._components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.PicturePanel = New System.Windows.Forms.Panel
+        Me.picPanel = New System.Windows.Forms.Panel
         Me.ThirdInfoLabel = New System.Windows.Forms.Label
         Me.FourthInfoLabel = New System.Windows.Forms.Label
         Me.SecondInfoLabel = New System.Windows.Forms.Label
         Me.FirstInfoLabel = New System.Windows.Forms.Label
         Me.DownPictureBox = New System.Windows.Forms.PictureBox
-        Me.UpPictureBox = New System.Windows.Forms.PictureBox
+        Me.picUp = New System.Windows.Forms.PictureBox
         Me.lblLoading = New System.Windows.Forms.Label
-        Me.PreviewPictureBox = New System.Windows.Forms.PictureBox
+        Me.picPreview = New System.Windows.Forms.PictureBox
         Me.BigWatchPictureBox = New System.Windows.Forms.PictureBox
         Me.lblURL = New System.Windows.Forms.Label
         Me.ProgressBar = New System.Windows.Forms.ProgressBar
@@ -66,7 +66,7 @@ Partial Class frmMain
         Me.MarginLeftTextBox = New System.Windows.Forms.TextBox
         Me.LeftMarginLabel = New System.Windows.Forms.Label
         Me.MarginTopTextBox = New System.Windows.Forms.TextBox
-        Me.TopMarginLabel = New System.Windows.Forms.Label
+        Me.lblMarginTop = New System.Windows.Forms.Label
         Me.TabPage2 = New System.Windows.Forms.TabPage
         Me.GroupBox11 = New System.Windows.Forms.GroupBox
         Me.cboEncoding = New System.Windows.Forms.ComboBox
@@ -92,7 +92,7 @@ Partial Class frmMain
         Me.TabPage3 = New System.Windows.Forms.TabPage
         Me.EmergencyGroupBox = New System.Windows.Forms.GroupBox
         Me.EmergencyLabel = New System.Windows.Forms.Label
-        Me.EmergencyModeComboBox = New System.Windows.Forms.ComboBox
+        Me.cboEmergencyMode = New System.Windows.Forms.ComboBox
         Me.cmdEditDocument = New System.Windows.Forms.Button
         Me.ButtonDownPressedPictureBox = New System.Windows.Forms.PictureBox
         Me.ButtonDownPictureBox = New System.Windows.Forms.PictureBox
@@ -100,10 +100,10 @@ Partial Class frmMain
         Me.ButtonUpPictureBox = New System.Windows.Forms.PictureBox
         Me.PictureBox3 = New System.Windows.Forms.PictureBox
         Me.GroupBox1.SuspendLayout()
-        Me.PicturePanel.SuspendLayout()
+        Me.picPanel.SuspendLayout()
         CType(Me.DownPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.UpPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PreviewPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picUp, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picPreview, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BigWatchPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupPlayer.SuspendLayout()
         Me.mnuMP3Player.SuspendLayout()
@@ -140,25 +140,25 @@ Partial Class frmMain
         'GroupBox1
         '
         resources.ApplyResources(Me.GroupBox1, StringDecoder.DecodeString(411403718))
-        Me.GroupBox1.Controls.Add(Me.PicturePanel)
+        Me.GroupBox1.Controls.Add(Me.picPanel)
         Me.GroupBox1.Controls.Add(Me.lblURL)
         Me.GroupBox1.Controls.Add(Me.ProgressBar)
         Me.GroupBox1.Name = StringDecoder.DecodeString(411403718)
         Me.GroupBox1.TabStop = False
         '
-        'PicturePanel
+        'picPanel
         '
-        Me.PicturePanel.Controls.Add(Me.ThirdInfoLabel)
-        Me.PicturePanel.Controls.Add(Me.FourthInfoLabel)
-        Me.PicturePanel.Controls.Add(Me.SecondInfoLabel)
-        Me.PicturePanel.Controls.Add(Me.FirstInfoLabel)
-        Me.PicturePanel.Controls.Add(Me.DownPictureBox)
-        Me.PicturePanel.Controls.Add(Me.UpPictureBox)
-        Me.PicturePanel.Controls.Add(Me.lblLoading)
-        Me.PicturePanel.Controls.Add(Me.PreviewPictureBox)
-        Me.PicturePanel.Controls.Add(Me.BigWatchPictureBox)
-        resources.ApplyResources(Me.PicturePanel, StringDecoder.DecodeString(411403737))
-        Me.PicturePanel.Name = StringDecoder.DecodeString(411403737)
+        Me.picPanel.Controls.Add(Me.ThirdInfoLabel)
+        Me.picPanel.Controls.Add(Me.FourthInfoLabel)
+        Me.picPanel.Controls.Add(Me.SecondInfoLabel)
+        Me.picPanel.Controls.Add(Me.FirstInfoLabel)
+        Me.picPanel.Controls.Add(Me.DownPictureBox)
+        Me.picPanel.Controls.Add(Me.picUp)
+        Me.picPanel.Controls.Add(Me.lblLoading)
+        Me.picPanel.Controls.Add(Me.picPreview)
+        Me.picPanel.Controls.Add(Me.BigWatchPictureBox)
+        resources.ApplyResources(Me.picPanel, StringDecoder.DecodeString(411403737))
+        Me.picPanel.Name = StringDecoder.DecodeString(411403737)
         '
         'ThirdInfoLabel
         '
@@ -188,14 +188,14 @@ Partial Class frmMain
         Me.DownPictureBox.Name = StringDecoder.DecodeString(411403552)
         Me.DownPictureBox.TabStop = False
         '
-        'UpPictureBox
+        'picUp
         '
-        Me.UpPictureBox.BackColor = System.Drawing.Color.Transparent
-        Me.UpPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.UpPictureBox.Image = ResourceAccess.txtPrevPage
-        resources.ApplyResources(Me.UpPictureBox, StringDecoder.DecodeString(411403566))
-        Me.UpPictureBox.Name = StringDecoder.DecodeString(411403566)
-        Me.UpPictureBox.TabStop = False
+        Me.picUp.BackColor = System.Drawing.Color.Transparent
+        Me.picUp.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.picUp.Image = ResourceAccess.txtPrevPage
+        resources.ApplyResources(Me.picUp, StringDecoder.DecodeString(411403566))
+        Me.picUp.Name = StringDecoder.DecodeString(411403566)
+        Me.picUp.TabStop = False
         '
         'lblLoading
         '
@@ -204,12 +204,12 @@ Partial Class frmMain
         Me.lblLoading.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.lblLoading.Name = StringDecoder.DecodeString(411403578)
         '
-        'PreviewPictureBox
+        'picPreview
         '
-        Me.PreviewPictureBox.BackColor = System.Drawing.Color.Black
-        resources.ApplyResources(Me.PreviewPictureBox, StringDecoder.DecodeString(411403595))
-        Me.PreviewPictureBox.Name = StringDecoder.DecodeString(411403595)
-        Me.PreviewPictureBox.TabStop = False
+        Me.picPreview.BackColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.picPreview, StringDecoder.DecodeString(411403595))
+        Me.picPreview.Name = StringDecoder.DecodeString(411403595)
+        Me.picPreview.TabStop = False
         '
         'BigWatchPictureBox
         '
@@ -503,7 +503,7 @@ Partial Class frmMain
         Me.groupMargins.Controls.Add(Me.MarginLeftTextBox)
         Me.groupMargins.Controls.Add(Me.LeftMarginLabel)
         Me.groupMargins.Controls.Add(Me.MarginTopTextBox)
-        Me.groupMargins.Controls.Add(Me.TopMarginLabel)
+        Me.groupMargins.Controls.Add(Me.lblMarginTop)
         resources.ApplyResources(Me.groupMargins, StringDecoder.DecodeString(411408433))
         Me.groupMargins.Name = StringDecoder.DecodeString(411408433)
         Me.groupMargins.TabStop = False
@@ -543,10 +543,10 @@ Partial Class frmMain
         resources.ApplyResources(Me.MarginTopTextBox, StringDecoder.DecodeString(411408810))
         Me.MarginTopTextBox.Name = StringDecoder.DecodeString(411408810)
         '
-        'TopMarginLabel
+        'lblMarginTop
         '
-        resources.ApplyResources(Me.TopMarginLabel, StringDecoder.DecodeString(411408829))
-        Me.TopMarginLabel.Name = StringDecoder.DecodeString(411408829)
+        resources.ApplyResources(Me.lblMarginTop, StringDecoder.DecodeString(411408829))
+        Me.lblMarginTop.Name = StringDecoder.DecodeString(411408829)
         '
         'TabPage2
         '
@@ -718,7 +718,7 @@ Partial Class frmMain
         'EmergencyGroupBox
         '
         Me.EmergencyGroupBox.Controls.Add(Me.EmergencyLabel)
-        Me.EmergencyGroupBox.Controls.Add(Me.EmergencyModeComboBox)
+        Me.EmergencyGroupBox.Controls.Add(Me.cboEmergencyMode)
         resources.ApplyResources(Me.EmergencyGroupBox, StringDecoder.DecodeString(411410310))
         Me.EmergencyGroupBox.Name = StringDecoder.DecodeString(411410310)
         Me.EmergencyGroupBox.TabStop = False
@@ -728,12 +728,12 @@ Partial Class frmMain
         resources.ApplyResources(Me.EmergencyLabel, StringDecoder.DecodeString(411410331))
         Me.EmergencyLabel.Name = StringDecoder.DecodeString(411410331)
         '
-        'EmergencyModeComboBox
+        'cboEmergencyMode
         '
-        Me.EmergencyModeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.EmergencyModeComboBox.FormattingEnabled = True
-        resources.ApplyResources(Me.EmergencyModeComboBox, StringDecoder.DecodeString(411410344))
-        Me.EmergencyModeComboBox.Name = StringDecoder.DecodeString(411410344)
+        Me.cboEmergencyMode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboEmergencyMode.FormattingEnabled = True
+        resources.ApplyResources(Me.cboEmergencyMode, StringDecoder.DecodeString(411410344))
+        Me.cboEmergencyMode.Name = StringDecoder.DecodeString(411410344)
         '
         'cmdEditDocument
         '
@@ -803,11 +803,11 @@ Partial Class frmMain
         Me.KeyPreview = True
         Me.Name = StringDecoder.DecodeString(411410238)
         Me.GroupBox1.ResumeLayout(False)
-        Me.PicturePanel.ResumeLayout(False)
-        Me.PicturePanel.PerformLayout()
+        Me.picPanel.ResumeLayout(False)
+        Me.picPanel.PerformLayout()
         CType(Me.DownPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.UpPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PreviewPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picUp, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picPreview, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BigWatchPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupPlayer.ResumeLayout(False)
         Me.GroupPlayer.PerformLayout()

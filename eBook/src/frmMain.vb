@@ -376,9 +376,9 @@ Partial Public Class frmMain
 
         cboEncoding.SelectedIndex = 0
 
-        EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411404524))
-        EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402912))
-        EmergencyModeComboBox.Items.Add(StringDecoder.DecodeString(411402924))
+        cboEmergencyMode.Items.Add(StringDecoder.DecodeString(411404524))
+        cboEmergencyMode.Items.Add(StringDecoder.DecodeString(411402912))
+        cboEmergencyMode.Items.Add(StringDecoder.DecodeString(411402924))
 
         Dim A As Integer
         ' alreadyListed becomes True when the row's value is already in cboMP3Maker, so each value
